@@ -5,7 +5,6 @@ Imports System.Drawing
 Imports WdFlySet.ClsMain
 Imports System.Windows.Forms
 Imports WdFlySet.ClsPublic
-Imports LaMarvin.Windows.Forms.ColorPicker
 Partial Public Class ClsSet
     Sub XML所有字体段落格式保存(ByVal dir As String) '获取文档的所有段落格式，写入Xml文件
         Try

@@ -70,6 +70,7 @@ Partial Public Class ClsSet
             ' Index is reused by every lookup. Each get_db3value call overwrites it, so each one
             ' must come directly before the Select that reads it.
             Dim Index As Integer
+            With C_表格与图形处理
 
             ' Every block follows the same steps: get_db3value takes the column name, a result
             ' above zero picks the cell in row 0, and any other result falls to Case Else. If
@@ -84,9 +85,9 @@ Partial Public Class ClsSet
                 ' value that cannot be converted, such as a NULL into an enum or a number, throws
                 ' and ends loading here.
                 Case Index > 0
-                    表格浏览模式 = dt_TandF.Rows(0)(Index)
+                    .表格浏览模式 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    表格浏览模式 = WdFlySet.E_表格浏览或调整模式.设置所有跨页表格首行为标题并重复
+                    .表格浏览模式 = WdFlySet.E_表格浏览或调整模式.设置所有跨页表格首行为标题并重复
             End Select
 
             ' This is read separately from 表格浏览模式 but uses the same enum type, so both members
@@ -95,18 +96,18 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格调整模式 = dt_TandF.Rows(0)(Index)
+                    .表格调整模式 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    表格调整模式 = WdFlySet.E_表格浏览或调整模式.根据窗口调整
+                    .表格调整模式 = WdFlySet.E_表格浏览或调整模式.根据窗口调整
             End Select
 
             Index = get_db3value(dt_TandF, "固定宽度")
             Select Case True
 
                 Case Index > 0
-                    固定宽度 = dt_TandF.Rows(0)(Index)
+                    .固定宽度 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    固定宽度 = 156
+                    .固定宽度 = 156
             End Select
 
             ' Like 固定宽度 above, this is a plain number with no range check. Whatever row 0 holds is
@@ -115,9 +116,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    调整比例 = dt_TandF.Rows(0)(Index)
+                    .调整比例 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    调整比例 = 95
+                    .调整比例 = 95
             End Select
 
             ' String settings are read with ToString rather than by implicit conversion. A NULL
@@ -127,9 +128,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格边框处理方式 = dt_TandF.Rows(0)(Index).ToString
+                    .表格边框处理方式 = dt_TandF.Rows(0)(Index).ToString
                 Case Else
-                    表格边框处理方式 = "不处理边框"
+                    .表格边框处理方式 = "不处理边框"
             End Select
 
 
@@ -140,9 +141,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格外边框粗细 = dt_TandF.Rows(0)(Index).ToString
+                    .表格外边框粗细 = dt_TandF.Rows(0)(Index).ToString
                 Case Else
-                    表格外边框粗细 = "1"
+                    .表格外边框粗细 = "1"
             End Select
 
 
@@ -152,9 +153,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格内边框粗细 = dt_TandF.Rows(0)(Index).ToString
+                    .表格内边框粗细 = dt_TandF.Rows(0)(Index).ToString
                 Case Else
-                    表格内边框粗细 = "0.5"
+                    .表格内边框粗细 = "0.5"
             End Select
 
 
@@ -164,9 +165,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格外边框线型 = dt_TandF.Rows(0)(Index).ToString
+                    .表格外边框线型 = dt_TandF.Rows(0)(Index).ToString
                 Case Else
-                    表格外边框线型 = "单线"
+                    .表格外边框线型 = "单线"
             End Select
 
 
@@ -174,9 +175,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格内边框线型 = dt_TandF.Rows(0)(Index).ToString
+                    .表格内边框线型 = dt_TandF.Rows(0)(Index).ToString
                 Case Else
-                    表格内边框线型 = "单线"
+                    .表格内边框线型 = "单线"
             End Select
 
 
@@ -187,9 +188,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格外边框颜色 = Color.FromArgb(dt_TandF.Rows(0)(Index))
+                    .表格外边框颜色 = Color.FromArgb(dt_TandF.Rows(0)(Index))
                 Case Else
-                    表格外边框颜色 = Color.FromArgb(-16777088)
+                    .表格外边框颜色 = Color.FromArgb(-16777088)
             End Select
 
             ' The inner border colour uses the same default as the outer one, so a database
@@ -198,9 +199,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格内边框颜色 = Color.FromArgb(dt_TandF.Rows(0)(Index))
+                    .表格内边框颜色 = Color.FromArgb(dt_TandF.Rows(0)(Index))
                 Case Else
-                    表格内边框颜色 = Color.FromArgb(-16777088)
+                    .表格内边框颜色 = Color.FromArgb(-16777088)
             End Select
 
 
@@ -210,18 +211,18 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格首行填充颜色 = Color.FromArgb(dt_TandF.Rows(0)(Index))
+                    .表格首行填充颜色 = Color.FromArgb(dt_TandF.Rows(0)(Index))
                 Case Else
-                    表格首行填充颜色 = Color.FromArgb(-3097)
+                    .表格首行填充颜色 = Color.FromArgb(-3097)
             End Select
 
             Index = get_db3value(dt_TandF, "表格首列填充颜色")
             Select Case True
 
                 Case Index > 0
-                    表格首列填充颜色 = Color.FromArgb(dt_TandF.Rows(0)(Index))
+                    .表格首列填充颜色 = Color.FromArgb(dt_TandF.Rows(0)(Index))
                 Case Else
-                    表格首列填充颜色 = Color.FromArgb(-786433)
+                    .表格首列填充颜色 = Color.FromArgb(-786433)
             End Select
 
 
@@ -231,9 +232,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格内容填充颜色 = Color.FromArgb(dt_TandF.Rows(0)(Index))
+                    .表格内容填充颜色 = Color.FromArgb(dt_TandF.Rows(0)(Index))
                 Case Else
-                    表格内容填充颜色 = Color.FromArgb(-786433)
+                    .表格内容填充颜色 = Color.FromArgb(-786433)
             End Select
 
 
@@ -243,9 +244,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格允许智能对齐 = dt_TandF.Rows(0)(Index)
+                    .表格允许智能对齐 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    表格允许智能对齐 = False
+                    .表格允许智能对齐 = False
             End Select
 
             ' The character-count rule is held in four members read one after another: the switch,
@@ -256,10 +257,10 @@ Partial Public Class ClsSet
 
                 Case Index > 0
 
-                    单元格内字符数超过多少单独对齐 = dt_TandF.Rows(0)(Index)
+                    .单元格内字符数超过多少单独对齐 = dt_TandF.Rows(0)(Index)
                 Case Else
 
-                    单元格内字符数超过多少单独对齐 = False
+                    .单元格内字符数超过多少单独对齐 = False
             End Select
 
             ' The threshold defaults to 10 when the column is missing. It is stored separately
@@ -269,10 +270,10 @@ Partial Public Class ClsSet
 
                 Case Index > 0
 
-                    单元格内字符数超过多少单独对齐数值 = dt_TandF.Rows(0)(Index)
+                    .单元格内字符数超过多少单独对齐数值 = dt_TandF.Rows(0)(Index)
                 Case Else
 
-                    单元格内字符数超过多少单独对齐数值 = 10
+                    .单元格内字符数超过多少单独对齐数值 = 10
             End Select
 
             ' The alignment choice is kept as a plain number. Its default 3 is shared with the
@@ -282,10 +283,10 @@ Partial Public Class ClsSet
 
                 Case Index > 0
 
-                    单元格内字符数超过多少单独对齐方式 = dt_TandF.Rows(0)(Index)
+                    .单元格内字符数超过多少单独对齐方式 = dt_TandF.Rows(0)(Index)
                 Case Else
 
-                    单元格内字符数超过多少单独对齐方式 = 3
+                    .单元格内字符数超过多少单独对齐方式 = 3
             End Select
 
             Index = get_db3value(dt_TandF, "单元格内字符数超过多少单独对齐包括首行")
@@ -293,10 +294,10 @@ Partial Public Class ClsSet
 
                 Case Index > 0
 
-                    单元格内字符数超过多少单独对齐包括首行 = dt_TandF.Rows(0)(Index)
+                    .单元格内字符数超过多少单独对齐包括首行 = dt_TandF.Rows(0)(Index)
                 Case Else
 
-                    单元格内字符数超过多少单独对齐包括首行 = False
+                    .单元格内字符数超过多少单独对齐包括首行 = False
             End Select
 
             ' The paragraph-count rule repeats the four-member layout of the character-count rule,
@@ -306,10 +307,10 @@ Partial Public Class ClsSet
 
                 Case Index > 0
 
-                    单元格内段落数超过多少单独对齐 = dt_TandF.Rows(0)(Index)
+                    .单元格内段落数超过多少单独对齐 = dt_TandF.Rows(0)(Index)
                 Case Else
 
-                    单元格内段落数超过多少单独对齐 = False
+                    .单元格内段落数超过多少单独对齐 = False
             End Select
 
             Index = get_db3value(dt_TandF, "单元格内段落数超过多少单独对齐数值")
@@ -317,10 +318,10 @@ Partial Public Class ClsSet
 
                 Case Index > 0
 
-                    单元格内段落数超过多少单独对齐数值 = dt_TandF.Rows(0)(Index)
+                    .单元格内段落数超过多少单独对齐数值 = dt_TandF.Rows(0)(Index)
                 Case Else
 
-                    单元格内段落数超过多少单独对齐数值 = 1
+                    .单元格内段落数超过多少单独对齐数值 = 1
             End Select
 
             Index = get_db3value(dt_TandF, "单元格内段落数超过多少单独对齐方式")
@@ -328,10 +329,10 @@ Partial Public Class ClsSet
 
                 Case Index > 0
 
-                    单元格内段落数超过多少单独对齐方式 = dt_TandF.Rows(0)(Index)
+                    .单元格内段落数超过多少单独对齐方式 = dt_TandF.Rows(0)(Index)
                 Case Else
 
-                    单元格内段落数超过多少单独对齐方式 = 3
+                    .单元格内段落数超过多少单独对齐方式 = 3
             End Select
 
             Index = get_db3value(dt_TandF, "单元格内段落数超过多少单独对齐包括首行")
@@ -339,10 +340,10 @@ Partial Public Class ClsSet
 
                 Case Index > 0
 
-                    单元格内段落数超过多少单独对齐包括首行 = dt_TandF.Rows(0)(Index)
+                    .单元格内段落数超过多少单独对齐包括首行 = dt_TandF.Rows(0)(Index)
                 Case Else
 
-                    单元格内段落数超过多少单独对齐包括首行 = False
+                    .单元格内段落数超过多少单独对齐包括首行 = False
             End Select
 
             ' The date-or-number rule has only a switch and a 方式, with a default of 1. The length
@@ -352,10 +353,10 @@ Partial Public Class ClsSet
 
                 Case Index > 0
 
-                    表格列的第2行为日期或数字时该列单独对齐 = dt_TandF.Rows(0)(Index)
+                    .表格列的第2行为日期或数字时该列单独对齐 = dt_TandF.Rows(0)(Index)
                 Case Else
 
-                    表格列的第2行为日期或数字时该列单独对齐 = False
+                    .表格列的第2行为日期或数字时该列单独对齐 = False
             End Select
 
             Index = get_db3value(dt_TandF, "表格列的第2行为日期或数字时该列单独对齐方式")
@@ -363,10 +364,10 @@ Partial Public Class ClsSet
 
                 Case Index > 0
 
-                    表格列的第2行为日期或数字时该列单独对齐方式 = dt_TandF.Rows(0)(Index)
+                    .表格列的第2行为日期或数字时该列单独对齐方式 = dt_TandF.Rows(0)(Index)
                 Case Else
 
-                    表格列的第2行为日期或数字时该列单独对齐方式 = 1
+                    .表格列的第2行为日期或数字时该列单独对齐方式 = 1
             End Select
 
             Index = get_db3value(dt_TandF, "表格列的第2行大于长度时该列单独对齐")
@@ -374,10 +375,10 @@ Partial Public Class ClsSet
 
                 Case Index > 0
 
-                    表格列的第2行大于长度时该列单独对齐 = dt_TandF.Rows(0)(Index)
+                    .表格列的第2行大于长度时该列单独对齐 = dt_TandF.Rows(0)(Index)
                 Case Else
 
-                    表格列的第2行大于长度时该列单独对齐 = False
+                    .表格列的第2行大于长度时该列单独对齐 = False
             End Select
 
             Index = get_db3value(dt_TandF, "表格列的第2行大于长度时该列单独对齐数值")
@@ -385,10 +386,10 @@ Partial Public Class ClsSet
 
                 Case Index > 0
 
-                    表格列的第2行大于长度时该列单独对齐数值 = dt_TandF.Rows(0)(Index)
+                    .表格列的第2行大于长度时该列单独对齐数值 = dt_TandF.Rows(0)(Index)
                 Case Else
 
-                    表格列的第2行大于长度时该列单独对齐数值 = 4
+                    .表格列的第2行大于长度时该列单独对齐数值 = 4
             End Select
 
             Index = get_db3value(dt_TandF, "表格列的第2行大于长度时该列单独对齐方式")
@@ -396,10 +397,10 @@ Partial Public Class ClsSet
 
                 Case Index > 0
 
-                    表格列的第2行大于长度时该列单独对齐方式 = dt_TandF.Rows(0)(Index)
+                    .表格列的第2行大于长度时该列单独对齐方式 = dt_TandF.Rows(0)(Index)
                 Case Else
 
-                    表格列的第2行大于长度时该列单独对齐方式 = 3
+                    .表格列的第2行大于长度时该列单独对齐方式 = 3
             End Select
 
             ' The column-count rule is a switch plus a threshold, with a threshold default of 7.
@@ -408,10 +409,10 @@ Partial Public Class ClsSet
 
                 Case Index > 0
 
-                    表格超过多少列所有单元居中 = dt_TandF.Rows(0)(Index)
+                    .表格超过多少列所有单元居中 = dt_TandF.Rows(0)(Index)
                 Case Else
 
-                    表格超过多少列所有单元居中 = False
+                    .表格超过多少列所有单元居中 = False
             End Select
 
             Index = get_db3value(dt_TandF, "表格超过多少列所有单元居中数值")
@@ -419,10 +420,10 @@ Partial Public Class ClsSet
 
                 Case Index > 0
 
-                    表格超过多少列所有单元居中数值 = dt_TandF.Rows(0)(Index)
+                    .表格超过多少列所有单元居中数值 = dt_TandF.Rows(0)(Index)
                 Case Else
 
-                    表格超过多少列所有单元居中数值 = 7
+                    .表格超过多少列所有单元居中数值 = 7
             End Select
 
 
@@ -432,9 +433,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格前插入空行 = dt_TandF.Rows(0)(Index)
+                    .表格前插入空行 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    表格前插入空行 = False
+                    .表格前插入空行 = False
             End Select
 
 
@@ -442,27 +443,27 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格后插入空行 = dt_TandF.Rows(0)(Index)
+                    .表格后插入空行 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    表格后插入空行 = False
+                    .表格后插入空行 = False
             End Select
 
             Index = get_db3value(dt_TandF, "表格前删除空行")
             Select Case True
 
                 Case Index > 0
-                    表格前删除空行 = dt_TandF.Rows(0)(Index)
+                    .表格前删除空行 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    表格前删除空行 = False
+                    .表格前删除空行 = False
             End Select
 
             Index = get_db3value(dt_TandF, "表格后删除空行")
             Select Case True
 
                 Case Index > 0
-                    表格后删除空行 = dt_TandF.Rows(0)(Index)
+                    .表格后删除空行 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    表格后删除空行 = False
+                    .表格后删除空行 = False
             End Select
 
             ' The font and paragraph processing modes are separate Booleans and are both off by
@@ -471,18 +472,18 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格处理模式_字体 = dt_TandF.Rows(0)(Index)
+                    .表格处理模式_字体 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    表格处理模式_字体 = False
+                    .表格处理模式_字体 = False
             End Select
 
             Index = get_db3value(dt_TandF, "表格处理模式_段落")
             Select Case True
 
                 Case Index > 0
-                    表格处理模式_段落 = dt_TandF.Rows(0)(Index)
+                    .表格处理模式_段落 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    表格处理模式_段落 = False
+                    .表格处理模式_段落 = False
             End Select
 
 
@@ -492,9 +493,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格字号小于设置时不处理字号 = dt_TandF.Rows(0)(Index)
+                    .表格字号小于设置时不处理字号 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    表格字号小于设置时不处理字号 = True
+                    .表格字号小于设置时不处理字号 = True
             End Select
 
 
@@ -502,9 +503,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格字号小于设置时不处理字号数值 = dt_TandF.Rows(0)(Index)
+                    .表格字号小于设置时不处理字号数值 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    表格字号小于设置时不处理字号数值 = 0
+                    .表格字号小于设置时不处理字号数值 = 0
             End Select
 
 
@@ -512,9 +513,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格跨页数超过设置时不处理段落 = dt_TandF.Rows(0)(Index)
+                    .表格跨页数超过设置时不处理段落 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    表格跨页数超过设置时不处理段落 = False
+                    .表格跨页数超过设置时不处理段落 = False
             End Select
 
 
@@ -525,9 +526,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格跨页数超过设置时不处理段落数值 = CInt(dt_TandF.Rows(0)(Index))
+                    .表格跨页数超过设置时不处理段落数值 = CInt(dt_TandF.Rows(0)(Index))
                 Case Else
-                    表格跨页数超过设置时不处理段落数值 = 0
+                    .表格跨页数超过设置时不处理段落数值 = 0
             End Select
 
 
@@ -537,9 +538,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    处理虚边框表格字体段落和边框 = dt_TandF.Rows(0)(Index)
+                    .处理虚边框表格字体段落和边框 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    处理虚边框表格字体段落和边框 = False
+                    .处理虚边框表格字体段落和边框 = False
             End Select
 
 
@@ -547,9 +548,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    处理虚边框表格单元格边距和间距 = dt_TandF.Rows(0)(Index)
+                    .处理虚边框表格单元格边距和间距 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    处理虚边框表格单元格边距和间距 = False
+                    .处理虚边框表格单元格边距和间距 = False
             End Select
 
 
@@ -557,9 +558,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    处理虚边框表格智能对齐 = dt_TandF.Rows(0)(Index)
+                    .处理虚边框表格智能对齐 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    处理虚边框表格智能对齐 = False
+                    .处理虚边框表格智能对齐 = False
             End Select
 
 
@@ -567,9 +568,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    处理虚边框表格自动调整 = dt_TandF.Rows(0)(Index)
+                    .处理虚边框表格自动调整 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    处理虚边框表格自动调整 = False
+                    .处理虚边框表格自动调整 = False
             End Select
 
 
@@ -577,9 +578,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    取消虚边框表格文字环绕 = dt_TandF.Rows(0)(Index)
+                    .取消虚边框表格文字环绕 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    取消虚边框表格文字环绕 = True
+                    .取消虚边框表格文字环绕 = True
             End Select
 
 
@@ -589,9 +590,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    跨页表格标题行重复 = dt_TandF.Rows(0)(Index)
+                    .跨页表格标题行重复 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    跨页表格标题行重复 = True
+                    .跨页表格标题行重复 = True
             End Select
 
 
@@ -599,27 +600,27 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    允许跨页断行 = dt_TandF.Rows(0)(Index)
+                    .允许跨页断行 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    允许跨页断行 = True
+                    .允许跨页断行 = True
             End Select
 
             Index = get_db3value(dt_TandF, "自动调整尺寸适应内容")
             Select Case True
 
                 Case Index > 0
-                    自动调整尺寸适应内容 = dt_TandF.Rows(0)(Index)
+                    .自动调整尺寸适应内容 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    自动调整尺寸适应内容 = False
+                    .自动调整尺寸适应内容 = False
             End Select
 
             Index = get_db3value(dt_TandF, "自动行高设置")
             Select Case True
 
                 Case Index > 0
-                    自动行高设置 = dt_TandF.Rows(0)(Index)
+                    .自动行高设置 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    自动行高设置 = False
+                    .自动行高设置 = False
             End Select
 
             ' The margin switch and the four margin values are separate columns. The values are
@@ -628,18 +629,18 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    允许调整单元格边距 = dt_TandF.Rows(0)(Index)
+                    .允许调整单元格边距 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    允许调整单元格边距 = False
+                    .允许调整单元格边距 = False
             End Select
 
             Index = get_db3value(dt_TandF, "单元格上边距")
             Select Case True
 
                 Case Index > 0
-                    单元格上边距 = dt_TandF.Rows(0)(Index)
+                    .单元格上边距 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    单元格上边距 = 0
+                    .单元格上边距 = 0
             End Select
 
 
@@ -647,9 +648,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    单元格下边距 = dt_TandF.Rows(0)(Index)
+                    .单元格下边距 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    单元格下边距 = 0
+                    .单元格下边距 = 0
             End Select
 
             ' The left margin defaults to -1, while the top, bottom and right margins default to
@@ -658,18 +659,18 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    单元格左边距 = dt_TandF.Rows(0)(Index)
+                    .单元格左边距 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    单元格左边距 = -1
+                    .单元格左边距 = -1
             End Select
 
             Index = get_db3value(dt_TandF, "单元格右边距")
             Select Case True
 
                 Case Index > 0
-                    单元格右边距 = dt_TandF.Rows(0)(Index)
+                    .单元格右边距 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    单元格右边距 = 0
+                    .单元格右边距 = 0
             End Select
 
 
@@ -679,9 +680,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    允许调整单元格间距 = dt_TandF.Rows(0)(Index)
+                    .允许调整单元格间距 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    允许调整单元格间距 = False
+                    .允许调整单元格间距 = False
             End Select
 
 
@@ -689,9 +690,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    单元格间距 = dt_TandF.Rows(0)(Index)
+                    .单元格间距 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    单元格间距 = 0
+                    .单元格间距 = 0
             End Select
 
 
@@ -701,9 +702,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    主标题以表结尾时强制居中 = dt_TandF.Rows(0)(Index)
+                    .主标题以表结尾时强制居中 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    主标题以表结尾时强制居中 = False
+                    .主标题以表结尾时强制居中 = False
             End Select
 
 
@@ -711,9 +712,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格主标题支持模糊判断 = dt_TandF.Rows(0)(Index)
+                    .表格主标题支持模糊判断 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    表格主标题支持模糊判断 = False
+                    .表格主标题支持模糊判断 = False
             End Select
 
 
@@ -721,45 +722,45 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    主标题以图结尾时强制居中 = dt_TandF.Rows(0)(Index)
+                    .主标题以图结尾时强制居中 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    主标题以图结尾时强制居中 = False
+                    .主标题以图结尾时强制居中 = False
             End Select
 
             Index = get_db3value(dt_TandF, "识别表字结尾的段落")
             Select Case True
 
                 Case Index > 0
-                    识别表字结尾的段落 = dt_TandF.Rows(0)(Index)
+                    .识别表字结尾的段落 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    识别表字结尾的段落 = False
+                    .识别表字结尾的段落 = False
             End Select
 
             Index = get_db3value(dt_TandF, "识别图字结尾的段落")
             Select Case True
 
                 Case Index > 0
-                    识别图字结尾的段落 = dt_TandF.Rows(0)(Index)
+                    .识别图字结尾的段落 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    识别图字结尾的段落 = False
+                    .识别图字结尾的段落 = False
             End Select
 
             Index = get_db3value(dt_TandF, "查找文本框内的段落")
             Select Case True
 
                 Case Index > 0
-                    查找文本框内的段落 = dt_TandF.Rows(0)(Index)
+                    .查找文本框内的段落 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    查找文本框内的段落 = False
+                    .查找文本框内的段落 = False
             End Select
 
             Index = get_db3value(dt_TandF, "查找表格内的段落")
             Select Case True
 
                 Case Index > 0
-                    查找表格内的段落 = dt_TandF.Rows(0)(Index)
+                    .查找表格内的段落 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    查找表格内的段落 = False
+                    .查找表格内的段落 = False
             End Select
 
 
@@ -768,9 +769,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    边框线型不一致时不做处理 = dt_TandF.Rows(0)(Index)
+                    .边框线型不一致时不做处理 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    边框线型不一致时不做处理 = True
+                    .边框线型不一致时不做处理 = True
             End Select
 
 
@@ -778,9 +779,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    显示表格前后段落信息 = dt_TandF.Rows(0)(Index)
+                    .显示表格前后段落信息 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    显示表格前后段落信息 = False
+                    .显示表格前后段落信息 = False
             End Select
 
 
@@ -790,18 +791,18 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格主标题对齐方式 = dt_TandF.Rows(0)(Index).ToString
+                    .表格主标题对齐方式 = dt_TandF.Rows(0)(Index).ToString
                 Case Else
-                    表格主标题对齐方式 = "不处理"
+                    .表格主标题对齐方式 = "不处理"
             End Select
 
             Index = get_db3value(dt_TandF, "表格副标题2对齐方式")
             Select Case True
 
                 Case Index > 0
-                    表格副标题2对齐方式 = dt_TandF.Rows(0)(Index).ToString
+                    .表格副标题2对齐方式 = dt_TandF.Rows(0)(Index).ToString
                 Case Else
-                    表格副标题2对齐方式 = "不处理"
+                    .表格副标题2对齐方式 = "不处理"
             End Select
 
 
@@ -809,9 +810,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格副标题1对齐方式 = dt_TandF.Rows(0)(Index).ToString
+                    .表格副标题1对齐方式 = dt_TandF.Rows(0)(Index).ToString
                 Case Else
-                    表格副标题1对齐方式 = "不处理"
+                    .表格副标题1对齐方式 = "不处理"
             End Select
 
 
@@ -819,18 +820,18 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格单位对齐方式 = dt_TandF.Rows(0)(Index).ToString
+                    .表格单位对齐方式 = dt_TandF.Rows(0)(Index).ToString
                 Case Else
-                    表格单位对齐方式 = "不处理"
+                    .表格单位对齐方式 = "不处理"
             End Select
 
             Index = get_db3value(dt_TandF, "表格制表对齐方式")
             Select Case True
 
                 Case Index > 0
-                    表格制表对齐方式 = dt_TandF.Rows(0)(Index).ToString
+                    .表格制表对齐方式 = dt_TandF.Rows(0)(Index).ToString
                 Case Else
-                    表格制表对齐方式 = "不处理"
+                    .表格制表对齐方式 = "不处理"
             End Select
 
 
@@ -842,18 +843,18 @@ Partial Public Class ClsSet
                 Case Index > 0
                     ' The cell is converted implicitly to Boolean, so a non-Boolean text here
                     ' throws and ends loading.
-                    Bol_表格主标题处理 = dt_TandF.Rows(0)(Index)
+                    .Bol_表格主标题处理 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    Bol_表格主标题处理 = True
+                    .Bol_表格主标题处理 = True
             End Select
 
             Index = get_db3value(dt_TandF, "Bol_表格副标题2处理")
             Select Case True
 
                 Case Index > 0
-                    Bol_表格副标题2处理 = dt_TandF.Rows(0)(Index)
+                    .Bol_表格副标题2处理 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    Bol_表格副标题2处理 = False
+                    .Bol_表格副标题2处理 = False
             End Select
 
 
@@ -861,9 +862,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    Bol_表格副标题1处理 = dt_TandF.Rows(0)(Index)
+                    .Bol_表格副标题1处理 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    Bol_表格副标题1处理 = False
+                    .Bol_表格副标题1处理 = False
             End Select
 
 
@@ -871,9 +872,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    Bol_表格单位处理 = dt_TandF.Rows(0)(Index)
+                    .Bol_表格单位处理 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    Bol_表格单位处理 = False
+                    .Bol_表格单位处理 = False
             End Select
 
 
@@ -881,9 +882,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    Bol_表格制表处理 = dt_TandF.Rows(0)(Index)
+                    .Bol_表格制表处理 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    Bol_表格制表处理 = False
+                    .Bol_表格制表处理 = False
             End Select
 
 
@@ -893,18 +894,18 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    表格标题智能识别 = dt_TandF.Rows(0)(Index)
+                    .表格标题智能识别 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    表格标题智能识别 = True
+                    .表格标题智能识别 = True
             End Select
 
             Index = get_db3value(dt_TandF, "表格自动分页同步处理")
             Select Case True
 
                 Case Index > 0
-                    表格自动分页同步处理 = dt_TandF.Rows(0)(Index)
+                    .表格自动分页同步处理 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    表格自动分页同步处理 = False
+                    .表格自动分页同步处理 = False
             End Select
 
             ' The keyword switch defaults to True, so the keyword list below is in use when the
@@ -913,9 +914,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    Bol_表格自动分页标题包含关键字 = dt_TandF.Rows(0)(Index)
+                    .Bol_表格自动分页标题包含关键字 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    Bol_表格自动分页标题包含关键字 = True
+                    .Bol_表格自动分页标题包含关键字 = True
             End Select
 
 
@@ -925,9 +926,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    Str_表格自动分页标题关键字内容 = dt_TandF.Rows(0)(Index).ToString
+                    .Str_表格自动分页标题关键字内容 = dt_TandF.Rows(0)(Index).ToString
                 Case Else
-                    Str_表格自动分页标题关键字内容 = "表,单位,table,第,页,共,见,下"
+                    .Str_表格自动分页标题关键字内容 = "表,单位,table,第,页,共,见,下"
             End Select
 
             ' Like the title keywords, this list is one comma-separated string. Its default
@@ -936,9 +937,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    Str_表格后一行关联关键字内容 = dt_TandF.Rows(0)(Index).ToString
+                    .Str_表格后一行关联关键字内容 = dt_TandF.Rows(0)(Index).ToString
                 Case Else
-                    Str_表格后一行关联关键字内容 = "资料,数据,附,注,说明,Note,例,上表,填表,制表,*,#,[,【,-,━,～"
+                    .Str_表格后一行关联关键字内容 = "资料,数据,附,注,说明,Note,例,上表,填表,制表,*,#,[,【,-,━,～"
             End Select
 
             ' The two limits for automatic page breaks default to 2 paragraphs and 3 rows, and
@@ -947,9 +948,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    Int_表格自动分页标题最大段落数 = dt_TandF.Rows(0)(Index)
+                    .Int_表格自动分页标题最大段落数 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    Int_表格自动分页标题最大段落数 = 2
+                    .Int_表格自动分页标题最大段落数 = 2
             End Select
 
 
@@ -957,9 +958,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    Int_表格自动分页表格内设置行数 = dt_TandF.Rows(0)(Index)
+                    .Int_表格自动分页表格内设置行数 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    Int_表格自动分页表格内设置行数 = 3
+                    .Int_表格自动分页表格内设置行数 = 3
             End Select
 
             '**************嵌入式图形设置**********
@@ -970,27 +971,27 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    嵌入式图形_所在段落为固定行距时调整为自动行距 = dt_TandF.Rows(0)(Index)
+                    .嵌入式图形_所在段落为固定行距时调整为自动行距 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    嵌入式图形_所在段落为固定行距时调整为自动行距 = True
+                    .嵌入式图形_所在段落为固定行距时调整为自动行距 = True
             End Select
 
             Index = get_db3value(dt_TandF, "嵌入式图形_图形标题智能识别")
             Select Case True
 
                 Case Index > 0
-                    嵌入式图形_图形标题智能识别 = dt_TandF.Rows(0)(Index)
+                    .嵌入式图形_图形标题智能识别 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    嵌入式图形_图形标题智能识别 = False
+                    .嵌入式图形_图形标题智能识别 = False
             End Select
 
             Index = get_db3value(dt_TandF, "嵌入式图形_图形后插入空行")
             Select Case True
 
                 Case Index > 0
-                    嵌入式图形_图形后插入空行 = dt_TandF.Rows(0)(Index)
+                    .嵌入式图形_图形后插入空行 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    嵌入式图形_图形后插入空行 = False
+                    .嵌入式图形_图形后插入空行 = False
             End Select
 
 
@@ -1000,9 +1001,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    嵌入式图形_图形前插入空行 = dt_TandF.Rows(0)(Index)
+                    .嵌入式图形_图形前插入空行 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    嵌入式图形_图形前插入空行 = False
+                    .嵌入式图形_图形前插入空行 = False
             End Select
 
 
@@ -1010,18 +1011,18 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    嵌入式图形_图形后删除空行 = dt_TandF.Rows(0)(Index)
+                    .嵌入式图形_图形后删除空行 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    嵌入式图形_图形后删除空行 = False
+                    .嵌入式图形_图形后删除空行 = False
             End Select
 
             Index = get_db3value(dt_TandF, "嵌入式图形_图形前删除空行")
             Select Case True
 
                 Case Index > 0
-                    嵌入式图形_图形前删除空行 = dt_TandF.Rows(0)(Index)
+                    .嵌入式图形_图形前删除空行 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    嵌入式图形_图形前删除空行 = False
+                    .嵌入式图形_图形前删除空行 = False
             End Select
 
 
@@ -1029,9 +1030,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    嵌入式图形_段落文本对齐方式修正为居中 = dt_TandF.Rows(0)(Index)
+                    .嵌入式图形_段落文本对齐方式修正为居中 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    嵌入式图形_段落文本对齐方式修正为居中 = True
+                    .嵌入式图形_段落文本对齐方式修正为居中 = True
             End Select
 
             ' The table-area and non-table-area flags both default to True.
@@ -1039,9 +1040,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    嵌入式图形_表格区域 = dt_TandF.Rows(0)(Index)
+                    .嵌入式图形_表格区域 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    嵌入式图形_表格区域 = True
+                    .嵌入式图形_表格区域 = True
             End Select
 
 
@@ -1049,9 +1050,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    嵌入式图形_非表格区域 = dt_TandF.Rows(0)(Index)
+                    .嵌入式图形_非表格区域 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    嵌入式图形_非表格区域 = True
+                    .嵌入式图形_非表格区域 = True
             End Select
 
             '****************浮动式图形***************
@@ -1061,18 +1062,18 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    浮动式图形_处理单个浮动式图形 = dt_TandF.Rows(0)(Index)
+                    .浮动式图形_处理单个浮动式图形 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    浮动式图形_处理单个浮动式图形 = False
+                    .浮动式图形_处理单个浮动式图形 = False
             End Select
 
             Index = get_db3value(dt_TandF, "浮动式图形_图形版式")
             Select Case True
 
                 Case Index > 0
-                    浮动式图形_图形版式 = dt_TandF.Rows(0)(Index).ToString
+                    .浮动式图形_图形版式 = dt_TandF.Rows(0)(Index).ToString
                 Case Else
-                    浮动式图形_图形版式 = "不处理"
+                    .浮动式图形_图形版式 = "不处理"
             End Select
 
 
@@ -1080,9 +1081,9 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    浮动式图形_处理文本框内文字 = dt_TandF.Rows(0)(Index)
+                    .浮动式图形_处理文本框内文字 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    浮动式图形_处理文本框内文字 = False
+                    .浮动式图形_处理文本框内文字 = False
             End Select
 
             '****************公式******************
@@ -1093,116 +1094,117 @@ Partial Public Class ClsSet
             Select Case True
 
                 Case Index > 0
-                    公式_对齐方式 = dt_TandF.Rows(0)(Index).ToString
+                    .公式_对齐方式 = dt_TandF.Rows(0)(Index).ToString
                 Case Else
-                    公式_对齐方式 = "不处理"
+                    .公式_对齐方式 = "不处理"
             End Select
 
             Index = get_db3value(dt_TandF, "公式_扩展识别所有段尾带括弧编号的段落")
             Select Case True
 
                 Case Index > 0
-                    公式_扩展识别所有段尾带括弧编号的段落 = dt_TandF.Rows(0)(Index)
+                    .公式_扩展识别所有段尾带括弧编号的段落 = dt_TandF.Rows(0)(Index)
                 Case Else
-                    公式_扩展识别所有段尾带括弧编号的段落 = True
+                    .公式_扩展识别所有段尾带括弧编号的段落 = True
             End Select
 
             ' This mapping runs after all lookups because it reads the text just loaded. It
             ' matches the text exactly, so a stored "2.25" gives wdLineWidth225pt, while "1.0" or
             ' " 1" fall to Case Else.
-            Select Case 表格外边框粗细
+            Select Case .表格外边框粗细
                 Case "0.25"
-                    Word_表格外边框粗细 = Word.WdLineWidth.wdLineWidth025pt
+                    .Word_表格外边框粗细 = Word.WdLineWidth.wdLineWidth025pt
                 Case "0.5"
-                    Word_表格外边框粗细 = Word.WdLineWidth.wdLineWidth050pt
+                    .Word_表格外边框粗细 = Word.WdLineWidth.wdLineWidth050pt
                 Case "0.75"
-                    Word_表格外边框粗细 = Word.WdLineWidth.wdLineWidth075pt
+                    .Word_表格外边框粗细 = Word.WdLineWidth.wdLineWidth075pt
                 Case "1"
-                    Word_表格外边框粗细 = Word.WdLineWidth.wdLineWidth100pt
+                    .Word_表格外边框粗细 = Word.WdLineWidth.wdLineWidth100pt
                 Case "1.5"
-                    Word_表格外边框粗细 = Word.WdLineWidth.wdLineWidth150pt
+                    .Word_表格外边框粗细 = Word.WdLineWidth.wdLineWidth150pt
                 Case "2.25"
-                    Word_表格外边框粗细 = Word.WdLineWidth.wdLineWidth225pt
+                    .Word_表格外边框粗细 = Word.WdLineWidth.wdLineWidth225pt
                 Case "3"
-                    Word_表格外边框粗细 = Word.WdLineWidth.wdLineWidth300pt
+                    .Word_表格外边框粗细 = Word.WdLineWidth.wdLineWidth300pt
                 Case "4.5"
-                    Word_表格外边框粗细 = Word.WdLineWidth.wdLineWidth450pt
+                    .Word_表格外边框粗细 = Word.WdLineWidth.wdLineWidth450pt
                 Case "6"
-                    Word_表格外边框粗细 = Word.WdLineWidth.wdLineWidth600pt
+                    .Word_表格外边框粗细 = Word.WdLineWidth.wdLineWidth600pt
                 ' An unrecognised or empty outer width gives the same Word width as the default
                 ' text "1".
                 Case Else
-                    Word_表格外边框粗细 = Word.WdLineWidth.wdLineWidth100pt
+                    .Word_表格外边框粗细 = Word.WdLineWidth.wdLineWidth100pt
 
             End Select
 
             ' Same table of texts as the outer width. Only the fallback differs: here it is
             ' wdLineWidth050pt.
-            Select Case 表格内边框粗细
+            Select Case .表格内边框粗细
                 Case "0.25"
-                    Word_表格内边框粗细 = Word.WdLineWidth.wdLineWidth025pt
+                    .Word_表格内边框粗细 = Word.WdLineWidth.wdLineWidth025pt
                 Case "0.5"
-                    Word_表格内边框粗细 = Word.WdLineWidth.wdLineWidth050pt
+                    .Word_表格内边框粗细 = Word.WdLineWidth.wdLineWidth050pt
                 Case "0.75"
-                    Word_表格内边框粗细 = Word.WdLineWidth.wdLineWidth075pt
+                    .Word_表格内边框粗细 = Word.WdLineWidth.wdLineWidth075pt
                 Case "1"
-                    Word_表格内边框粗细 = Word.WdLineWidth.wdLineWidth100pt
+                    .Word_表格内边框粗细 = Word.WdLineWidth.wdLineWidth100pt
                 Case "1.5"
-                    Word_表格内边框粗细 = Word.WdLineWidth.wdLineWidth150pt
+                    .Word_表格内边框粗细 = Word.WdLineWidth.wdLineWidth150pt
                 Case "2.25"
-                    Word_表格内边框粗细 = Word.WdLineWidth.wdLineWidth225pt
+                    .Word_表格内边框粗细 = Word.WdLineWidth.wdLineWidth225pt
                 Case "3"
-                    Word_表格内边框粗细 = Word.WdLineWidth.wdLineWidth300pt
+                    .Word_表格内边框粗细 = Word.WdLineWidth.wdLineWidth300pt
                 Case "4.5"
-                    Word_表格内边框粗细 = Word.WdLineWidth.wdLineWidth450pt
+                    .Word_表格内边框粗细 = Word.WdLineWidth.wdLineWidth450pt
                 Case "6"
-                    Word_表格内边框粗细 = Word.WdLineWidth.wdLineWidth600pt
+                    .Word_表格内边框粗细 = Word.WdLineWidth.wdLineWidth600pt
                 ' The fallback equals the mapping of the default text "0.5", so a missing column
                 ' and an unknown text end at the same width.
                 Case Else
-                    Word_表格内边框粗细 = Word.WdLineWidth.wdLineWidth050pt
+                    .Word_表格内边框粗细 = Word.WdLineWidth.wdLineWidth050pt
 
             End Select
 
             ' Six style names are recognised. "虚线" maps to wdLineStyleDashDotDot, and "无" gives
             ' wdLineStyleNone, which draws no border.
-            Select Case 表格外边框线型
+            Select Case .表格外边框线型
                 Case "单线"
-                    Word_表格外边框线型 = Word.WdLineStyle.wdLineStyleSingle
+                    .Word_表格外边框线型 = Word.WdLineStyle.wdLineStyleSingle
                 Case "双线"
-                    Word_表格外边框线型 = Word.WdLineStyle.wdLineStyleDouble
+                    .Word_表格外边框线型 = Word.WdLineStyle.wdLineStyleDouble
                 Case "三线"
-                    Word_表格外边框线型 = Word.WdLineStyle.wdLineStyleTriple
+                    .Word_表格外边框线型 = Word.WdLineStyle.wdLineStyleTriple
                 Case "立体"
-                    Word_表格外边框线型 = Word.WdLineStyle.wdLineStyleEmboss3D
+                    .Word_表格外边框线型 = Word.WdLineStyle.wdLineStyleEmboss3D
                 Case "虚线"
-                    Word_表格外边框线型 = Word.WdLineStyle.wdLineStyleDashDotDot
+                    .Word_表格外边框线型 = Word.WdLineStyle.wdLineStyleDashDotDot
                 Case "无"
-                    Word_表格外边框线型 = Word.WdLineStyle.wdLineStyleNone
+                    .Word_表格外边框线型 = Word.WdLineStyle.wdLineStyleNone
                 ' Unknown or empty text falls back to a single line, the same result as the
                 ' default "单线".
                 Case Else
-                    Word_表格外边框线型 = Word.WdLineStyle.wdLineStyleSingle
+                    .Word_表格外边框线型 = Word.WdLineStyle.wdLineStyleSingle
             End Select
 
             ' The inner style uses the same name table and fallback as the outer style.
-            Select Case 表格内边框线型
+            Select Case .表格内边框线型
                 Case "单线"
-                    Word_表格内边框线型 = Word.WdLineStyle.wdLineStyleSingle
+                    .Word_表格内边框线型 = Word.WdLineStyle.wdLineStyleSingle
                 Case "双线"
-                    Word_表格内边框线型 = Word.WdLineStyle.wdLineStyleDouble
+                    .Word_表格内边框线型 = Word.WdLineStyle.wdLineStyleDouble
                 Case "三线"
-                    Word_表格内边框线型 = Word.WdLineStyle.wdLineStyleTriple
+                    .Word_表格内边框线型 = Word.WdLineStyle.wdLineStyleTriple
                 Case "立体"
-                    Word_表格内边框线型 = Word.WdLineStyle.wdLineStyleEmboss3D
+                    .Word_表格内边框线型 = Word.WdLineStyle.wdLineStyleEmboss3D
                 Case "虚线"
-                    Word_表格内边框线型 = Word.WdLineStyle.wdLineStyleDashDotDot
+                    .Word_表格内边框线型 = Word.WdLineStyle.wdLineStyleDashDotDot
                 Case "无"
-                    Word_表格内边框线型 = Word.WdLineStyle.wdLineStyleNone
+                    .Word_表格内边框线型 = Word.WdLineStyle.wdLineStyleNone
                 Case Else
-                    Word_表格内边框线型 = Word.WdLineStyle.wdLineStyleSingle
+                    .Word_表格内边框线型 = Word.WdLineStyle.wdLineStyleSingle
             End Select
 
+            End With
         Catch ex As Exception
             ' The box shows the exception text followed by a fixed note asking the user to save
             ' the settings again and restart. SystemModal keeps the box on top of other windows,
