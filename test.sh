@@ -5,6 +5,8 @@ cd "$(dirname "$0")"
 dotnet build -v q -nologo example/Example.vbproj
 dotnet build -v q -nologo tests/Tests.vbproj
 export MONO_IOMAP=all
+# The dialog builds its separators with Chr of GBK codes, as on the Chinese Windows it is made for.
+export LANG=zh_CN.GBK
 out=$(mktemp)
 status=0
 timeout 1200 xvfb-run -a mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \

@@ -7,7 +7,7 @@ Partial Public Class ClsStyle
     ''' configuration database. The Word objects are built last because they read back the fields
     ''' filled in above.
     ''' </summary>
-    Private Sub OK_Button_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OK_Button_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OK_Button.Click
         Dim lin As Short
         Try
             '根据对话框的设定，设置段落属性
@@ -78,7 +78,7 @@ Partial Public Class ClsStyle
                 End If
 
                 '特征字符
-                If InStr("自定义", WFS.Public_当前使用的格式.Name) > 0 Then
+                If InStr(WFS.Public_当前使用的格式.Name, "自定义") > 0 Then
                     ' For custom formats, the first typed character must not appear in the blocked
                     ' list, which is "第图表[(（" plus KeyWords.Str_数字和中文符号.
                     If InStr("第图表[(（" & WFS.KeyWords.Str_数字和中文符号, Me.自定义文本框TextBox.Text(0)) > 0 Then
@@ -266,7 +266,7 @@ Partial Public Class ClsStyle
     ''' Closes with Cancel. Nothing is written to WFS or the database, so edits made in the controls
     ''' are discarded.
     ''' </summary>
-    Private Sub Cancel_Button_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Cancel_Button_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cancel_Button.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub

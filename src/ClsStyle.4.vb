@@ -55,6 +55,8 @@ Partial Public Class ClsStyle
                 段尾有标点时处理格式CheckBox.Checked = .Public_当前使用的格式.Boolean_段尾有标点时处理格式
                 段尾标点TextBox.Text = .Public_当前使用的格式.Str_段尾标点
                 段尾有标点时处理格式ComboBox.Text = .Public_当前使用的格式.Style_段尾有标点时处理格式.ToString
+                保留上标CheckBox.Checked = .Public_当前使用的格式.Boolean_保留上标
+                保留下标CheckBox.Checked = .Public_当前使用的格式.Boolean_保留下标
                 保留斜体CheckBox.Checked = .Public_当前使用的格式.Boolean_保留斜体
                 保留下划线CheckBox.Checked = .Public_当前使用的格式.Boolean_保留下划线
                 保留加粗CheckBox.Checked = .Public_当前使用的格式.Boolean_保留加粗

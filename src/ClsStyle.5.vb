@@ -189,7 +189,7 @@ Partial Public Class ClsStyle
                 Case "制表位左对齐", "左对齐" : 段落制表位对齐 = Microsoft.Office.Interop.Word.WdTabAlignment.wdAlignTabLeft
                 Case "制表位居中", "居中" : 段落制表位对齐 = Microsoft.Office.Interop.Word.WdTabAlignment.wdAlignTabCenter
                 Case "制表位右对齐", "右对齐" : 段落制表位对齐 = Microsoft.Office.Interop.Word.WdTabAlignment.wdAlignTabRight
-                Case "制表位小数点对齐", "小数点", "小数点对齐" : 段落制表位对齐 = Microsoft.Office.Interop.Word.WdTabAlignment.wdAlignTabDecimal
+                Case "制表位小数点对齐", "制表位小数点", "小数点", "小数点对齐" : 段落制表位对齐 = Microsoft.Office.Interop.Word.WdTabAlignment.wdAlignTabDecimal
                 Case "制表位竖线对齐", "竖线", "竖线对齐" : 段落制表位对齐 = Microsoft.Office.Interop.Word.WdTabAlignment.wdAlignTabList
                 Case "制表位条对齐", "条", "条对齐" : 段落制表位对齐 = Microsoft.Office.Interop.Word.WdTabAlignment.wdAlignTabBar
                 ' Case Else makes any free-typed text fall back to left alignment. Every position
@@ -226,7 +226,7 @@ End Function
 ''' and show underline, bold and strikethrough as indeterminate, without reading the stored flags.
 ''' Any other level enables the group and loads all six retain flags from the current format.
 ''' </summary>
-Private Sub 特殊格式TabPage_Enter(sender As Object, e As EventArgs)
+Private Sub 特殊格式TabPage_Enter(sender As Object, e As EventArgs) Handles 特殊格式TabPage.Enter
 1200:    With WFS
 1210:        Select Case 大纲级别ComboBox.Text
                     ' Only these three exact texts lock the group; in that case the superscript,

@@ -56,7 +56,7 @@ Partial Public Class ClsStyle
     ''' "style=". For example, a bold, italic 15.75 font becomes "Name, 16pt, style=Bold, Italic".
     ''' Strikeout is not carried over.
     ''' </summary>
-    Private Sub 字体_FontPicker_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub 字体_FontPicker_ValueChanged(sender As Object, e As EventArgs) Handles 中文字体FontPicker.ValueChanged
         示例_Label.Font = 中文字体FontPicker.Value
         With 中文字体FontPicker.Value
             If .Size = 14.25 Or .Size = 15.75 Or .Size = 21.75 Then
@@ -115,7 +115,7 @@ Partial Public Class ClsStyle
     ''' The two section-break options exclude each other. Checking one clears the other, and
     ''' unchecking leaves the other unchanged.
     ''' </summary>
-    Private Sub 段前前插入分节符号CheckBox_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub 段前前插入分节符号CheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles 段前前插入分节符号CheckBox.CheckedChanged
         If 段前前插入分节符号CheckBox.Checked = True AndAlso 首个编号前插入分节符号CheckBox.Checked = True Then
             首个编号前插入分节符号CheckBox.Checked = False
         End If
@@ -130,7 +130,7 @@ Partial Public Class ClsStyle
     ''' system ANSI code page and AscW gives its UTF-16 code. For "A" the label reads
     ''' "Asc=65|AscW=65". On Error Resume Next skips any step that throws.
     ''' </summary>
-    Private Sub 自定义文本框TextBox_TextChanged(sender As Object, e As EventArgs)
+    Private Sub 自定义文本框TextBox_TextChanged(sender As Object, e As EventArgs) Handles 自定义文本框TextBox.TextChanged
         On Error Resume Next
         If Len(自定义文本框TextBox.Text) > 0 Then
             示例_Label.Text = 自定义文本框TextBox.Text
@@ -138,7 +138,7 @@ Partial Public Class ClsStyle
             自定义字符首字ASCLabel.Text = "Asc=" & Asc(自定义文本框TextBox.Text) & "|AscW=" & AscW(自定义文本框TextBox.Text)
         End If
     End Sub
-    Private Sub 颜色_ColorPicker_ColorChanged(sender As Object, e As EventArgs)
+    Private Sub 颜色_ColorPicker_ColorChanged(sender As Object, e As EventArgs) Handles 颜色ColorPicker.ColorChanged
         示例_Label.ForeColor = 颜色ColorPicker.Color
         中文字体FontPicker.ForeColor = 颜色ColorPicker.Color
         西文字体ComboBox.ForeColor = 颜色ColorPicker.Color
@@ -147,7 +147,7 @@ Partial Public Class ClsStyle
     ''' Maps the alignment text onto the preview. "两端对齐" shares MiddleLeft with left alignment, and
     ''' "分散对齐" uses BottomCenter. Text that matches no case leaves the alignment unchanged.
     ''' </summary>
-    Private Sub 对齐方式_ComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 行距ComboBox.SelectedValueChanged
+    Private Sub 对齐方式_ComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 对齐方式ComboBox.SelectedIndexChanged
         Select Case 对齐方式ComboBox.Text
             Case "左对齐" : 示例_Label.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
             Case "居中" : 示例_Label.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -160,7 +160,7 @@ Partial Public Class ClsStyle
     ''' "无缩进" sets the amount to zero and locks it. Any other choice restores 特殊格式度量值 and unlocks
     ''' it.
     ''' </summary>
-    Private Sub 特殊格式_ComboBox_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub 特殊格式_ComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 特殊格式ComboBox.SelectedIndexChanged
         If 特殊格式ComboBox.Text = "无缩进" Then
             特殊格式NumericUpDown.Value = 0
             特殊格式NumericUpDown.Enabled = False

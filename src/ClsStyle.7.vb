@@ -11,7 +11,7 @@ Partial Public Class ClsStyle
     ''' read from the Selection itself, while paragraph, spacing and tab values are read from the
     ''' range chosen below.
     ''' </summary>
-    Private Sub 文中提取_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 文中提取_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 文中提取Button.Click
         Try
             Dim Int_StoryType As Integer = WFS.oWORD.Selection.StoryType
             If Int_StoryType <> 1 Then
@@ -81,7 +81,7 @@ Partial Public Class ClsStyle
             Me.中文字体FontPicker.Value = CType(SourceConverter.ConvertFromString(字体字符串), System.Drawing.Font)
             ' The Western (ASCII) font name goes to its own box, separate from the Chinese font
             ' held in the picker.
-            Me.序号西文字体ComboBox.Text = 选择.Font.NameAscii
+            Me.西文字体ComboBox.Text = 选择.Font.NameAscii
             ''下面为段落格式设定
             Dim 段落 As Range = 选择区
             Dim 段落格式 As Microsoft.Office.Interop.Word.ParagraphFormat = 段落.ParagraphFormat
@@ -332,6 +332,35 @@ Partial Public Class ClsStyle
 #Region "复制样式"
 
     ''' <summary>
+    ''' Imports the Word style named in 选定样式ComboBox into the current format, as the 从自定义N提取
+    ''' handlers do: the style's font and paragraph format replace the format's own, while Name,
+    ''' Str_特征字符串 and Style_Index stay. The dialog is then filled again through 设置加载界面.
+    ''' </summary>
+    Private Sub 从样式导入Button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 从样式导入Button.Click
+        Dim 样式 As Style = WFS.oWORD.ActiveDocument.Styles(选定样式ComboBox.Text)
+        Dim 字形 As FontStyle = If(样式.Font.Bold, FontStyle.Bold, 0) Or If(样式.Font.Italic, FontStyle.Italic, 0) Or
+            If(样式.Font.Underline, FontStyle.Underline, 0) Or If(样式.Font.StrikeThrough, FontStyle.Strikeout, 0)
+        With WFS
+            .Public_当前使用的格式.Word_Font = 样式.Font
+            .Public_当前使用的格式.Word_Paragraphs = 样式.ParagraphFormat
+            .Public_当前使用的格式.Font_中文字体 = New System.Drawing.Font(样式.Font.NameFarEast, 样式.Font.Size, 字形)
+            .Public_当前使用的格式.Str_Font_西文字体 = 样式.Font.NameAscii
+            .Public_当前使用的格式.Color_颜色 = If(样式.Font.Color = WdColor.wdColorAutomatic, Color.Black, ColorTranslator.FromWin32(样式.Font.Color))
+        End With
+        设置加载界面()
+    End Sub
+
+    ''' <summary>
+    ''' Copies the format shown in the dialog to the Word style named in 选定样式ComboBox: its Font and
+    ''' ParagraphFormat are built from the controls as OK builds them.
+    ''' </summary>
+    Private Sub 复制到样式Button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 复制到样式Button.Click
+        Dim 样式 As Style = WFS.oWORD.ActiveDocument.Styles(选定样式ComboBox.Text)
+        样式.Font = 保存界面字体格式(中文字体FontPicker.Value, 西文字体ComboBox.Text, 颜色ColorPicker.Color, WFS.Public_当前使用的格式)
+        样式.ParagraphFormat = 保存界面段落格式()
+    End Sub
+
+    ''' <summary>
     ''' Each time the copy tab is entered, the custom 13–15 and body-text buttons are redrawn in
     ''' their stored font and colour. Item 0 of the style list is then replaced with the current
     ''' format, shown as "正文" or as "Wd_" plus its name, so the list must already hold at least one
@@ -516,7 +545,7 @@ Partial Public Class ClsStyle
         WFS.Public_当前使用的格式 = 原格式
     End Sub
 
-    Private Sub 段前距ComboBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 段前距ComboBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 段前距ComboBox.TextChanged
         ' Automatic spacing has no number, so the amount box is disabled while "段前自动" is chosen.
         If 段前距ComboBox.Text = "段前自动" Then
             段前距NumericUpDown.Enabled = False
@@ -525,7 +554,7 @@ Partial Public Class ClsStyle
         End If
     End Sub
 
-    Private Sub 段后距ComboBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 段后距ComboBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 段后距ComboBox.TextChanged
         ' The amount box is disabled while "段后自动" is chosen, matching the rule for space before.
         If 段后距ComboBox.Text = "段后自动" Then
             段后距NumericUpDown.Enabled = False

@@ -1208,7 +1208,7 @@ Partial Class ClsStyle
         '
         Me.特殊格式ComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.特殊格式ComboBox.FormattingEnabled = True
-        Me.特殊格式ComboBox.Items.AddRange(New Object() {"无", "首行缩进", "悬挂缩进"})
+        Me.特殊格式ComboBox.Items.AddRange(New Object() {"无缩进", "首行缩进", "悬挂缩进"})
         Me.特殊格式ComboBox.Location = New System.Drawing.Point(234, 103)
         Me.特殊格式ComboBox.Name = "特殊格式ComboBox"
         Me.特殊格式ComboBox.Size = New System.Drawing.Size(84, 20)

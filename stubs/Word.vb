@@ -4,6 +4,7 @@
 Namespace Microsoft.Office.Interop.Word
     Public Class Application
         Public Property Selection As New Selection
+        Public Property ActiveDocument As New Document
 
         Public Function CentimetersToPoints(ByVal Centimeters As Single) As Single
             Return Centimeters * 72.0F / 2.54F
@@ -15,6 +16,25 @@ Namespace Microsoft.Office.Interop.Word
     End Class
 
     Public Class Document
+        Public ReadOnly Property Styles As New Styles
+    End Class
+
+    ''' <summary>A document's styles by name; a name asked for the first time gets a new style.</summary>
+    Public Class Styles
+        Private ReadOnly 样式 As New Dictionary(Of String, Style)
+
+        Default Public ReadOnly Property Item(ByVal Index As Object) As Style
+            Get
+                If Not 样式.ContainsKey(Index) Then 样式(Index) = New Style With {.NameLocal = Index}
+                Return 样式(Index)
+            End Get
+        End Property
+    End Class
+
+    Public Class Style
+        Public Property NameLocal As String
+        Public Property Font As New Font
+        Public Property ParagraphFormat As New ParagraphFormat
     End Class
 
     Public Class Range
