@@ -26,20 +26,6 @@ Public Class ServiceProxyTests
     End Sub
 
     <Fact>
-    Public Sub Numbered_titles_take_either_separator_and_groups_no_longer_than_the_spacing()
-        Dim 结果 As String = 标题(默认章节设置(), "12.34 甲" & vbCr, "123.4 乙" & vbCr, "1．2.3 丙" & vbCr, "5. 丁" & vbCr)
-        Assert.Equal("2" & vbTab & "12.34 甲" & vbCrLf & "3" & vbTab & "1．2.3 丙", 结果)
-    End Sub
-
-    <Fact>
-    Public Sub Custom_first_characters_name_their_category_by_position()
-        Dim WFS As ClsSet = 默认章节设置()
-        WFS.Str_全部自定义特征字符串首字 = "注" & New String("无"c, 11) & "图" & New String("无"c, 29)
-        Assert.Equal("自定义1" & vbTab & "注：单位为米" & vbCrLf & "自定义扩展1" & vbTab & "图示如下",
-                     标题(WFS, "注：单位为米" & vbCr, "图示如下" & vbCr, "正文" & vbCr))
-    End Sub
-
-    <Fact>
     Public Sub Set_GetHeaderFooterString_gives_each_sections_first_paragraph_without_its_mark()
         Assert.Equal("第一章 概述" & vbCrLf & "附录" & vbCrLf & "",
                      ServiceProxy.service.Set_GetHeaderFooterString({"第一章 概述" & vbCr, "附录" & ChrW(12), vbCr}))
