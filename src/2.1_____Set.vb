@@ -254,19 +254,28 @@ Partial Public Class ClsSet
 #End Region
 
 
+    ''' <summary>
+    ''' Fills KeyWords with the built-in measure-word list that DB3读取参数_章与节 compares against, and
+    ''' with the digits and Chinese numerals a number can start with, which the dialog refuses as the
+    ''' first character of a custom feature string.
+    ''' </summary>
     Private Sub 初始化_关键字符串()
+        KeyWords.Str_全部中文量词 = "旦项事道庄门拉车房文群管首支曲石对世平厚度年月日口号串册丘乘下丈丝两举具美包厘刀分列则剂副些匝队陌陔部出个介令份伙件任倍儋卖亩记双发叠节茎莛荮落蓬蔸巡过进通造遍遭尊头套弓引张弯开床座庹帖帧席常幅幢句台只吊合名吨和味响骑间阕宗客家彪层尾届声扎打扣把抛批抔抱拨担抬拃挂挑挺捆掬排捧掐搭提握摊摞撇撮汪泓泡注浔派湾溜滩滴级纸线组绞统绺综缕缗场块坛垛堵堆堂塔墩回团围圈孔贴点煎熟轮转载辆料卷截户所扇炉炷觉斤笔本朵杆束条杯枚枝柄栋架根桄梃样株桩梭桶棵榀槽犋爿片版歇手拳段沓班替股肩脬腔步武瓣秒秩钟钱铢锊铺锤锭锱章盆盏盘眉眼码砣碗磴票罗畈番窝联缶耦粒索累緉般艘竿筥筒筹篇箱簇角重身躯酲起趟面领顶颗顷袭袋"
+        KeyWords.Str_数字和中文符号 = "0123456789０１２３４５６７８９〇零一二三四五六七八九十"
     End Sub
     ''' <summary>
-    ''' Runs the three default-filling steps in a fixed order inside one Try block, and an exception
-    ''' in any step skips the steps after it. For example, if 初始化_项目符号 throws, 初始化_格式设置界面 never runs
-    ''' and no display flag is set, while the graphic settings from the first step stay applied. The
-    ''' error is only shown, not rethrown, so callers cannot tell that initialisation was partial.
+    ''' Runs the four default-filling steps in a fixed order inside one Try block, and an exception
+    ''' in any step skips the steps after it. For example, if 初始化_项目符号 throws, 初始化_格式设置界面 and
+    ''' 初始化_关键字符串 never run, so no display flag is set and KeyWords stays empty, while the graphic
+    ''' settings from the first step stay applied. The error is only shown, not rethrown, so callers
+    ''' cannot tell that initialisation was partial.
     ''' </summary>
     Public Sub 初始化_所有原始参数()
         Try
             Call 初始化_图形参数()
             Call 初始化_项目符号()
             Call 初始化_格式设置界面()
+            Call 初始化_关键字符串()
         Catch ex As Exception
             ' SystemModal keeps the box above other windows until it is dismissed. It shows the
             ' exception text first, then a line feed and the fixed failure notice.
