@@ -279,18 +279,18 @@ Partial Public Class ClsSet
 
                 'A3_竖
                 aa = get_db3value(dt, "A3竖向_纸张高度")
-                ' The A3 portrait block defaults to 297 high by 420 wide, with left and right
+                ' The A3 portrait block defaults to 420 high by 297 wide, with left and right
                 ' margins of 40 instead of 30.
                 If aa > 0 Then
                     C_页面设置.A3竖向_纸张高度 = dt.Rows(0).Item(aa)
                 Else
-                    C_页面设置.A3竖向_纸张高度 = 297
+                    C_页面设置.A3竖向_纸张高度 = 420
                 End If
                 aa = get_db3value(dt, "A3竖向_纸张宽度")
                 If aa > 0 Then
                     C_页面设置.A3竖向_纸张宽度 = dt.Rows(0).Item(aa)
                 Else
-                    C_页面设置.A3竖向_纸张宽度 = 420
+                    C_页面设置.A3竖向_纸张宽度 = 297
                 End If
                 aa = get_db3value(dt, "A3竖向_页面上边距")
                 If aa > 0 Then
@@ -382,18 +382,18 @@ Partial Public Class ClsSet
 
                 'A3_横
                 aa = get_db3value(dt, "A3横向_纸张高度")
-                ' The A3 landscape block defaults to 420 high by 297 wide, the reverse of the A3
+                ' The A3 landscape block defaults to 297 high by 420 wide, the reverse of the A3
                 ' portrait pair, and keeps the side margins of 40.
                 If aa > 0 Then
                     C_页面设置.A3横向_纸张高度 = dt.Rows(0).Item(aa)
                 Else
-                    C_页面设置.A3横向_纸张高度 = 420
+                    C_页面设置.A3横向_纸张高度 = 297
                 End If
                 aa = get_db3value(dt, "A3横向_纸张宽度")
                 If aa > 0 Then
                     C_页面设置.A3横向_纸张宽度 = dt.Rows(0).Item(aa)
                 Else
-                    C_页面设置.A3横向_纸张宽度 = 297
+                    C_页面设置.A3横向_纸张宽度 = 420
                 End If
                 aa = get_db3value(dt, "A3横向_页面上边距")
                 If aa > 0 Then
