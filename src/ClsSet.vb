@@ -241,7 +241,7 @@ Partial Public Class ClsSet
         End If
         col = get_db3value(dt_Com, "一键处理_域转文本_wdField类型")
         If col > 0 Then
-            C_企业化设置.一键处理_域转文本_wdField类型 = dt_Com.Rows(0).Item(col)
+            C_企业化设置.一键处理_域转文本_wdField类型 = dt_Com.Rows(0).Item(col).ToString
         Else
             C_企业化设置.一键处理_域转文本_wdField类型 = String.Empty
         End If
@@ -462,7 +462,7 @@ Partial Public Class ClsSet
         Else
             C_企业化设置.插入目录_表目录 = False
         End If
-        col = get_db3value(dt_Com, "插入目录_自定义目录格式")
+        col = get_db3value(dt_Com, "插入目录_目录格式随标题")
         If col > 0 Then
             C_企业化设置.插入目录_自定义目录格式 = dt_Com.Rows(0).Item(col)
         Else
@@ -714,10 +714,8 @@ Partial Public Class ClsSet
         End If
         col = get_db3value(dt_Com, "清除设置格式_整体格式设置方式")
         If col > 0 Then
-            ' The stored value is assigned without ToString, while the default is the enum name
-            ' built by ToString. The property gets a raw cell on one path and a string on the
-            ' other.
-            C_企业化设置.清除设置格式_整体格式设置方式 = dt_Com.Rows(0).Item(col)
+            ' Read with ToString like the other texts, so an empty (NULL) cell reads as "".
+            C_企业化设置.清除设置格式_整体格式设置方式 = dt_Com.Rows(0).Item(col).ToString
         Else
             C_企业化设置.清除设置格式_整体格式设置方式 = E_格式_全文格式设置方式.安全模式_风险低.ToString
         End If
