@@ -1,5 +1,3 @@
-Imports System.Xml.Linq
-
 ''' <summary>
 ''' One XML settings file holding many keys, each with a text value:
 ''' &lt;appSettings&gt;&lt;add key="..."&gt;value&lt;/add&gt;...&lt;/appSettings&gt;.
@@ -35,6 +33,9 @@ Public Class ClassAppSettings
             doc.Root.Add(item)
         End If
         item.Value = value
-        doc.Save(文件路径)
+        ' Line breaks are written as character references, so CR and CR LF come back as saved.
+        Using w As Xml.XmlWriter = Xml.XmlWriter.Create(文件路径, New Xml.XmlWriterSettings With {.Indent = True, .NewLineHandling = Xml.NewLineHandling.Entitize})
+            doc.Save(w)
+        End Using
     End Sub
 End Class
