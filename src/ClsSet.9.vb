@@ -395,7 +395,7 @@ Partial Public Class ClsSet
             格式.Style_段尾有标点时处理格式 = E_StyleIndex.正文处理
         End If
         '序号连续出现时处理格式
-        cindex = get_db3value(mytable, " Style_序号连续出现时处理格式")
+        cindex = get_db3value(mytable, "Style_序号连续出现时处理格式")
         If cindex > 0 Then
             格式.Style_序号连续出现时处理格式 = CInt(mytable.Rows(mindex).Item(cindex))
         Else
