@@ -225,21 +225,21 @@ Partial Public Class ClsSet
                     ' Tab stops are rebuilt only when this preset asks for them. Otherwise the
                     ' list is just cleared.
                     If 格式.Boolean_段落添加制表位 = True Then
-                        ' Alignment labels map to WdTabAlignment values, and any unrecognised
-                        ' label falls back to left.
+                        ' Alignment labels, with or without the dialog's "制表位" prefix, map to
+                        ' WdTabAlignment values, and any unrecognised label falls back to left.
                         Dim tabalign As WdTabAlignment
                         Select Case 格式.Str_段落制表位对齐
-                            Case "左对齐"
+                            Case "左对齐", "制表位左对齐"
                                 tabalign = WdTabAlignment.wdAlignTabLeft
-                            Case "居中"
+                            Case "居中", "制表位居中"
                                 tabalign = WdTabAlignment.wdAlignTabCenter
-                            Case "右对齐"
+                            Case "右对齐", "制表位右对齐"
                                 tabalign = WdTabAlignment.wdAlignTabRight
-                            Case "小数点"
+                            Case "小数点", "制表位小数点"
                                 tabalign = WdTabAlignment.wdAlignTabDecimal
-                            Case "竖线"
+                            Case "竖线", "制表位竖线对齐"
                                 tabalign = WdTabAlignment.wdAlignTabList
-                            Case "条"
+                            Case "条", "制表位条对齐"
                                 tabalign = WdTabAlignment.wdAlignTabBar
                             Case Else
                                 tabalign = WdTabAlignment.wdAlignTabLeft

@@ -732,21 +732,21 @@ Partial Public Class ClsSet
             End If
             '添加制表位
             If 格式.Boolean_段落添加制表位 Then
-                ' The tab alignment word is mapped one-to-one onto WdTabAlignment. "竖线" maps to
-                ' wdAlignTabList and "条" to wdAlignTabBar.
+                ' The tab alignment word, with or without the dialog's "制表位" prefix, is mapped onto
+                ' WdTabAlignment. "竖线" maps to wdAlignTabList and "条" to wdAlignTabBar.
                 Dim mstyle As WdTabAlignment
                 Select Case 格式.Str_段落制表位对齐
-                    Case "左对齐"
+                    Case "左对齐", "制表位左对齐"
                         mstyle = WdTabAlignment.wdAlignTabLeft
-                    Case "居中"
+                    Case "居中", "制表位居中"
                         mstyle = WdTabAlignment.wdAlignTabCenter
-                    Case "右对齐"
+                    Case "右对齐", "制表位右对齐"
                         mstyle = WdTabAlignment.wdAlignTabRight
-                    Case "小数点"
+                    Case "小数点", "制表位小数点"
                         mstyle = WdTabAlignment.wdAlignTabDecimal
-                    Case "竖线"
+                    Case "竖线", "制表位竖线对齐"
                         mstyle = WdTabAlignment.wdAlignTabList
-                    Case "条"
+                    Case "条", "制表位条对齐"
                         mstyle = WdTabAlignment.wdAlignTabBar
                     Case Else
                         mstyle = WdTabAlignment.wdAlignTabLeft
