@@ -337,6 +337,7 @@ Partial Public Class ClsSet
 
 
             正文处理不加粗 = 正文处理
+            正文处理不加粗.Word_Font = 读取Word字体格式(正文处理.Font_中文字体, 正文处理.Color_颜色, 正文处理.Str_Font_西文字体, 正文处理)
             正文处理不加粗.Word_Font.Bold = False
 
 

@@ -524,6 +524,7 @@ Partial Public Class ClsSet
                 公文_图标题 = 加快DB3单个字体段落样式读取(B_sheet, 公文_图标题)
             End If
             正文处理不加粗 = 正文处理
+            正文处理不加粗.Word_font = 读取Word字体格式(正文处理.Font_中文字体, 正文处理.Color_颜色, 正文处理.Str_Font_西文字体, 正文处理)
             正文处理不加粗.Word_font.Bold = 0
             ' A formula paragraph whose stored rule is an exact line height is switched to
             ' one-and-a-half line spacing. In Word, exact spacing clips any content taller than
