@@ -133,34 +133,34 @@ Partial Public Class ClsSet
             Dim appSettings As ClassAppSettings = New ClassAppSettings(dir)
             Dim converter As System.ComponentModel.TypeConverter = System.ComponentModel.TypeDescriptor.GetConverter(GetType(System.Drawing.Font))
             Dim value As String = appSettings.GetSetting(格式.Name)
-            格式.Boolean_是否显示 = 单个_读取参数_格式(value, "", 格式) 'XML读取参数
-            格式.Boolean_是否处理 = 单个_读取参数_格式(value, "", 格式) 'XML读取参数
-            格式.Color_颜色 = Color.FromArgb(单个_读取参数_格式(value, "", 格式))
-            格式.Boolean_序号单独处理 = 单个_读取参数_格式(value, "", 格式)
-            格式.Len_判断长度 = 单个_读取参数_格式(value, "", 格式)
-            格式.Boolean_是否分节 = 单个_读取参数_格式(value, "", 格式) 'XML读取参数
-            格式.Boolean_段落包含域时处理格式 = 单个_读取参数_格式(value, "", 格式)
-            格式.Boolean_与样式关联 = 单个_读取参数_格式(value, "", 格式)
-            格式.Str_特征字符串 = 单个_读取参数_格式(value, "", 格式) 'XML读取参数
-            格式.Str_Font_西文字体 = 单个_读取参数_格式(value, "", 格式)
-            格式.Str_Font_序号西文字体 = 单个_读取参数_格式(value, "", 格式)
+            格式.Boolean_是否显示 = 单个_读取参数_格式(value, "|Boolean_是否显示:", 格式) 'XML读取参数
+            格式.Boolean_是否处理 = 单个_读取参数_格式(value, "|Boolean_是否处理:", 格式) 'XML读取参数
+            格式.Color_颜色 = Color.FromArgb(单个_读取参数_格式(value, "|Color_颜色:", 格式))
+            格式.Boolean_序号单独处理 = 单个_读取参数_格式(value, "|Boolean_序号单独处理:", 格式)
+            格式.Len_判断长度 = 单个_读取参数_格式(value, "|Len_判断长度:", 格式)
+            格式.Boolean_是否分节 = 单个_读取参数_格式(value, "|Boolean_是否分节:", 格式) 'XML读取参数
+            格式.Boolean_段落包含域时处理格式 = 单个_读取参数_格式(value, "|Boolean_段落包含域时处理格式:", 格式)
+            格式.Boolean_与样式关联 = 单个_读取参数_格式(value, "|Boolean_与样式关联:", 格式)
+            格式.Str_特征字符串 = 单个_读取参数_格式(value, "|Str_特征字符串:", 格式) 'XML读取参数
+            格式.Str_Font_西文字体 = 单个_读取参数_格式(value, "|Str_Font_西文字体:", 格式)
+            格式.Str_Font_序号西文字体 = 单个_读取参数_格式(value, "|Str_Font_序号西文字体:", 格式)
 
-            格式.Boolean_自动修正序号后空格 = 单个_读取参数_格式(value, "", 格式)
-            格式.Boolean_修正序号要求分隔符 = 单个_读取参数_格式(value, "", 格式)
-            格式.Str_序号后空格 = 单个_读取参数_格式(value, "", 格式)
-            格式.Boolean_序号连续出现时处理格式 = 单个_读取参数_格式(value, "", 格式)
-            格式.Boolean_段尾有标点时处理格式 = 单个_读取参数_格式(value, "", 格式)
-            格式.Str_段尾标点 = 单个_读取参数_格式(value, "", 格式)
-            格式.Boolean_保留上标 = 单个_读取参数_格式(value, "", 格式)
-            格式.Boolean_保留下标 = 单个_读取参数_格式(value, "", 格式)
-            格式.Boolean_保留斜体 = 单个_读取参数_格式(value, "", 格式)
-            格式.Boolean_保留下划线 = 单个_读取参数_格式(value, "", 格式)
-            格式.Boolean_保留加粗 = 单个_读取参数_格式(value, "", 格式)
-            格式.Boolean_保留删除线 = 单个_读取参数_格式(value, "", 格式)
+            格式.Boolean_自动修正序号后空格 = 单个_读取参数_格式(value, "|Boolean_自动修正序号后空格:", 格式)
+            格式.Boolean_修正序号要求分隔符 = 单个_读取参数_格式(value, "|Boolean_修正序号要求分隔符:", 格式)
+            格式.Str_序号后空格 = 单个_读取参数_格式(value, "|Str_序号后空格:", 格式)
+            格式.Boolean_序号连续出现时处理格式 = 单个_读取参数_格式(value, "|Boolean_序号连续出现时处理格式:", 格式)
+            格式.Boolean_段尾有标点时处理格式 = 单个_读取参数_格式(value, "|Boolean_段尾有标点时处理格式:", 格式)
+            格式.Str_段尾标点 = 单个_读取参数_格式(value, "|Str_段尾标点:", 格式)
+            格式.Boolean_保留上标 = 单个_读取参数_格式(value, "|Boolean_保留上标:", 格式)
+            格式.Boolean_保留下标 = 单个_读取参数_格式(value, "|Boolean_保留下标:", 格式)
+            格式.Boolean_保留斜体 = 单个_读取参数_格式(value, "|Boolean_保留斜体:", 格式)
+            格式.Boolean_保留下划线 = 单个_读取参数_格式(value, "|Boolean_保留下划线:", 格式)
+            格式.Boolean_保留加粗 = 单个_读取参数_格式(value, "|Boolean_保留加粗:", 格式)
+            格式.Boolean_保留删除线 = 单个_读取参数_格式(value, "|Boolean_保留删除线:", 格式)
 
             Dim str1 As String, tempS序号中文字体Name As String, tempS序号中文字体 As String
-            str1 = 单个_读取参数_格式(value, "", 格式)
-            tempS序号中文字体 = 单个_读取参数_格式(value, "", 格式)
+            str1 = 单个_读取参数_格式(value, "|Font_中文字体:", 格式)
+            tempS序号中文字体 = 单个_读取参数_格式(value, "|Font_序号中文字体:", 格式)
             格式.Font_中文字体 = converter.ConvertFromString(str1)
             格式.Font_序号中文字体 = converter.ConvertFromString(tempS序号中文字体)
 
@@ -208,7 +208,7 @@ Partial Public Class ClsSet
 
             Dim tempPara As New ParagraphFormat
             With tempPara
-                Select Case 单个_读取参数_格式(value, "", 格式)
+                Select Case 单个_读取参数_格式(value, "|对齐方式:", 格式)
                     Case "左对齐"
                         .Alignment = 0
                     Case "居中"
@@ -223,7 +223,7 @@ Partial Public Class ClsSet
                         .Alignment = 9999999
                 End Select
 
-                Select Case 单个_读取参数_格式(value, "", 格式)
+                Select Case 单个_读取参数_格式(value, "|大纲级别:", 格式)
                     Case "第1级"
                         .OutlineLevel = 1
                     Case "第2级"
@@ -246,50 +246,50 @@ Partial Public Class ClsSet
                         .OutlineLevel = 10
                 End Select
 
-                .CharacterUnitLeftIndent = 单个_读取参数_格式(value, "", 格式)
-                .CharacterUnitRightIndent = 单个_读取参数_格式(value, "", 格式)
-                .CharacterUnitFirstLineIndent = 单个_读取参数_格式(value, "", 格式)
-                .LeftIndent = 单个_读取参数_格式(value, "", 格式)
+                .CharacterUnitLeftIndent = 单个_读取参数_格式(value, "|字符左缩进:", 格式)
+                .CharacterUnitRightIndent = 单个_读取参数_格式(value, "|字符右缩进:", 格式)
+                .CharacterUnitFirstLineIndent = 单个_读取参数_格式(value, "|字符首行缩进:", 格式)
+                .LeftIndent = 单个_读取参数_格式(value, "|左缩进磅:", 格式)
 
-                .RightIndent = 单个_读取参数_格式(value, "", 格式)
-                .FirstLineIndent = 单个_读取参数_格式(value, "", 格式)
+                .RightIndent = 单个_读取参数_格式(value, "|右缩进磅:", 格式)
+                .FirstLineIndent = 单个_读取参数_格式(value, "|首行缩进磅:", 格式)
 
-                .SpaceBefore = 单个_读取参数_格式(value, "", 格式)
+                .SpaceBefore = 单个_读取参数_格式(value, "|段前间距磅:", 格式)
                 .SpaceBeforeAuto = 0 '不处理
-                .SpaceAfter = 单个_读取参数_格式(value, "", 格式)
+                .SpaceAfter = 单个_读取参数_格式(value, "|段后间距磅:", 格式)
                 .SpaceAfterAuto = 0 '不处理
 
                 .LineSpacingRule = 5 'wdLineSpaceMultiple
-                .LineUnitBefore = 单个_读取参数_格式(value, "", 格式)
+                .LineUnitBefore = 单个_读取参数_格式(value, "|段前间距:", 格式)
 
-                .LineUnitAfter = 单个_读取参数_格式(value, "", 格式)
-                .LineSpacingRule = 单个_读取参数_格式(value, "", 格式)
+                .LineUnitAfter = 单个_读取参数_格式(value, "|段后间距:", 格式)
+                .LineSpacingRule = 单个_读取参数_格式(value, "|行距规则:", 格式)
 
                 If .LineSpacingRule = 3 Or .LineSpacingRule = 4 Then
-                    .LineSpacing = 单个_读取参数_格式(value, "", 格式)
+                    .LineSpacing = 单个_读取参数_格式(value, "|行距:", 格式)
                 Else
-                    .LineSpacing = CSng(单个_读取参数_格式(value, "", 格式)) * 12
+                    .LineSpacing = CSng(单个_读取参数_格式(value, "|行距:", 格式)) * 12
                 End If
 
-                .AutoAdjustRightIndent = 单个_读取参数_格式(value, "", 格式)
+                .AutoAdjustRightIndent = 单个_读取参数_格式(value, "|自动调整右缩进:", 格式)
 
-                .DisableLineHeightGrid = 单个_读取参数_格式(value, "", 格式)
-                .WidowControl = 单个_读取参数_格式(value, "", 格式)
-                .KeepWithNext = 单个_读取参数_格式(value, "", 格式)
-                .KeepTogether = 单个_读取参数_格式(value, "", 格式)
+                .DisableLineHeightGrid = 单个_读取参数_格式(value, "|不对齐文档网格:", 格式)
+                .WidowControl = 单个_读取参数_格式(value, "|孤行控制:", 格式)
+                .KeepWithNext = 单个_读取参数_格式(value, "|与下段同页:", 格式)
+                .KeepTogether = 单个_读取参数_格式(value, "|段中不分页:", 格式)
 
-                .PageBreakBefore = 单个_读取参数_格式(value, "", 格式)
-                .NoLineNumber = 单个_读取参数_格式(value, "", 格式)
-                .Hyphenation = 单个_读取参数_格式(value, "", 格式)
+                .PageBreakBefore = 单个_读取参数_格式(value, "|段前分页:", 格式)
+                .NoLineNumber = 单个_读取参数_格式(value, "|取消行号:", 格式)
+                .Hyphenation = 单个_读取参数_格式(value, "|取消断字:", 格式)
 
-                .FarEastLineBreakControl = 单个_读取参数_格式(value, "", 格式)
-                .WordWrap = 单个_读取参数_格式(value, "", 格式)
-                .HangingPunctuation = 单个_读取参数_格式(value, "", 格式)
-                .HalfWidthPunctuationOnTopOfLine = 单个_读取参数_格式(value, "", 格式)
+                .FarEastLineBreakControl = 单个_读取参数_格式(value, "|按中文习惯控制首尾字符:", 格式)
+                .WordWrap = 单个_读取参数_格式(value, "|允许西文在单词中间换行:", 格式)
+                .HangingPunctuation = 单个_读取参数_格式(value, "|允许标点将溢出边界:", 格式)
+                .HalfWidthPunctuationOnTopOfLine = 单个_读取参数_格式(value, "|允许行首标点压缩:", 格式)
 
-                .AddSpaceBetweenFarEastAndAlpha = 单个_读取参数_格式(value, "", 格式)
-                .AddSpaceBetweenFarEastAndDigit = 单个_读取参数_格式(value, "", 格式)
-                Select Case 单个_读取参数_格式(value, "", 格式)
+                .AddSpaceBetweenFarEastAndAlpha = 单个_读取参数_格式(value, "|自动调整中文与西文的间距:", 格式)
+                .AddSpaceBetweenFarEastAndDigit = 单个_读取参数_格式(value, "|自动调整中文与数字的间距:", 格式)
+                Select Case 单个_读取参数_格式(value, "|文本对齐方式:", 格式)
                     Case "自动"
                         .BaseLineAlignment = 4
                     Case "顶端对齐"
