@@ -39,6 +39,7 @@ Partial Public Class ClsSet
             保存结构(dir, 中文_附件)
             保存结构(dir, 中文_注注释)
             保存结构(dir, 中文_例示例)
+            保存结构(dir, 中文_日期)
             保存结构(dir, 中文_摘要)
             保存结构(dir, 英文_Abstract)
             保存结构(dir, 中文_目录)
