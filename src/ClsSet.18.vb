@@ -158,6 +158,8 @@ Partial Public Class ClsSet
             格式.Boolean_保留下划线 = 单个_读取参数_格式(value, "|Boolean_保留下划线:", 格式)
             格式.Boolean_保留加粗 = 单个_读取参数_格式(value, "|Boolean_保留加粗:", 格式)
             格式.Boolean_保留删除线 = 单个_读取参数_格式(value, "|Boolean_保留删除线:", 格式)
+            格式.Sng_段落小于等于设定字号值 = 单个_读取参数_格式(value, "|Sng_段落小于等于设定字号值:", 格式)
+            格式.Sng_段落大于等于设定字号值 = 单个_读取参数_格式(value, "|Sng_段落大于等于设定字号值:", 格式)
 
             Dim str1 As String, tempS序号中文字体Name As String, tempS序号中文字体 As String
             str1 = 单个_读取参数_格式(value, "|Font_中文字体:", 格式)

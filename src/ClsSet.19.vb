@@ -49,6 +49,8 @@ Partial Public Class ClsSet
                 Case "|大纲级别:" : Return "正文文本"
                 Case "|文本对齐方式:" : Return "自动"
                 Case "|行距规则:" : Return 5
+                Case "|Sng_段落小于等于设定字号值:" : Return 10
+                Case "|Sng_段落大于等于设定字号值:" : Return 18
                 Case "|Boolean_是否显示:", "|Boolean_保留上标:", "|Boolean_保留下标:", "|Boolean_保留斜体:" : Return True
                 Case "|行距:", "|自动调整右缩进:", "|不对齐文档网格:", "|取消断字:", "|按中文习惯控制首尾字符:", "|允许标点将溢出边界:", "|自动调整中文与西文的间距:", "|自动调整中文与数字的间距:" : Return 1
                 Case Else : Return 0
@@ -90,6 +92,8 @@ Partial Public Class ClsSet
             "|Boolean_保留下划线:" & 格式.Boolean_保留下划线 & _
             "|Boolean_保留加粗:" & 格式.Boolean_保留加粗 & _
             "|Boolean_保留删除线:" & 格式.Boolean_保留删除线 & _
+            "|Sng_段落小于等于设定字号值:" & 格式.Sng_段落小于等于设定字号值 & _
+            "|Sng_段落大于等于设定字号值:" & 格式.Sng_段落大于等于设定字号值 & _
             "|Font_中文字体:" & myFontConverter.ConvertToInvariantString(格式.Font_中文字体) & _
             "|Font_序号中文字体:" & myFontConverter.ConvertToInvariantString(格式.Font_序号中文字体)
         With 格式.Word_Paragraphs
