@@ -16,7 +16,7 @@ Public Class PresetXmlTests
         For Each f In 已加载格式(A)
             Dim g As Struct_自定义格式 = f.GetValue(A)
             i += 1
-            g.Boolean_是否显示 = False : g.Boolean_是否处理 = True : g.Color_颜色 = Color.FromArgb(255, i, 2 * i, 100) : g.Len_判断长度 = i
+            g.Boolean_是否显示 = False : g.Boolean_是否处理 = True : g.Color_颜色 = Color.FromArgb(255, i, i Mod 100, 100) : g.Len_判断长度 = i
             g.Boolean_序号单独处理 = True : g.Boolean_是否分节 = True : g.Boolean_段落包含域时处理格式 = True : g.Boolean_与样式关联 = True
             g.Str_特征字符串 = "特征" & i : g.Str_Font_西文字体 = "Arial" : g.Str_Font_序号西文字体 = "Courier New" : g.Str_序号后空格 = "" : g.Str_段尾标点 = "。；:"
             g.Boolean_自动修正序号后空格 = True : g.Boolean_修正序号要求分隔符 = True : g.Boolean_序号连续出现时处理格式 = True : g.Boolean_段尾有标点时处理格式 = True
@@ -64,7 +64,7 @@ Public Class PresetXmlTests
         WFS.XML所有字体段落格式加载(文件)
         Assert.False(IO.File.Exists(文件))
         Dim 格式 As List(Of Reflection.FieldInfo) = 已加载格式(WFS)
-        Assert.Equal(117, 格式.Count)
+        Assert.Equal(161, 格式.Count)
         For Each f In 格式
             Dim g As Struct_自定义格式 = f.GetValue(WFS)
             Assert.NotNull(g.Word_Font) : Assert.NotNull(g.Word_序号Font)
