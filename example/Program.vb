@@ -45,6 +45,7 @@ Module Program
     End Function
 
     Function Main(ByVal args() As String) As Integer
+        Console.OutputEncoding = Text.Encoding.UTF8
         Dim 设置文件 As String = If(args.Length > 0, args(0), "WdFlySet.db3")
         Dim 名称 As String = If(args.Length > 1, args(1), "中文_第X章")
         Dim 预设 As Reflection.FieldInfo = GetType(ClsSet).GetField(名称)
