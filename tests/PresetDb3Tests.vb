@@ -15,7 +15,10 @@ Public Class PresetDb3Tests
     ''' </summary>
     Private Shared Function 改过的设置() As ClsSet
         Dim 文件 As String = 临时文件("names.db3")
-        执行SQL(文件, "CREATE TABLE Style(ID INTEGER PRIMARY KEY, 名称 VARCHAR(100)); INSERT INTO Style(名称) VALUES ('" & String.Join("'),('", 预设字段.Select(Function(f) f.Name)) & "')")
+        执行SQL(文件, "CREATE TABLE Style(ID INTEGER PRIMARY KEY, 名称 VARCHAR(100))")
+        For Each f In 预设字段
+            执行SQL(文件, "INSERT INTO Style(名称) VALUES (?)", f.Name)
+        Next
         Dim WFS As ClsSet = 新设置()
         WFS.普通DB3所有字体段落格式加载(文件)
         Dim i As Integer = 0

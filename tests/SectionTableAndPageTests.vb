@@ -102,7 +102,7 @@ Public Class SectionTableAndPageTests
     Public Sub 页面设置_takes_present_columns_and_defaults_for_absent_ones()
         Dim 文件 = 临时文件("set.db3")
         执行SQL(文件, "CREATE TABLE Page(ID INTEGER PRIMARY KEY, A3竖向_纸张宽度 REAL, A4竖向_文档行网格 int, A4横向_使用页面设置 int, A3横向_使用文档行网格 int)")
-        执行SQL(文件, "INSERT INTO Page(A3竖向_纸张宽度, A4竖向_文档行网格, A4横向_使用页面设置, A3横向_使用文档行网格) VALUES (296.5, 30, 1, 0)")
+        执行SQL(文件, "INSERT INTO Page(A3竖向_纸张宽度, A4竖向_文档行网格, A4横向_使用页面设置, A3横向_使用文档行网格) VALUES (?, ?, ?, ?)", 296.5, 30, 1, 0)
         Dim WFS = 新设置()
         WFS.DB3读取参数_页面设置(文件)
         With WFS.C_页面设置

@@ -5,7 +5,8 @@ Public Class ServiceProxyTests
     Private Function 默认章节设置() As ClsSet
         Dim WFS As ClsSet = 新设置()
         Dim 文件 As String = 临时文件("set.db3")
-        执行SQL(文件, "CREATE TABLE Section(ID INTEGER PRIMARY KEY); INSERT INTO Section(ID) VALUES(1)")
+        执行SQL(文件, "CREATE TABLE Section(ID INTEGER PRIMARY KEY)")
+        执行SQL(文件, "INSERT INTO Section(ID) VALUES (?)", 1)
         WFS.DB3读取参数_章与节(文件, WFS)
         Return WFS
     End Function

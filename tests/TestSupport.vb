@@ -36,11 +36,14 @@ Public Module TestSupport
         Return IO.Path.Combine(目录, 名称)
     End Function
 
-    ''' <summary>Runs SQL on a SQLite file, to make the tables a test starts from.</summary>
-    Public Sub 执行SQL(ByVal 文件 As String, ByVal sql As String)
+    ''' <summary>Runs SQL on a SQLite file, to make the tables a test starts from; 值 fill its ? in order.</summary>
+    Public Sub 执行SQL(ByVal 文件 As String, ByVal sql As String, ByVal ParamArray 值() As Object)
         Using conn As New System.Data.SQLite.SQLiteConnection("Data Source=" & 文件)
             conn.Open()
             Using cmd As New System.Data.SQLite.SQLiteCommand(sql, conn)
+                For Each v In 值
+                    cmd.Parameters.Add(New System.Data.SQLite.SQLiteParameter With {.Value = v})
+                Next
                 cmd.ExecuteNonQuery()
             End Using
         End Using
