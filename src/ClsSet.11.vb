@@ -235,7 +235,7 @@ Partial Public Class ClsSet
                                 tabalign = WdTabAlignment.wdAlignTabCenter
                             Case "右对齐", "制表位右对齐"
                                 tabalign = WdTabAlignment.wdAlignTabRight
-                            Case "小数点", "制表位小数点"
+                            Case "小数点", "制表位小数点", "制表位小数点对齐"
                                 tabalign = WdTabAlignment.wdAlignTabDecimal
                             Case "竖线", "制表位竖线对齐"
                                 tabalign = WdTabAlignment.wdAlignTabList

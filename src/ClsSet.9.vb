@@ -742,7 +742,7 @@ Partial Public Class ClsSet
                         mstyle = WdTabAlignment.wdAlignTabCenter
                     Case "右对齐", "制表位右对齐"
                         mstyle = WdTabAlignment.wdAlignTabRight
-                    Case "小数点", "制表位小数点"
+                    Case "小数点", "制表位小数点", "制表位小数点对齐"
                         mstyle = WdTabAlignment.wdAlignTabDecimal
                     Case "竖线", "制表位竖线对齐"
                         mstyle = WdTabAlignment.wdAlignTabList

@@ -216,12 +216,16 @@ Public Class DialogTests
         范围.ParagraphFormat.Alignment = Word.WdParagraphAlignment.wdAlignParagraphCenter
         范围.ParagraphFormat.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel2
         范围.ParagraphFormat.CharacterUnitFirstLineIndent = 2
-        范围.ParagraphFormat.TabStops.Add(WFS.oWORD.CentimetersToPoints(3), Word.WdTabAlignment.wdAlignTabRight)
+        范围.ParagraphFormat.TabStops.Add(WFS.oWORD.CentimetersToPoints(3), Word.WdTabAlignment.wdAlignTabDecimal)
         WFS.oWORD.Selection.Range = 范围
         运行(Sub(F)
                点击(F, "文中提取Button")
+               控件(Of CheckBox)(F, "段落添加制表位CheckBox").Checked = True
                点击(F, "OK_Button")
            End Sub)
+        Dim 重载 As ClsSet = 新设置()
+        重载.普通DB3所有字体段落格式加载(文件)
+        Assert.Equal(Word.WdTabAlignment.wdAlignTabDecimal, 重载.中文_第X章.Word_Paragraphs.TabStops.Single().Alignment)
         With WFS.中文_第X章
             Assert.Equal(16, .Font_中文字体.Size)
             Assert.True(.Font_中文字体.Bold)
@@ -230,7 +234,7 @@ Public Class DialogTests
             Assert.Equal(Word.WdOutlineLevel.wdOutlineLevel2, .Word_Paragraphs.OutlineLevel)
             Assert.Equal(2, .Word_Paragraphs.CharacterUnitFirstLineIndent)
             Assert.Equal("3", .Str_段落制表位位置)
-            Assert.Equal("制表位右对齐", .Str_段落制表位对齐)
+            Assert.Equal("制表位小数点对齐", .Str_段落制表位对齐)
         End With
     End Sub
 
