@@ -6,7 +6,8 @@ Imports Word = Microsoft.Office.Interop.Word
 ''' display, fills the built-in defaults, loads the settings file named on the command line (SQLite)
 ''' and its XML companion (the same path with the extension .xml), writing the presets to a new
 ''' settings file first; then opens the format dialog on the preset named second on the command line
-''' (中文_第X章 when none is named) and prints that preset as the settings file holds it afterwards.
+''' (中文_第X章 when none is named), saves all presets when the dialog copied to 自定义13-15, and
+''' prints that preset as the settings file holds it afterwards.
 ''' </summary>
 Module Program
     ''' <summary>The add-in's progress display, printing what it is given.</summary>
@@ -61,6 +62,7 @@ Module Program
         WFS.Public_当前使用的格式 = 预设.GetValue(WFS)
         Dim 对话框 As New ClsStyle
         对话框.字体和段落格式(WFS, 设置文件)
+        If WFS.Bol_自定义123被修改 Then WFS.DB3所有字体段落格式保存(设置文件)
 
         Dim 格式 As Struct_自定义格式 = 预设.GetValue(加载(设置文件))
         Dim 字体 As System.ComponentModel.TypeConverter = System.ComponentModel.TypeDescriptor.GetConverter(GetType(Font))

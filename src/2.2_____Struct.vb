@@ -580,6 +580,7 @@ Public Enum E_StyleIndex
     公文_表内容
     公文_备注
     忽略处理
+    数字_5Ji
 End Enum
 
 Public Enum E_表格浏览或调整模式

@@ -174,14 +174,14 @@ Partial Public Class ClsSet
                 If Style_字段索引(70) > 0 Then 格式.Style_序号连续出现时处理格式 = CType(mytable.Rows(i).Item(Style_字段索引(70)), E_StyleIndex) Else 格式.Style_序号连续出现时处理格式 = E_StyleIndex.正文处理
                 If Style_字段索引(71) > 0 Then 格式.Style_段落包含域时处理格式 = CType(mytable.Rows(i).Item(Style_字段索引(71)), E_StyleIndex) Else 格式.Style_段落包含域时处理格式 = E_StyleIndex.忽略处理
 
-                If Style_字段索引(72) > 0 Then 格式.Str_段落制表位位置 = mytable.Rows(i).Item(72).ToString Else 格式.Str_段落制表位位置 = "5.5,9.5"
-                If Style_字段索引(73) > 0 Then 格式.Str_段落制表位对齐 = mytable.Rows(i).Item(73).ToString Else 格式.Str_段落制表位对齐 = "左对齐"
-                If Style_字段索引(74) > 0 Then 格式.Boolean_段落添加制表位 = CBool(mytable.Rows(i).Item(74)) Else 格式.Boolean_段落添加制表位 = False
-                If Style_字段索引(75) > 0 Then 格式.Boolean_段落为选择题类型 = CBool(mytable.Rows(i).Item(75)) Else 格式.Boolean_段落为选择题类型 = False
-                If Style_字段索引(76) > 0 Then 格式.Boolean_序号前修正制表位 = CBool(mytable.Rows(i).Item(76)) Else 格式.Boolean_序号前修正制表位 = False
-                If Style_字段索引(77) > 0 Then 格式.Boolean_选择题按长度自动排列 = CBool(mytable.Rows(i).Item(77)) Else 格式.Boolean_选择题按长度自动排列 = False
-                If Style_字段索引(78) > 0 Then 格式.Boolean_选择题强制为一行排列 = CBool(mytable.Rows(i).Item(78)) Else 格式.Boolean_选择题强制为一行排列 = False
-                If Style_字段索引(79) > 0 Then 格式.Boolean_选择题强制为一列排列 = CBool(mytable.Rows(i).Item(79)) Else 格式.Boolean_选择题强制为一列排列 = False
+                If Style_字段索引(72) > 0 Then 格式.Str_段落制表位位置 = mytable.Rows(i).Item(Style_字段索引(72)).ToString Else 格式.Str_段落制表位位置 = "5.5,9.5"
+                If Style_字段索引(73) > 0 Then 格式.Str_段落制表位对齐 = mytable.Rows(i).Item(Style_字段索引(73)).ToString Else 格式.Str_段落制表位对齐 = "左对齐"
+                If Style_字段索引(74) > 0 Then 格式.Boolean_段落添加制表位 = CBool(mytable.Rows(i).Item(Style_字段索引(74))) Else 格式.Boolean_段落添加制表位 = False
+                If Style_字段索引(75) > 0 Then 格式.Boolean_段落为选择题类型 = CBool(mytable.Rows(i).Item(Style_字段索引(75))) Else 格式.Boolean_段落为选择题类型 = False
+                If Style_字段索引(76) > 0 Then 格式.Boolean_序号前修正制表位 = CBool(mytable.Rows(i).Item(Style_字段索引(76))) Else 格式.Boolean_序号前修正制表位 = False
+                If Style_字段索引(77) > 0 Then 格式.Boolean_选择题按长度自动排列 = CBool(mytable.Rows(i).Item(Style_字段索引(77))) Else 格式.Boolean_选择题按长度自动排列 = False
+                If Style_字段索引(78) > 0 Then 格式.Boolean_选择题强制为一行排列 = CBool(mytable.Rows(i).Item(Style_字段索引(78))) Else 格式.Boolean_选择题强制为一行排列 = False
+                If Style_字段索引(79) > 0 Then 格式.Boolean_选择题强制为一列排列 = CBool(mytable.Rows(i).Item(Style_字段索引(79))) Else 格式.Boolean_选择题强制为一列排列 = False
                 '添加排版格式
 
                 myParaFormat = New Word.ParagraphFormat
@@ -271,17 +271,17 @@ Partial Public Class ClsSet
                         ' wdAlignTabList, 条 maps to wdAlignTabBar, and any unknown word falls back
                         ' to left.
                         Select Case 格式.Str_段落制表位对齐
-                            Case "左对齐"
+                            Case "左对齐", "制表位左对齐"
                                 k = Word.WdTabAlignment.wdAlignTabLeft
-                            Case "居中"
+                            Case "居中", "制表位居中"
                                 k = Word.WdTabAlignment.wdAlignTabCenter
-                            Case "右对齐"
+                            Case "右对齐", "制表位右对齐"
                                 k = Word.WdTabAlignment.wdAlignTabRight
-                            Case "小数点"
+                            Case "小数点", "制表位小数点", "制表位小数点对齐"
                                 k = Word.WdTabAlignment.wdAlignTabDecimal
-                            Case "竖线"
+                            Case "竖线", "制表位竖线对齐"
                                 k = Word.WdTabAlignment.wdAlignTabList
-                            Case "条"
+                            Case "条", "制表位条对齐"
                                 k = Word.WdTabAlignment.wdAlignTabBar
                             Case Else
                                 k = Word.WdTabAlignment.wdAlignTabLeft

@@ -42,13 +42,13 @@ Partial Public Class ClsSet
 
     ''' <summary>
     ''' Sets each slot's identity in two passes. The first sets Style_Index from E_StyleIndex,
-    ''' almost always from the member with the field's own name. The second sets Name to the field's
+    ''' from the member with the field's own name. The second sets Name to the field's
     ''' identifier as a string literal. Each line writes one constant to one member, so reordering
     ''' lines within or between passes gives the same result, and running the method again rewrites
     ''' identical values. It is Private, so only code inside ClsSet can call it.
     ''' </summary>
     Private Sub 段落样式加载前_统一读取样式名称()
-        数字_5Ji.Style_Index = E_StyleIndex.正文处理
+        数字_5Ji.Style_Index = E_StyleIndex.数字_5Ji
         中文_段落.Style_Index = E_StyleIndex.中文_段落
 
         正文处理.Style_Index = E_StyleIndex.正文处理

@@ -9,17 +9,14 @@ Partial Public Class ClsSet
     ''' </summary>
     Private Sub 单一结构通过Public_当前使用的格式同步(ByVal 使用格式 As Struct_自定义格式)
         Try
-            ' Select Case tests the cases from top to bottom and runs only the first match. If two
-            ' slots ever held the same Style_Index, only the one listed earlier would be updated.
-            ' With no match and no Case Else, nothing changes and no message appears. Example: if
+            ' Select Case tests the cases from top to bottom and runs only the first match; each slot
+            ' has its own Style_Index. With no match and no Case Else, nothing changes and no message appears. Example: if
             ' Public_当前使用的格式.Style_Index equals 中文_第X章.Style_Index, only 中文_第X章 is overwritten.
             Select Case Public_当前使用的格式.Style_Index
-                ' 正文处理 is tested first. 正文处理不加粗 is filled by the loader below from the same data
-                ' but has no case in this list, so this sync never updates it.
+                ' 正文处理不加粗 is filled by the loader below from 正文处理's data but has no case in this
+                ' list, so this sync never updates it.
                 Case 正文处理.Style_Index
                     正文处理 = Public_当前使用的格式
-                ' 数字_5Ji has a case here but no 提取结构 call in XML所有字体段落格式加载. A reload from the
-                ' store therefore does not replace the value written here.
                 Case 数字_5Ji.Style_Index
                     数字_5Ji = Public_当前使用的格式
                 Case 中文_段落.Style_Index
@@ -76,8 +73,6 @@ Partial Public Class ClsSet
                     英文_KeyWords = Public_当前使用的格式
                 Case 中文_前言序言引言.Style_Index
                     中文_前言序言引言 = Public_当前使用的格式
-                ' 英文_Chapter, 英文_References, 英文_Appendix and 中文_附录 are in the same position as
-                ' 数字_5Ji: synced here but not reloaded by XML所有字体段落格式加载.
                 Case 英文_Chapter.Style_Index
                     英文_Chapter = Public_当前使用的格式
                 Case 英文_References.Style_Index
@@ -444,6 +439,7 @@ Partial Public Class ClsSet
             中文_段落 = 提取结构(dir, 中文_段落)
             正文处理 = 提取结构(dir, 正文处理)
             正文处理不加粗 = 提取结构(dir, 正文处理)
+            正文处理不加粗.Word_Font.Bold = False
 
             中文_第X篇 = 提取结构(dir, 中文_第X篇)
             中文_第X章 = 提取结构(dir, 中文_第X章)

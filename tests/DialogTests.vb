@@ -116,6 +116,19 @@ Public Class DialogTests
                 Assert.All(.TabStops, Sub(t) Assert.Equal(Word.WdTabAlignment.wdAlignTabDecimal, t.Alignment))
             End With
         Next
+
+        ' 数字_5Ji has a slot and a Word style of its own: its OK leaves 正文处理 as it was.
+        Dim 正文对齐 = WFS.正文处理.Word_Paragraphs.Alignment
+        WFS.Public_当前使用的格式 = WFS.数字_5Ji
+        运行(Sub(F)
+               控件(Of ComboBox)(F, "对齐方式ComboBox").Text = "右对齐"
+               点击(F, "复制到样式Button")
+               Assert.Equal("Wd_数字_5Ji", 控件(Of ComboBox)(F, "选定样式ComboBox").Text)
+               点击(F, "OK_Button")
+           End Sub)
+        Assert.Equal("正文处理", WFS.正文处理.Name)
+        Assert.Equal(正文对齐, WFS.正文处理.Word_Paragraphs.Alignment)
+        Assert.Equal(Word.WdParagraphAlignment.wdAlignParagraphRight, WFS.数字_5Ji.Word_Paragraphs.Alignment)
     End Sub
 
     <Fact>

@@ -40,6 +40,7 @@ Public Class EnterpriseSettingsTests
         W.XML读取参数_企业化设置(文件)
         W.C_企业化设置.用户信息 = "甲:乙，丙" & vbTab & ChrW(&HF06C) & vbCrLf
         W.C_企业化设置.Boolean_是否开启选定区域 = True
+        W.C_企业化设置.一键处理_设置脚注 = True
         W.C_企业化设置.插入目录_自定义目录格式 = False
         W.C_企业化设置.纠错报告_数字间半角统一 = False
         W.C_企业化设置.纠错报告_字母间半角统一 = False
@@ -58,6 +59,7 @@ Public Class EnterpriseSettingsTests
         Assert.Equal("企业用户", W.C_企业化设置.用户信息)
         Assert.False(W.C_企业化设置.Boolean_是否开启选定区域)
         Assert.True(W.C_企业化设置.插入目录_自定义目录格式)
+        Assert.True(W.C_企业化设置.一键处理_设置脚注)
         Assert.True(W.C_企业化设置.纠错报告_数字间半角统一)
         Assert.True(W.C_企业化设置.纠错报告_字母间半角统一)
         Assert.True(W.C_企业化设置.纠错报告_汉字前后全角统一)

@@ -131,19 +131,23 @@ Public Class PresetDb3Tests
         Assert.Equal(0, 载入.正文处理不加粗.Word_Font.Bold)
     End Sub
 
-    ''' <summary>A table from before the eight tab and choice columns takes 最快's other reader.</summary>
+    ''' <summary>
+    ''' A table that lacks columns takes 最快's other reader; the tab columns after the missing ones,
+    ''' with the dialog's alignment texts, still load.
+    ''' </summary>
     <Fact>
-    Public Sub 最快DB3所有字体段落格式加载_reads_a_table_without_the_last_columns_as_普通_does()
+    Public Sub 最快DB3所有字体段落格式加载_reads_a_table_without_some_columns_as_普通_does()
         Dim 文件 As String = 临时文件("style.db3")
-        改过的设置().DB3所有字体段落格式保存(文件)
-        For Each 列 In {"Str_段落制表位位置", "Str_段落制表位对齐", "Boolean_段落添加制表位", "Boolean_段落为选择题类型", "Boolean_序号前修正制表位", "Boolean_选择题按长度自动排列", "Boolean_选择题强制为一行排列", "Boolean_选择题强制为一列排列"}
-            执行SQL(文件, "ALTER TABLE Style DROP COLUMN " & 列)
-        Next
+        Dim 源 As ClsSet = 改过的设置()
+        源.DB3所有字体段落格式保存(文件)
+        执行SQL(文件, "ALTER TABLE Style DROP COLUMN Boolean_英文标题")
+        执行SQL(文件, "ALTER TABLE Style DROP COLUMN Boolean_向上检测1个段落")
         Dim 普通 As ClsSet = 新设置(), 最快 As ClsSet = 新设置()
         普通.普通DB3所有字体段落格式加载(文件)
         最快.最快DB3所有字体段落格式加载(文件)
         Assert.Equal(摘要(普通), 摘要(最快))
-        Assert.Equal("5.5,9.5", 最快.中文_第X章.Str_段落制表位位置)
+        Assert.Equal(源.中文_第X章.Str_段落制表位位置, 最快.中文_第X章.Str_段落制表位位置)
+        Assert.Equal(False, 最快.中文_第X章.Boolean_英文标题)
     End Sub
 
     <Fact>

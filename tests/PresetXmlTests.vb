@@ -55,6 +55,8 @@ Public Class PresetXmlTests
                 End If
             Next
         Next
+        Assert.Equal(0, B.正文处理不加粗.Word_Font.Bold)
+        Assert.Equal(-1, B.正文处理.Word_Font.Bold)
     End Sub
 
     <Fact>
