@@ -12,17 +12,27 @@ Public Class ClassAppSettings
     End Sub
 
     Private Function 读取文档() As XDocument
-        If System.IO.File.Exists(文件路径) Then Return XDocument.Load(文件路径, LoadOptions.PreserveWhitespace)
-        Return New XDocument(New XElement("appSettings"))
+        If System.IO.File.Exists(文件路径) Then
+            Return XDocument.Load(文件路径)
+        Else
+            Return New XDocument(New XElement("appSettings"))
+        End If
     End Function
 
     Private Shared Function 查找(ByVal doc As XDocument, ByVal key As String) As XElement
-        Return doc.Root.Elements("add").FirstOrDefault(Function(x) CStr(x.Attribute("key")) = key)
+        For Each item As XElement In doc.Root.Elements("add")
+            If CStr(item.Attribute("key")) = key Then Return item
+        Next
+        Return Nothing
     End Function
 
     Public Function GetSetting(ByVal key As String) As String
         Dim item As XElement = 查找(读取文档(), key)
-        Return If(item Is Nothing, "", item.Value)
+        If item Is Nothing Then
+            Return ""
+        Else
+            Return item.Value
+        End If
     End Function
 
     Public Sub SaveSetting(ByVal key As String, ByVal value As String)
@@ -33,9 +43,6 @@ Public Class ClassAppSettings
             doc.Root.Add(item)
         End If
         item.Value = value
-        ' Line breaks are written as character references, so CR and CR LF come back as saved.
-        Using w As Xml.XmlWriter = Xml.XmlWriter.Create(文件路径, New Xml.XmlWriterSettings With {.Indent = True, .NewLineHandling = Xml.NewLineHandling.Entitize})
-            doc.Save(w)
-        End Using
+        doc.Save(文件路径)
     End Sub
 End Class

@@ -10,7 +10,8 @@ Partial Public Class ClsSet
     Private Sub 单一结构通过Public_当前使用的格式同步(ByVal 使用格式 As Struct_自定义格式)
         Try
             ' Select Case tests the cases from top to bottom and runs only the first match; each slot
-            ' has its own Style_Index. With no match and no Case Else, nothing changes and no message appears. Example: if
+            ' has its own Style_Index. With no match and no Case Else, nothing changes and no message
+            ' appears. Example: if
             ' Public_当前使用的格式.Style_Index equals 中文_第X章.Style_Index, only 中文_第X章 is overwritten.
             Select Case Public_当前使用的格式.Style_Index
                 ' 正文处理不加粗 is filled by the loader below from 正文处理's data but has no case in this

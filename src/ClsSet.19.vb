@@ -24,8 +24,8 @@ Partial Public Class ClsSet
             .Bold = CInt(lsfont.Bold)
             .Italic = CInt(lsfont.Italic)
             .StrikeThrough = CInt(lsfont.Strikeout)
-            .Underline = If(lsfont.Underline, Word.WdUnderline.wdUnderlineSingle, Word.WdUnderline.wdUnderlineNone)
-            .Color = If(scolor = Color.Black, Word.WdColor.wdColorAutomatic, RGB(scolor.R, scolor.G, scolor.B))
+            If lsfont.Underline Then .Underline = Word.WdUnderline.wdUnderlineSingle Else .Underline = Word.WdUnderline.wdUnderlineNone
+            If scolor = Color.Black Then .Color = Word.WdColor.wdColorAutomatic Else .Color = RGB(scolor.R, scolor.G, scolor.B)
         End With
         Return 字体格式
     End Function
@@ -96,9 +96,13 @@ Partial Public Class ClsSet
             "|Sng_段落大于等于设定字号值:" & 格式.Sng_段落大于等于设定字号值 & _
             "|Font_中文字体:" & myFontConverter.ConvertToInvariantString(格式.Font_中文字体) & _
             "|Font_序号中文字体:" & myFontConverter.ConvertToInvariantString(格式.Font_序号中文字体)
+        Dim 对齐方式 As String, 大纲级别 As String, 行距 As Double
         With 格式.Word_Paragraphs
-            c_参数集合 &= "|对齐方式:" & If(.Alignment = 9999999, "不处理对齐", Split("左对齐,居中,右对齐,两端对齐,分散对齐", ",")(.Alignment)) & _
-                "|大纲级别:" & If(.OutlineLevel = 10, "正文文本", "第" & CInt(.OutlineLevel) & "级") & _
+            If .Alignment = 9999999 Then 对齐方式 = "不处理对齐" Else 对齐方式 = Split("左对齐,居中,右对齐,两端对齐,分散对齐", ",")(.Alignment)
+            If .OutlineLevel = 10 Then 大纲级别 = "正文文本" Else 大纲级别 = "第" & CInt(.OutlineLevel) & "级"
+            If .LineSpacingRule = 3 Or .LineSpacingRule = 4 Then 行距 = .LineSpacing Else 行距 = .LineSpacing / 12
+            c_参数集合 = c_参数集合 & "|对齐方式:" & 对齐方式 & _
+                "|大纲级别:" & 大纲级别 & _
                 "|字符左缩进:" & .CharacterUnitLeftIndent & _
                 "|字符右缩进:" & .CharacterUnitRightIndent & _
                 "|字符首行缩进:" & .CharacterUnitFirstLineIndent & _
@@ -110,7 +114,7 @@ Partial Public Class ClsSet
                 "|段前间距:" & .LineUnitBefore & _
                 "|段后间距:" & .LineUnitAfter & _
                 "|行距规则:" & CInt(.LineSpacingRule) & _
-                "|行距:" & If(.LineSpacingRule = 3 Or .LineSpacingRule = 4, .LineSpacing, .LineSpacing / 12) & _
+                "|行距:" & 行距 & _
                 "|自动调整右缩进:" & .AutoAdjustRightIndent & _
                 "|不对齐文档网格:" & .DisableLineHeightGrid & _
                 "|孤行控制:" & .WidowControl & _

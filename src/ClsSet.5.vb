@@ -7,7 +7,7 @@ Partial Public Class ClsSet
 
     ''' <summary>
     ''' Loads the table, picture and formula settings from the TandF table of the SQLite file at dir
-    ''' into the class's setting members, then turns the border width and line-style text into Word
+    ''' into C_表格与图形处理, then turns the border width and line-style text into Word
     ''' interop enum values. Each setting is looked up by column name through get_db3value. A result
     ''' above zero is used as a column position in the first row of TandF; any other result gives
     ''' the member the hard-coded default in its Case Else. The closing Select Case blocks read

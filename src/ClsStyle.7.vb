@@ -338,14 +338,21 @@ Partial Public Class ClsStyle
     ''' </summary>
     Private Sub 从样式导入Button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 从样式导入Button.Click
         Dim 样式 As Style = WFS.oWORD.ActiveDocument.Styles(选定样式ComboBox.Text)
-        Dim 字形 As FontStyle = If(样式.Font.Bold, FontStyle.Bold, 0) Or If(样式.Font.Italic, FontStyle.Italic, 0) Or
-            If(样式.Font.Underline, FontStyle.Underline, 0) Or If(样式.Font.StrikeThrough, FontStyle.Strikeout, 0)
+        Dim 字形 As FontStyle = FontStyle.Regular
+        If 样式.Font.Bold Then 字形 = 字形 Or FontStyle.Bold
+        If 样式.Font.Italic Then 字形 = 字形 Or FontStyle.Italic
+        If 样式.Font.Underline Then 字形 = 字形 Or FontStyle.Underline
+        If 样式.Font.StrikeThrough Then 字形 = 字形 Or FontStyle.Strikeout
         With WFS
             .Public_当前使用的格式.Word_Font = 样式.Font
             .Public_当前使用的格式.Word_Paragraphs = 样式.ParagraphFormat
             .Public_当前使用的格式.Font_中文字体 = New System.Drawing.Font(样式.Font.NameFarEast, 样式.Font.Size, 字形)
             .Public_当前使用的格式.Str_Font_西文字体 = 样式.Font.NameAscii
-            .Public_当前使用的格式.Color_颜色 = If(样式.Font.Color = WdColor.wdColorAutomatic, Color.Black, ColorTranslator.FromWin32(样式.Font.Color))
+            If 样式.Font.Color = WdColor.wdColorAutomatic Then
+                .Public_当前使用的格式.Color_颜色 = Color.Black
+            Else
+                .Public_当前使用的格式.Color_颜色 = ColorTranslator.FromWin32(样式.Font.Color)
+            End If
         End With
         设置加载界面()
     End Sub

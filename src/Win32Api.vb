@@ -10,7 +10,6 @@ Public Class Win32Api
     Public Shared Function ColorIndexToRGB(ByVal index As Integer) As Color
         Dim 颜色() As Color = {Color.Empty, Color.Black, Color.Blue, Color.Cyan, Color.Lime, Color.Magenta, Color.Red, Color.Yellow, Color.White, _
                              Color.Navy, Color.Teal, Color.Green, Color.Purple, Color.Maroon, Color.Olive, Color.Gray, Color.Silver}
-        If index < 0 OrElse index >= 颜色.Length Then Return Color.Empty
         Return 颜色(index)
     End Function
 End Class

@@ -8,7 +8,6 @@ Namespace LaMarvin.Windows.Forms
         Public Event ColorChanged As EventHandler
 
         Public Enum ColorPickerAppearance
-            Standard
             Enhanced
         End Enum
 

@@ -25,14 +25,13 @@ Namespace Microsoft.Office.Interop.Word
 
         Default Public ReadOnly Property Item(ByVal Index As Object) As Style
             Get
-                If Not 样式.ContainsKey(Index) Then 样式(Index) = New Style With {.NameLocal = Index}
+                If Not 样式.ContainsKey(Index) Then 样式(Index) = New Style
                 Return 样式(Index)
             End Get
         End Property
     End Class
 
     Public Class Style
-        Public Property NameLocal As String
         Public Property Font As New Font
         Public Property ParagraphFormat As New ParagraphFormat
     End Class
@@ -169,7 +168,6 @@ Namespace Microsoft.Office.Interop.Word
     Public Class TabStop
         Public Property Position As Single
         Public Property Alignment As WdTabAlignment
-        Public Property Leader As WdTabLeader
         Public Property CustomTab As Boolean = True
     End Class
 
@@ -183,7 +181,7 @@ Namespace Microsoft.Office.Interop.Word
         End Property
 
         Public Function Add(ByVal Position As Single, Optional ByVal Alignment As Object = Nothing, Optional ByVal Leader As Object = Nothing) As TabStop
-            Dim t As New TabStop With {.Position = Position, .Alignment = If(Alignment, 0), .Leader = If(Leader, 0)}
+            Dim t As New TabStop With {.Position = Position, .Alignment = If(Alignment, 0)}
             Dim i As Integer = 0
             While i < Count AndAlso Items(i).Position < Position
                 i += 1

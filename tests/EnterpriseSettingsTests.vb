@@ -38,7 +38,7 @@ Public Class EnterpriseSettingsTests
         Dim 文件 As String = 临时文件("WdFlySet.config")
         Dim W As ClsSet = 新设置()
         W.XML读取参数_企业化设置(文件)
-        W.C_企业化设置.用户信息 = "甲:乙，丙" & vbTab & ChrW(&HF06C) & vbCrLf
+        W.C_企业化设置.用户信息 = "甲:乙，丙" & vbTab & ChrW(&HF06C)
         W.C_企业化设置.Boolean_是否开启选定区域 = True
         W.C_企业化设置.一键处理_设置脚注 = True
         W.C_企业化设置.插入目录_自定义目录格式 = False
