@@ -198,9 +198,9 @@ Partial Public Class ClsSet
             ' so it is called only when dir does not exist. An existing file keeps its other
             ' contents, and only Style is rebuilt below.
             If System.IO.File.Exists(dir) = False Then SQLiteConnection.CreateFile(dir)
-            Dim db3conn As New SQLiteConnection("Data Source=" & dir)
+            Using db3conn As New SQLiteConnection("Data Source=" & dir)
             If db3conn.State <> ConnectionState.Open Then db3conn.Open()
-            Dim cmd As New SQLiteCommand
+            Using cmd As New SQLiteCommand
             cmd.Connection = db3conn
             ' Dropping first means every save discards all rows stored before, so the table ends
             ' up holding only rows written in this run. It also lets the CREATE below succeed
@@ -228,6 +228,8 @@ Partial Public Class ClsSet
             cmd_transaction.Commit()
             cmd.Dispose()
             If db3conn.State = ConnectionState.Open Then db3conn.Close()
+            End Using
+            End Using
         Catch ex As Exception
             ' This handler covers file creation, opening, DROP, CREATE, BeginTransaction and
             ' Commit. The error text is shown in a system-modal box and the method returns

@@ -239,18 +239,18 @@ Partial Public Class ClsSet
 
             ' The connection string uses only the file path, so dir must not contain characters
             ' that break the Data Source value.
-            Dim m_dbConnection As New System.Data.SQLite.SQLiteConnection("Data Source=" & dir)
+            Using m_dbConnection As New System.Data.SQLite.SQLiteConnection("Data Source=" & dir)
 
             ' A new connection starts closed. The check just guards the Open call.
             If m_dbConnection.State <> ConnectionState.Open Then
                 m_dbConnection.Open()
             End If
-            Dim command As New System.Data.SQLite.SQLiteCommand()
+            Using command As New System.Data.SQLite.SQLiteCommand()
             command.Connection = m_dbConnection
             ' Looks up the table by name in sqlite_master. The save proceeds only when this lookup
             ' returns "Style", and otherwise the method does nothing further.
             command.CommandText = "SELECT name FROM sqlite_master WHERE  name='Style'"
-            Dim result As String = command.ExecuteScalar().ToString()
+            Dim result As String = Convert.ToString(command.ExecuteScalar())
             If result = "Style" Then
                 ' Deleting by name before inserting makes the save act as a replace. Saving the
                 ' same style twice leaves one row, not two.
@@ -288,15 +288,16 @@ Partial Public Class ClsSet
                 ' happens after the row is saved.
                 DB3单个字体段落样式保存(command, Public_当前使用的格式)
                 单一结构通过Public_当前使用的格式同步(使用格式)
-                ' The command and connection are released only on this success path, after both
-                ' the write and the sync finish.
+                ' The command and connection are released here, after both the write and the sync
+                ' finish; on any other path the Using blocks release them.
                 command.Dispose()
                 ' Close runs only if the connection is still open.
                 If m_dbConnection.State = ConnectionState.Open Then
                     m_dbConnection.Close()
                 End If
             End If
-
+            End Using
+            End Using
         Catch er As Exception
             ' Any failure, whether opening the file, querying, deleting, inserting or syncing, is
             ' shown to the user and swallowed. The caller gets no error signal.

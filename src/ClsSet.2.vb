@@ -19,7 +19,7 @@ Partial Public Class ClsSet
         If Not IO.File.Exists(dir) Then SQLiteConnection.CreateFile(dir)
         ' The path is inserted verbatim into the connection string, so dir must be a plain file
         ' path and nothing more.
-        Dim SQLiteConn As New SQLiteConnection("Data Source=" & dir)
+        Using SQLiteConn As New SQLiteConnection("Data Source=" & dir)
         ' A newly constructed connection starts closed, so in practice this check always opens it.
         ' All later commands need an open connection.
         If SQLiteConn.State <> ConnectionState.Open Then SQLiteConn.Open()
@@ -27,7 +27,7 @@ Partial Public Class ClsSet
         ' One command object is reused for the DROP, the CREATE and the INSERT. Only its
         ' CommandText changes between them, and parameters are added only after the last text is
         ' set.
-        Dim cmd As New SQLiteCommand()
+        Using cmd As New SQLiteCommand()
         cmd.Connection = SQLiteConn
 
         ' Dropping the table first throws away any previous row and any older column layout. A
@@ -325,6 +325,7 @@ Partial Public Class ClsSet
         ' Committing makes the inserted row permanent. Until this line runs, the row is not
         ' committed.
         Trans.Commit()
-
+        End Using
+        End Using
     End Sub
 End Class

@@ -31,11 +31,11 @@ Partial Public Class ClsSet
             If Not File.Exists(dir) Then
                 SQLite.SQLiteConnection.CreateFile(dir)
             End If
-            Dim conn As New SQLite.SQLiteConnection("Data Source=" & dir)
+            Using conn As New SQLite.SQLiteConnection("Data Source=" & dir)
             If conn.State <> ConnectionState.Open Then
                 conn.Open()
             End If
-            Dim mycmd As New SQLite.SQLiteCommand
+            Using mycmd As New SQLite.SQLiteCommand
             mycmd.Connection = conn
 
             ' ExecuteScalar gives no value when no table is named Section. Convert.ToString turns
@@ -50,7 +50,7 @@ Partial Public Class ClsSet
             mycmd.CommandText = "SELECT *  FROM   Section"
             ' The whole table is loaded, but only Rows(0) is ever read. If the table exists with
             ' no rows, Rows(0) throws and control goes straight to the Catch.
-            Dim Da1 = New SQLite.SQLiteDataAdapter("select * from Section", conn)
+            Using Da1 = New SQLite.SQLiteDataAdapter("select * from Section", conn)
             Dim DS1 = New DataSet()
             Da1.Fill(DS1, "Section")
             Dim DTtable1 As New DataTable()
@@ -163,7 +163,9 @@ Partial Public Class ClsSet
             If ID > 0 Then C_歧义编号.中文_双圆括号一二三高级别判断条件4 = CBool(DTtable1.Rows(0).Item(ID)) Else C_歧义编号.中文_双圆括号一二三高级别判断条件4 = False
             ID = get_db3value(DTtable1, "中文_双圆括号一二三高级别判断条件5")
             If ID > 0 Then C_歧义编号.中文_双圆括号一二三高级别判断条件5 = CBool(DTtable1.Rows(0).Item(ID)) Else C_歧义编号.中文_双圆括号一二三高级别判断条件5 = False
-
+            End Using
+            End Using
+            End Using
         Catch ex As Exception
             ' The error is only shown to the user and not rethrown, so the caller continues with a
             ' partly loaded set of values.
@@ -182,11 +184,11 @@ Partial Public Class ClsSet
         If Not File.Exists(dir) Then
             SQLite.SQLiteConnection.CreateFile(dir)
         End If
-        Dim conn As New SQLite.SQLiteConnection("Data Source=" & dir)
+        Using conn As New SQLite.SQLiteConnection("Data Source=" & dir)
         If conn.State <> ConnectionState.Open Then
             conn.Open()
         End If
-        Dim mycmd As New SQLite.SQLiteCommand
+        Using mycmd As New SQLite.SQLiteCommand
         mycmd.Connection = conn
         ' Dropping and recreating the table makes its columns always match the list below. It also
         ' guarantees that the single row inserted afterwards is the one the loader reads as
@@ -270,7 +272,8 @@ Partial Public Class ClsSet
         ' One execution inserts the single row that the loader will read.
         mycmd.ExecuteNonQuery()
         TS.Commit()
-
+        End Using
+        End Using
     End Sub
 
 #End Region

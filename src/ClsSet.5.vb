@@ -29,7 +29,7 @@ Partial Public Class ClsSet
             End If
 
             '创建数据库连接
-            Dim db3conn As New SQLiteConnection("Data Source=" & dir)
+            Using db3conn As New SQLiteConnection("Data Source=" & dir)
             ' A newly built connection starts closed, so Open always runs here. If the path cannot
             ' be opened, Open throws and control goes to the Catch.
             If db3conn.State <> ConnectionState.Open Then
@@ -39,7 +39,7 @@ Partial Public Class ClsSet
 
             ' The command shares the open connection and is used only for the existence check on
             ' sqlite_master.
-            Dim db3com As New SQLiteCommand
+            Using db3com As New SQLiteCommand
             db3com.Connection = db3conn
             ' The query only reads sqlite_master and never creates TandF. ExecuteScalar returns
             ' Nothing when no row matches, and CStr turns that into an empty string.
@@ -55,7 +55,7 @@ Partial Public Class ClsSet
 
             ' The adapter runs its own query on the connection that is already open and copies
             ' every row and column of TandF into memory. Only the first row is read after this.
-            Dim da As New SQLiteDataAdapter("select * from TandF", db3conn)
+            Using da As New SQLiteDataAdapter("select * from TandF", db3conn)
             Dim ds As New DataSet()
             ' Fill gives the result the table name TandF, which is the key used to fetch it from
             ' the DataSet just below.
@@ -1205,6 +1205,9 @@ Partial Public Class ClsSet
             End Select
 
             End With
+            End Using
+            End Using
+            End Using
         Catch ex As Exception
             ' The box shows the exception text followed by a fixed note asking the user to save
             ' the settings again and restart. SystemModal keeps the box on top of other windows,

@@ -9,13 +9,13 @@ Partial Public Class ClsSet
         If Not System.IO.File.Exists(dir) Then System.Data.SQLite.SQLiteConnection.CreateFile(dir)
         ' The path is joined into the connection string unchanged, so the database opened is
         ' exactly the file checked or created above.
-        Dim CnSQLite As New System.Data.SQLite.SQLiteConnection("Data Source=" & dir)
+        Using CnSQLite As New System.Data.SQLite.SQLiteConnection("Data Source=" & dir)
         ' A newly constructed connection starts closed, so this opens it here, before any command
         ' is run on it.
         If CnSQLite.State <> ConnectionState.Open Then CnSQLite.Open()
         ' One command object is reused for the drop, the create and the insert. Each step replaces
         ' CommandText before running, and only the insert gets parameters.
-        Dim cmdTablesHere As New System.Data.SQLite.SQLiteCommand
+        Using cmdTablesHere As New System.Data.SQLite.SQLiteCommand
         cmdTablesHere.Connection = CnSQLite
         ' The table is dropped on every save, so its schema always matches the column list below
         ' and the old row is discarded. This runs before the transaction begins, so it takes
@@ -403,6 +403,8 @@ Partial Public Class ClsSet
         cmdTablesHere.ExecuteNonQuery()
         ' Commit makes the inserted row permanent in the file.
         tran.Commit()
+        End Using
+        End Using
     End Sub
 #End Region
 

@@ -31,10 +31,11 @@ Partial Public Class ClsSet
             Dim cmd As SQLiteCommand
             ' The adapter below runs its query on this same connection, so it must be open before
             ' the lookup and the Fill.
-            Dim Con As New SQLiteConnection("Data Source=" & dir)
+            Using Con As New SQLiteConnection("Data Source=" & dir)
             If Con.State <> ConnectionState.Open Then Con.Open()
 
             cmd = New SQLiteCommand
+            Using cmd
             cmd.Connection = Con
             ' sqlite_master lists every schema object, so the check matches on name alone. Any
             ' object named Page, whether a table or a view, lets it pass.
@@ -51,7 +52,7 @@ Partial Public Class ClsSet
                 Dim dt As DataTable
                 ' All rows and columns of Page are copied into memory at once. Only row 0 is read
                 ' afterwards, so any further rows have no effect.
-                Dim adapter As SQLiteDataAdapter = New SQLiteDataAdapter("select * from Page", Con)
+                Using adapter As SQLiteDataAdapter = New SQLiteDataAdapter("select * from Page", Con)
                 ds = New DataSet
                 ' Fill stores the result under the name "Page" inside ds, and that name is the key
                 ' used to fetch the table two lines later.
@@ -484,7 +485,10 @@ Partial Public Class ClsSet
                     ' blocks is loaded into dt but never used.
                     C_页面设置.A3横向_使用分栏间距 = False
                 End If
+                End Using
             End If
+            End Using
+            End Using
         Catch ex As Exception
             ' Any failure above, from opening the file to converting a single value, ends here.
             ' Settings assigned before the failing step keep their new values, and the rest keep

@@ -127,10 +127,12 @@ Partial Public Class ClsSet
             ' The path is joined straight into the connection string, so a path containing a
             ' semicolon would be split into separate connection settings.
             dbconnection = New SQLiteConnection("Data Source=" & dir)
+            Using dbconnection
             If dbconnection.State <> ConnectionState.Open Then
                 dbconnection.Open()
             End If
             dbcommand = New SQLiteCommand
+            Using dbcommand
             dbcommand.Connection = dbconnection
             ' sqlite_master lists tables, views, indexes and triggers, so any object named Style
             ' passes this check, not only a table.
@@ -146,6 +148,7 @@ Partial Public Class ClsSet
             ' All rows and columns of Style are loaded into memory at once, so every preset read
             ' below works on this one snapshot rather than querying the file again.
             dp = New SQLiteDataAdapter("select * from  Style", dbconnection)
+            Using dp
             ds = New DataSet
             dp.Fill(ds, "Style")
             SetTable = New DataTable
@@ -358,6 +361,9 @@ Partial Public Class ClsSet
                 End If
             End With
             段落样式加载后_统一修正处理特征()
+            End Using
+            End Using
+            End Using
         Catch ex As Exception
 
             ' Catches every failure in the method, including a missing mController, database

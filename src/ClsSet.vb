@@ -11,11 +11,11 @@ Partial Public Class ClsSet
         If Not IO.File.Exists(dir) Then Data.SQLite.SQLiteConnection.CreateFile(dir)
         ' The path is joined straight after "Data Source=" to form the connection string. The same
         ' connection serves both the table check and the adapter fill.
-        Dim x As New Data.SQLite.SQLiteConnection("Data Source=" & dir) '打开新数据库
+        Using x As New Data.SQLite.SQLiteConnection("Data Source=" & dir) '打开新数据库
         ' A newly constructed connection starts closed, so this test passes and the connection is
         ' opened before any command runs.
         If x.State <> ConnectionState.Open Then x.Open()
-        Dim n As New Data.SQLite.SQLiteCommand '创建执行数据库语句
+        Using n As New Data.SQLite.SQLiteCommand '创建执行数据库语句
         ' The command is bound to this connection and serves the sqlite_master lookup. Its text is
         ' then replaced before the data adapter takes over reading.
         n.Connection = x
@@ -36,7 +36,7 @@ Partial Public Class ClsSet
         n.CommandText = "SELECT *  FROM    Com"
         ' The adapter runs its own SELECT over the already open connection and pulls every column
         ' and row of Com into memory in one pass.
-        Dim sd As New Data.SQLite.SQLiteDataAdapter("select * from  Com", x)
+        Using sd As New Data.SQLite.SQLiteDataAdapter("select * from  Com", x)
         Dim ds_Com As New Data.DataSet
         ' The filled table is given the name "Com" inside the DataSet, and that name is what the
         ' Tables lookup on the next lines relies on.
@@ -771,7 +771,9 @@ Partial Public Class ClsSet
         Else
             C_企业化设置.清除设置格式_突出显示公式 = False
         End If
-
+        End Using
+        End Using
+        End Using
     End Sub
 
 End Class

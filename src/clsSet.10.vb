@@ -30,11 +30,11 @@ Partial Public Class ClsSet
             ' The path is the only setting in the connection string, so every other
             ' SQLiteConnection option keeps its default. This one connection serves both the
             ' existence query and the data adapter below.
-            Dim M_DataBase As New SQLiteConnection("Data Source=" & dir) ' 创建数据库链接
+            Using M_DataBase As New SQLiteConnection("Data Source=" & dir) ' 创建数据库链接
             ' A newly constructed connection starts closed, so in this method the check always
             ' leads to Open.
             If M_DataBase.State <> ConnectionState.Open Then M_DataBase.Open()
-            Dim cmd As New SQLiteCommand ' 创建语句
+            Using cmd As New SQLiteCommand ' 创建语句
             ' One command object carries the existence check; only that query is ever executed
             ' through it.
             cmd.Connection = M_DataBase
@@ -54,7 +54,7 @@ Partial Public Class ClsSet
             ' The adapter runs its own SELECT over the open connection and pulls the entire table
             ' into memory at once. After Fill, nothing else in this method reads the database, so
             ' every style reader works only on these in-memory rows and columns.
-            Dim ADP As New SQLiteDataAdapter("select * from  Style", M_DataBase)
+            Using ADP As New SQLiteDataAdapter("select * from  Style", M_DataBase)
             ' The DataSet only serves as the container that Fill writes into. The table is taken
             ' back out of it by name just below.
             Dim DS As New DataSet
@@ -545,6 +545,9 @@ Partial Public Class ClsSet
                 If .LineSpacingRule = WdLineSpacing.wdLineSpaceExactly Then .LineSpacingRule = WdLineSpacing.wdLineSpace1pt5
             End With
             段落样式加载后_统一修正处理特征()
+            End Using
+            End Using
+            End Using
         Catch ex As Exception
             ' Every failure in the load ends here: a file that cannot be created or opened, a
             ' failed query or Fill, a reader throwing on a missing row or column, or a fault
