@@ -205,7 +205,7 @@ Partial Public Class ClsSet
                         If .LineSpacingRule = 3 Or .LineSpacingRule = 4 Then
                             .LineSpacing = 22
                         Else
-                            .LineSpacing = 1
+                            .LineSpacing = 12
                         End If
                     End Try
                     .AutoAdjustRightIndent = mytable.Rows(Int_i)(Style_字段索引(16))
@@ -238,7 +238,7 @@ Partial Public Class ClsSet
                             Case "小数点", "制表位小数点", "制表位小数点对齐"
                                 tabalign = WdTabAlignment.wdAlignTabDecimal
                             Case "竖线", "制表位竖线对齐"
-                                tabalign = WdTabAlignment.wdAlignTabList
+                                tabalign = WdTabAlignment.wdAlignTabBar
                             Case "条", "制表位条对齐"
                                 tabalign = WdTabAlignment.wdAlignTabBar
                             Case Else
@@ -253,10 +253,9 @@ Partial Public Class ClsSet
                             Try
                                 ' Non-numeric entries are skipped. A numeric entry is added only
                                 ' if it exceeds the entry just before it, not the largest one so
-                                ' far: "2,4,3,6" adds 2, 4 and 6. If the preceding entry is
-                                ' non-numeric, CSng throws and the empty catch stops the loop, so
-                                ' "2,x,5" adds only 2. Sng_段落制表位最大值 ends as the last position
-                                ' added.
+                                ' far: "2,4,3,6" adds 2, 4 and 6. An entry after a non-numeric
+                                ' one is added, so "2,x,5" adds 2 and 5. Sng_段落制表位最大值 ends
+                                ' as the last position added.
                                 For i As Integer = 0 To CInt(UBound(s_Array, 1))
                                     If IsNumeric(s_Array(i)) = True Then
                                         If i = 0 Then
@@ -264,7 +263,7 @@ Partial Public Class ClsSet
                                             ' Positions are converted from centimetres to points,
                                             ' and every stop gets a spaces leader.
                                             .Add(.Application.CentimetersToPoints(格式.Sng_段落制表位最大值), tabalign, WdTabLeader.wdTabLeaderSpaces)
-                                        ElseIf CSng(s_Array(i)) > CSng(s_Array(i - 1)) Then
+                                        ElseIf Not IsNumeric(s_Array(i - 1)) OrElse CSng(s_Array(i)) > CSng(s_Array(i - 1)) Then
                                             格式.Sng_段落制表位最大值 = s_Array(i)
                                             .Add(.Application.CentimetersToPoints(格式.Sng_段落制表位最大值), tabalign, WdTabLeader.wdTabLeaderSpaces)
                                         End If

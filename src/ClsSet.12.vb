@@ -206,7 +206,7 @@ Partial Public Class ClsSet
                     ' A stored value of 9999998 switches spacing before to automatic and zeroes
                     ' both its point and line-unit values. Any other value sets both explicitly
                     ' and turns automatic spacing off.
-                    If CInt(mytable.Rows(i).Item(Style_字段索引(10))) = 9999998 Then
+                    If Style_字段索引(10) > 0 AndAlso CInt(mytable.Rows(i).Item(Style_字段索引(10))) = 9999998 Then
                         .SpaceBefore = 0
                         .LineUnitBefore = 0
                         .SpaceBeforeAuto = True
@@ -217,7 +217,7 @@ Partial Public Class ClsSet
                     End If
                     ' Spacing after follows the same rule as spacing before, using columns 11 and
                     ' 13.
-                    If CInt(mytable.Rows(i).Item(Style_字段索引(11))) = 9999998 Then
+                    If Style_字段索引(11) > 0 AndAlso CInt(mytable.Rows(i).Item(Style_字段索引(11))) = 9999998 Then
                         .SpaceAfter = 0
                         .LineUnitAfter = 0
                         .SpaceAfterAuto = True
@@ -245,7 +245,7 @@ Partial Public Class ClsSet
 
                         ' Example: a stored 1.5 under the Multiple rule gives LineSpacing 18, that
                         ' is, 1.5 × 12 points.
-                        If Style_字段索引(15) > 0 Then .LineSpacing = CSng(mytable.Rows(i).Item(Style_字段索引(15))) * 12 Else .LineSpacing = 1
+                        If Style_字段索引(15) > 0 Then .LineSpacing = CSng(mytable.Rows(i).Item(Style_字段索引(15))) * 12 Else .LineSpacing = 12
 
                     End If
                     ' The remaining Word paragraph switches are stored as integers and passed
@@ -267,9 +267,8 @@ Partial Public Class ClsSet
                     If 格式.Boolean_段落添加制表位 Then
                         Dim j As Integer
                         Dim k As Word.WdTabAlignment
-                        ' Maps the stored alignment word to a Word tab alignment. 竖线 maps to
-                        ' wdAlignTabList, 条 maps to wdAlignTabBar, and any unknown word falls back
-                        ' to left.
+                        ' Maps the stored alignment word to a Word tab alignment. 竖线 and 条 map to
+                        ' wdAlignTabBar, and any unknown word falls back to left.
                         Select Case 格式.Str_段落制表位对齐
                             Case "左对齐", "制表位左对齐"
                                 k = Word.WdTabAlignment.wdAlignTabLeft
@@ -280,7 +279,7 @@ Partial Public Class ClsSet
                             Case "小数点", "制表位小数点", "制表位小数点对齐"
                                 k = Word.WdTabAlignment.wdAlignTabDecimal
                             Case "竖线", "制表位竖线对齐"
-                                k = Word.WdTabAlignment.wdAlignTabList
+                                k = Word.WdTabAlignment.wdAlignTabBar
                             Case "条", "制表位条对齐"
                                 k = Word.WdTabAlignment.wdAlignTabBar
                             Case Else

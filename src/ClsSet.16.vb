@@ -47,173 +47,171 @@ Partial Public Class ClsSet
             中文_脚注.Boolean_是否处理 = True
             中文_尾注.Boolean_是否处理 = True
 
-            ' Indexing a String with (0) yields its first Char. If any marker is empty or Nothing,
-            ' the indexing throws and control jumps to the Catch. The flag assignments above have
-            ' then already taken effect. With all 42 markers non-empty, the result is 42
-            ' characters long.
-            Me.Str_全部自定义特征字符串首字 = 自定义1.Str_特征字符串(0) & 自定义2.Str_特征字符串(0) & 自定义3.Str_特征字符串(0) &
-                                            自定义4.Str_特征字符串(0) & 自定义5.Str_特征字符串(0) & 自定义6.Str_特征字符串(0) &
-                                            自定义7.Str_特征字符串(0) & 自定义8.Str_特征字符串(0) & 自定义9.Str_特征字符串(0) &
-                                            自定义10.Str_特征字符串(0) & 自定义11.Str_特征字符串(0) & 自定义12.Str_特征字符串(0) &
-                                            自定义扩展1.Str_特征字符串(0) & 自定义扩展2.Str_特征字符串(0) & 自定义扩展3.Str_特征字符串(0) &
-                                            自定义扩展4.Str_特征字符串(0) & 自定义扩展5.Str_特征字符串(0) & 自定义扩展6.Str_特征字符串(0) &
-                                            自定义扩展7.Str_特征字符串(0) & 自定义扩展8.Str_特征字符串(0) & 自定义扩展9.Str_特征字符串(0) &
-                                            自定义扩展10.Str_特征字符串(0) & 自定义扩展11.Str_特征字符串(0) & 自定义扩展12.Str_特征字符串(0) &
-                                            自定义扩展13.Str_特征字符串(0) & 自定义扩展14.Str_特征字符串(0) & 自定义扩展15.Str_特征字符串(0) &
-                                            自定义扩展16.Str_特征字符串(0) & 自定义扩展17.Str_特征字符串(0) & 自定义扩展18.Str_特征字符串(0) &
-                                            自定义扩展19.Str_特征字符串(0) & 自定义扩展20.Str_特征字符串(0) & 自定义扩展21.Str_特征字符串(0) &
-                                            自定义扩展22.Str_特征字符串(0) & 自定义扩展23.Str_特征字符串(0) & 自定义扩展24.Str_特征字符串(0) &
-                                            自定义扩展25.Str_特征字符串(0) & 自定义扩展26.Str_特征字符串(0) & 自定义扩展27.Str_特征字符串(0) &
-                                            自定义扩展28.Str_特征字符串(0) & 自定义扩展29.Str_特征字符串(0) & 自定义扩展30.Str_特征字符串(0)
+            ' Left gives the first character of each marker, or "" for an empty or Nothing marker.
+            ' With all 42 markers non-empty, the result is 42 characters long.
+            Me.Str_全部自定义特征字符串首字 = Left(自定义1.Str_特征字符串, 1) & Left(自定义2.Str_特征字符串, 1) & Left(自定义3.Str_特征字符串, 1) &
+                                            Left(自定义4.Str_特征字符串, 1) & Left(自定义5.Str_特征字符串, 1) & Left(自定义6.Str_特征字符串, 1) &
+                                            Left(自定义7.Str_特征字符串, 1) & Left(自定义8.Str_特征字符串, 1) & Left(自定义9.Str_特征字符串, 1) &
+                                            Left(自定义10.Str_特征字符串, 1) & Left(自定义11.Str_特征字符串, 1) & Left(自定义12.Str_特征字符串, 1) &
+                                            Left(自定义扩展1.Str_特征字符串, 1) & Left(自定义扩展2.Str_特征字符串, 1) & Left(自定义扩展3.Str_特征字符串, 1) &
+                                            Left(自定义扩展4.Str_特征字符串, 1) & Left(自定义扩展5.Str_特征字符串, 1) & Left(自定义扩展6.Str_特征字符串, 1) &
+                                            Left(自定义扩展7.Str_特征字符串, 1) & Left(自定义扩展8.Str_特征字符串, 1) & Left(自定义扩展9.Str_特征字符串, 1) &
+                                            Left(自定义扩展10.Str_特征字符串, 1) & Left(自定义扩展11.Str_特征字符串, 1) & Left(自定义扩展12.Str_特征字符串, 1) &
+                                            Left(自定义扩展13.Str_特征字符串, 1) & Left(自定义扩展14.Str_特征字符串, 1) & Left(自定义扩展15.Str_特征字符串, 1) &
+                                            Left(自定义扩展16.Str_特征字符串, 1) & Left(自定义扩展17.Str_特征字符串, 1) & Left(自定义扩展18.Str_特征字符串, 1) &
+                                            Left(自定义扩展19.Str_特征字符串, 1) & Left(自定义扩展20.Str_特征字符串, 1) & Left(自定义扩展21.Str_特征字符串, 1) &
+                                            Left(自定义扩展22.Str_特征字符串, 1) & Left(自定义扩展23.Str_特征字符串, 1) & Left(自定义扩展24.Str_特征字符串, 1) &
+                                            Left(自定义扩展25.Str_特征字符串, 1) & Left(自定义扩展26.Str_特征字符串, 1) & Left(自定义扩展27.Str_特征字符串, 1) &
+                                            Left(自定义扩展28.Str_特征字符串, 1) & Left(自定义扩展29.Str_特征字符串, 1) & Left(自定义扩展30.Str_特征字符串, 1)
             ' 42 is the number of custom categories, 12 basic plus 30 extended, at one character
             ' each. The threshold therefore tests whether every category contributed a character.
             If Len(Str_全部自定义特征字符串首字) < 42 Then
                 ' Each category whose first character compares equal to "" gets the placeholder
                 ' marker "无". The 42 checks are independent, so several categories can be changed
                 ' in one pass.
-                If 自定义1.Str_特征字符串(0) = "" Then
+                If Left(自定义1.Str_特征字符串, 1) = "" Then
                     自定义1.Str_特征字符串 = "无"
                 End If
-                If 自定义2.Str_特征字符串(0) = "" Then
+                If Left(自定义2.Str_特征字符串, 1) = "" Then
                     自定义2.Str_特征字符串 = "无"
                 End If
-                If 自定义3.Str_特征字符串(0) = "" Then
+                If Left(自定义3.Str_特征字符串, 1) = "" Then
                     自定义3.Str_特征字符串 = "无"
                 End If
-                If 自定义4.Str_特征字符串(0) = "" Then
+                If Left(自定义4.Str_特征字符串, 1) = "" Then
                     自定义4.Str_特征字符串 = "无"
                 End If
-                If 自定义5.Str_特征字符串(0) = "" Then
+                If Left(自定义5.Str_特征字符串, 1) = "" Then
                     自定义5.Str_特征字符串 = "无"
                 End If
-                If 自定义6.Str_特征字符串(0) = "" Then
+                If Left(自定义6.Str_特征字符串, 1) = "" Then
                     自定义6.Str_特征字符串 = "无"
                 End If
-                If 自定义7.Str_特征字符串(0) = "" Then
+                If Left(自定义7.Str_特征字符串, 1) = "" Then
                     自定义7.Str_特征字符串 = "无"
                 End If
-                If 自定义8.Str_特征字符串(0) = "" Then
+                If Left(自定义8.Str_特征字符串, 1) = "" Then
                     自定义8.Str_特征字符串 = "无"
                 End If
-                If 自定义9.Str_特征字符串(0) = "" Then
+                If Left(自定义9.Str_特征字符串, 1) = "" Then
                     自定义9.Str_特征字符串 = "无"
                 End If
-                If 自定义10.Str_特征字符串(0) = "" Then
+                If Left(自定义10.Str_特征字符串, 1) = "" Then
                     自定义10.Str_特征字符串 = "无"
                 End If
-                If 自定义11.Str_特征字符串(0) = "" Then
+                If Left(自定义11.Str_特征字符串, 1) = "" Then
                     自定义11.Str_特征字符串 = "无"
                 End If
-                If 自定义12.Str_特征字符串(0) = "" Then
+                If Left(自定义12.Str_特征字符串, 1) = "" Then
                     自定义12.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展1.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展1.Str_特征字符串, 1) = "" Then
                     自定义扩展1.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展2.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展2.Str_特征字符串, 1) = "" Then
                     自定义扩展2.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展3.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展3.Str_特征字符串, 1) = "" Then
                     自定义扩展3.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展4.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展4.Str_特征字符串, 1) = "" Then
                     自定义扩展4.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展5.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展5.Str_特征字符串, 1) = "" Then
                     自定义扩展5.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展6.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展6.Str_特征字符串, 1) = "" Then
                     自定义扩展6.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展7.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展7.Str_特征字符串, 1) = "" Then
                     自定义扩展7.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展8.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展8.Str_特征字符串, 1) = "" Then
                     自定义扩展8.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展9.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展9.Str_特征字符串, 1) = "" Then
                     自定义扩展9.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展10.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展10.Str_特征字符串, 1) = "" Then
                     自定义扩展10.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展11.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展11.Str_特征字符串, 1) = "" Then
                     自定义扩展11.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展12.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展12.Str_特征字符串, 1) = "" Then
                     自定义扩展12.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展13.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展13.Str_特征字符串, 1) = "" Then
                     自定义扩展13.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展14.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展14.Str_特征字符串, 1) = "" Then
                     自定义扩展14.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展15.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展15.Str_特征字符串, 1) = "" Then
                     自定义扩展15.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展16.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展16.Str_特征字符串, 1) = "" Then
                     自定义扩展16.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展17.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展17.Str_特征字符串, 1) = "" Then
                     自定义扩展17.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展18.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展18.Str_特征字符串, 1) = "" Then
                     自定义扩展18.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展19.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展19.Str_特征字符串, 1) = "" Then
                     自定义扩展19.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展20.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展20.Str_特征字符串, 1) = "" Then
                     自定义扩展20.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展21.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展21.Str_特征字符串, 1) = "" Then
                     自定义扩展21.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展22.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展22.Str_特征字符串, 1) = "" Then
                     自定义扩展22.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展23.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展23.Str_特征字符串, 1) = "" Then
                     自定义扩展23.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展24.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展24.Str_特征字符串, 1) = "" Then
                     自定义扩展24.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展25.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展25.Str_特征字符串, 1) = "" Then
                     自定义扩展25.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展26.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展26.Str_特征字符串, 1) = "" Then
                     自定义扩展26.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展27.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展27.Str_特征字符串, 1) = "" Then
                     自定义扩展27.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展28.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展28.Str_特征字符串, 1) = "" Then
                     自定义扩展28.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展29.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展29.Str_特征字符串, 1) = "" Then
                     自定义扩展29.Str_特征字符串 = "无"
                 End If
-                If 自定义扩展30.Str_特征字符串(0) = "" Then
+                If Left(自定义扩展30.Str_特征字符串, 1) = "" Then
                     自定义扩展30.Str_特征字符串 = "无"
                 End If
                 ' Rebuilt after the placeholders are filled in, so the index reflects the
                 ' corrected marker texts. The order matches the first build, which keeps character
                 ' positions stable.
-                Me.Str_全部自定义特征字符串首字 = 自定义1.Str_特征字符串(0) & 自定义2.Str_特征字符串(0) & 自定义3.Str_特征字符串(0) &
-                                                自定义4.Str_特征字符串(0) & 自定义5.Str_特征字符串(0) & 自定义6.Str_特征字符串(0) &
-                                                自定义7.Str_特征字符串(0) & 自定义8.Str_特征字符串(0) & 自定义9.Str_特征字符串(0) &
-                                                自定义10.Str_特征字符串(0) & 自定义11.Str_特征字符串(0) & 自定义12.Str_特征字符串(0) &
-                                                自定义扩展1.Str_特征字符串(0) & 自定义扩展2.Str_特征字符串(0) & 自定义扩展3.Str_特征字符串(0) &
-                                                自定义扩展4.Str_特征字符串(0) & 自定义扩展5.Str_特征字符串(0) & 自定义扩展6.Str_特征字符串(0) &
-                                                自定义扩展7.Str_特征字符串(0) & 自定义扩展8.Str_特征字符串(0) & 自定义扩展9.Str_特征字符串(0) &
-                                                自定义扩展10.Str_特征字符串(0) & 自定义扩展11.Str_特征字符串(0) & 自定义扩展12.Str_特征字符串(0) &
-                                                自定义扩展13.Str_特征字符串(0) & 自定义扩展14.Str_特征字符串(0) & 自定义扩展15.Str_特征字符串(0) &
-                                                自定义扩展16.Str_特征字符串(0) & 自定义扩展17.Str_特征字符串(0) & 自定义扩展18.Str_特征字符串(0) &
-                                                自定义扩展19.Str_特征字符串(0) & 自定义扩展20.Str_特征字符串(0) & 自定义扩展21.Str_特征字符串(0) &
-                                                自定义扩展22.Str_特征字符串(0) & 自定义扩展23.Str_特征字符串(0) & 自定义扩展24.Str_特征字符串(0) &
-                                                自定义扩展25.Str_特征字符串(0) & 自定义扩展26.Str_特征字符串(0) & 自定义扩展27.Str_特征字符串(0) &
-                                                自定义扩展28.Str_特征字符串(0) & 自定义扩展29.Str_特征字符串(0) & 自定义扩展30.Str_特征字符串(0)
+                Me.Str_全部自定义特征字符串首字 = Left(自定义1.Str_特征字符串, 1) & Left(自定义2.Str_特征字符串, 1) & Left(自定义3.Str_特征字符串, 1) &
+                                                Left(自定义4.Str_特征字符串, 1) & Left(自定义5.Str_特征字符串, 1) & Left(自定义6.Str_特征字符串, 1) &
+                                                Left(自定义7.Str_特征字符串, 1) & Left(自定义8.Str_特征字符串, 1) & Left(自定义9.Str_特征字符串, 1) &
+                                                Left(自定义10.Str_特征字符串, 1) & Left(自定义11.Str_特征字符串, 1) & Left(自定义12.Str_特征字符串, 1) &
+                                                Left(自定义扩展1.Str_特征字符串, 1) & Left(自定义扩展2.Str_特征字符串, 1) & Left(自定义扩展3.Str_特征字符串, 1) &
+                                                Left(自定义扩展4.Str_特征字符串, 1) & Left(自定义扩展5.Str_特征字符串, 1) & Left(自定义扩展6.Str_特征字符串, 1) &
+                                                Left(自定义扩展7.Str_特征字符串, 1) & Left(自定义扩展8.Str_特征字符串, 1) & Left(自定义扩展9.Str_特征字符串, 1) &
+                                                Left(自定义扩展10.Str_特征字符串, 1) & Left(自定义扩展11.Str_特征字符串, 1) & Left(自定义扩展12.Str_特征字符串, 1) &
+                                                Left(自定义扩展13.Str_特征字符串, 1) & Left(自定义扩展14.Str_特征字符串, 1) & Left(自定义扩展15.Str_特征字符串, 1) &
+                                                Left(自定义扩展16.Str_特征字符串, 1) & Left(自定义扩展17.Str_特征字符串, 1) & Left(自定义扩展18.Str_特征字符串, 1) &
+                                                Left(自定义扩展19.Str_特征字符串, 1) & Left(自定义扩展20.Str_特征字符串, 1) & Left(自定义扩展21.Str_特征字符串, 1) &
+                                                Left(自定义扩展22.Str_特征字符串, 1) & Left(自定义扩展23.Str_特征字符串, 1) & Left(自定义扩展24.Str_特征字符串, 1) &
+                                                Left(自定义扩展25.Str_特征字符串, 1) & Left(自定义扩展26.Str_特征字符串, 1) & Left(自定义扩展27.Str_特征字符串, 1) &
+                                                Left(自定义扩展28.Str_特征字符串, 1) & Left(自定义扩展29.Str_特征字符串, 1) & Left(自定义扩展30.Str_特征字符串, 1)
             End If
         Catch er As Exception
             ' The exception is reported in a system-modal box and then swallowed. The caller

@@ -616,7 +616,7 @@ Partial Public Class ClsSet
                 If cindex > 0 Then
                     .LineSpacing = CSng(mytable.Rows(mindex).Item(cindex)) * 12
                 Else
-                    .LineSpacing = 1
+                    .LineSpacing = 12
                 End If
             End If
 
@@ -733,7 +733,7 @@ Partial Public Class ClsSet
             '添加制表位
             If 格式.Boolean_段落添加制表位 Then
                 ' The tab alignment word, with or without the dialog's "制表位" prefix, is mapped onto
-                ' WdTabAlignment. "竖线" maps to wdAlignTabList and "条" to wdAlignTabBar.
+                ' WdTabAlignment. "竖线" and "条" both map to wdAlignTabBar.
                 Dim mstyle As WdTabAlignment
                 Select Case 格式.Str_段落制表位对齐
                     Case "左对齐", "制表位左对齐"
@@ -745,7 +745,7 @@ Partial Public Class ClsSet
                     Case "小数点", "制表位小数点", "制表位小数点对齐"
                         mstyle = WdTabAlignment.wdAlignTabDecimal
                     Case "竖线", "制表位竖线对齐"
-                        mstyle = WdTabAlignment.wdAlignTabList
+                        mstyle = WdTabAlignment.wdAlignTabBar
                     Case "条", "制表位条对齐"
                         mstyle = WdTabAlignment.wdAlignTabBar
                     Case Else
@@ -764,9 +764,8 @@ Partial Public Class ClsSet
                         ' string, not the last stop added. For example, "5.5,3,9.5" adds 5.5 and
                         ' 9.5, because 9.5 > 3. Sng_段落制表位最大值 ends as the last position added.
                         For n = 0 To UBound(mStr)
-                            ' If an earlier entry is not numeric, CSng on mStr(n - 1) throws at
-                            ' the next numeric entry. For example, "5.5,abc,9.5" adds only 5.5,
-                            ' because the exception ends the loop.
+                            ' An entry after a non-numeric one is added: "5.5,abc,9.5" adds 5.5
+                            ' and 9.5.
                             If IsNumeric(mStr(n)) Then
                                 If n = 0 Then
                                     格式.Sng_段落制表位最大值 = CSng(mStr(n))
@@ -774,7 +773,7 @@ Partial Public Class ClsSet
                                     ' Word Application's CentimetersToPoints, because TabStops.Add
                                     ' takes points. Space is always used as the leader character.
                                     .Add(.Application.CentimetersToPoints(格式.Sng_段落制表位最大值), mstyle, WdTabLeader.wdTabLeaderSpaces)
-                                ElseIf CSng(mStr(n)) > CSng(mStr(n - 1)) Then
+                                ElseIf Not IsNumeric(mStr(n - 1)) OrElse CSng(mStr(n)) > CSng(mStr(n - 1)) Then
                                     格式.Sng_段落制表位最大值 = CSng(mStr(n))
                                     .Add(.Application.CentimetersToPoints(格式.Sng_段落制表位最大值), mstyle, WdTabLeader.wdTabLeaderSpaces)
                                 End If

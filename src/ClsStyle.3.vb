@@ -82,9 +82,10 @@ Partial Public Class ClsStyle
                     ' For custom formats, the first typed character must not appear in the blocked
                     ' list, which is "第图表[(（" plus KeyWords.Str_数字和中文符号.
                     If InStr("第图表[(（" & WFS.KeyWords.Str_数字和中文符号, Me.自定义文本框TextBox.Text(0)) > 0 Then
-                        ' After this message, Str_特征字符串 keeps its previous value. The rest of the
-                        ' settings are still saved and the dialog still closes.
+                        ' After this message nothing is saved and the dialog stays open, so the text
+                        ' can be corrected.
                         MsgBox("第图表[(（" & WFS.KeyWords.Str_数字和中文符号 & " 不能位于自定义字符开头！", MsgBoxStyle.SystemModal)
+                        Exit Sub
                     Else
                         .Public_当前使用的格式.Str_特征字符串 = Me.自定义文本框TextBox.Text
                     End If
@@ -252,13 +253,13 @@ Partial Public Class ClsStyle
             End With
 
         Catch ex As Exception
-            ' Any failure while copying or saving lands here. Afterwards the code still falls
-            ' through to set DialogResult.OK and close the dialog.
+            ' Any failure while copying or saving lands here, and the dialog stays open.
             MsgBox("请打开Word并锁定文档，或者将当前光标位于文字上！" & vbCrLf & ex.Message, MsgBoxStyle.SystemModal)
+            Exit Sub
         End Try
 
-        ' This is reached after a normal run and also after the Catch above. Only the empty-text
-        ' check leaves the dialog open.
+        ' Reached only after a normal run: the empty or refused text and the Catch above leave
+        ' the dialog open.
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub

@@ -359,7 +359,7 @@ Partial Public Class ClsStyle
                     段中不分页CheckBox.Checked = CBool(.KeepTogether)
                     段前分页CheckBox.Checked = CBool(.PageBreakBefore)
                     取消行号CheckBox.Checked = CBool(.NoLineNumber)
-                    取消断字CheckBox.Checked = CBool(.Hyphenation)
+                    取消断字CheckBox.Checked = Not CBool(.Hyphenation)
                     按中文习惯控制首尾字符CheckBox.Checked = CBool(.FarEastLineBreakControl)
                     允许西文在单词中间换行CheckBox.Checked = Not CBool(.WordWrap)
                     允许标点溢出边界CheckBox.Checked = CBool(.HangingPunctuation)

@@ -158,7 +158,7 @@ Partial Public Class ClsStyle
 910:        .KeepTogether = CInt(段中不分页CheckBox.Checked)
 920:        .PageBreakBefore = CInt(段前分页CheckBox.Checked)
 930:        .NoLineNumber = CInt(取消行号CheckBox.Checked)
-940:        .Hyphenation = CInt(取消断字CheckBox.Checked)
+940:        .Hyphenation = CInt(Not 取消断字CheckBox.Checked)
 950:        .FarEastLineBreakControl = CInt(按中文习惯控制首尾字符CheckBox.Checked)
 960:        .WordWrap = CInt(Not 允许西文在单词中间换行CheckBox.Checked)
 970:        .HangingPunctuation = CInt(允许标点溢出边界CheckBox.Checked)
@@ -190,7 +190,7 @@ Partial Public Class ClsStyle
                 Case "制表位居中", "居中" : 段落制表位对齐 = Microsoft.Office.Interop.Word.WdTabAlignment.wdAlignTabCenter
                 Case "制表位右对齐", "右对齐" : 段落制表位对齐 = Microsoft.Office.Interop.Word.WdTabAlignment.wdAlignTabRight
                 Case "制表位小数点对齐", "制表位小数点", "小数点", "小数点对齐" : 段落制表位对齐 = Microsoft.Office.Interop.Word.WdTabAlignment.wdAlignTabDecimal
-                Case "制表位竖线对齐", "竖线", "竖线对齐" : 段落制表位对齐 = Microsoft.Office.Interop.Word.WdTabAlignment.wdAlignTabList
+                Case "制表位竖线对齐", "竖线", "竖线对齐" : 段落制表位对齐 = Microsoft.Office.Interop.Word.WdTabAlignment.wdAlignTabBar
                 Case "制表位条对齐", "条", "条对齐" : 段落制表位对齐 = Microsoft.Office.Interop.Word.WdTabAlignment.wdAlignTabBar
                 ' Case Else makes any free-typed text fall back to left alignment. Every position
                 ' then gets this alignment and a space leader. For example, "2,4.5,abc" is split

@@ -84,7 +84,7 @@ Partial Public Class ClsStyle
             Me.西文字体ComboBox.Text = 选择.Font.NameAscii
             ''下面为段落格式设定
             Dim 段落 As Range = 选择区
-            Dim 段落格式 As Microsoft.Office.Interop.Word.ParagraphFormat = 段落.ParagraphFormat
+            Dim 段落格式 As Microsoft.Office.Interop.Word.ParagraphFormat = 段落.ParagraphFormat.Duplicate
             ''对齐方式
             Select Case 段落格式.Alignment
                 Case WdParagraphAlignment.wdAlignParagraphLeft
@@ -257,7 +257,7 @@ Partial Public Class ClsStyle
             Me.段前分页CheckBox.Checked = 段落格式.PageBreakBefore
             Me.取消行号CheckBox.Checked = 段落格式.NoLineNumber
 
-            Me.取消断字CheckBox.Checked = 段落格式.Hyphenation
+            Me.取消断字CheckBox.Checked = Not CBool(段落格式.Hyphenation)
 
             Me.按中文习惯控制首尾字符CheckBox.Checked = 段落格式.FarEastLineBreakControl
             ' WordWrap is inverted, so that the box means "allow breaking inside Western words".
@@ -295,7 +295,7 @@ Partial Public Class ClsStyle
                             Case WdTabAlignment.wdAlignTabList
                                 sAlign = "制表位竖线对齐"
                             Case WdTabAlignment.wdAlignTabBar
-                                sAlign = "制表位条对齐"
+                                sAlign = "制表位竖线对齐"
                             Case WdTabAlignment.wdAlignTabRight
                                 sAlign = "制表位右对齐"
                             Case Else
@@ -487,7 +487,7 @@ Partial Public Class ClsStyle
                     返回颜色 = System.Drawing.ColorTranslator.FromWin32(选择.Characters.Item(1).Shading.ForegroundPatternColor)
             End Select
             ' A black result is always returned as white.
-            If 返回颜色 = System.Drawing.Color.Black Then 返回颜色 = System.Drawing.Color.White
+            If 返回颜色.ToArgb() = System.Drawing.Color.Black.ToArgb() Then 返回颜色 = System.Drawing.Color.White
             Return 返回颜色
         Catch ex As Exception
             Return System.Drawing.Color.Empty

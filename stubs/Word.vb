@@ -163,6 +163,11 @@ Namespace Microsoft.Office.Interop.Word
         Public Property DisableLineHeightGrid As Integer
         Public Property AutoAdjustRightIndent As Integer
         Public Property TabStops As New TabStops
+
+        ''' <summary>A copy whose settings can change without changing the paragraph's; the tab stops are shared.</summary>
+        Public Function Duplicate() As ParagraphFormat
+            Return DirectCast(MemberwiseClone(), ParagraphFormat)
+        End Function
     End Class
 
     Public Class TabStop

@@ -118,10 +118,14 @@ Public Class DialogTests
         Next
 
         ' 数字_5Ji has a slot and a Word style of its own: its OK leaves 正文处理 as it was.
+        ' Its 竖线 tab stop is Word's bar tab.
         Dim 正文对齐 = WFS.正文处理.Word_Paragraphs.Alignment
         WFS.Public_当前使用的格式 = WFS.数字_5Ji
         运行(Sub(F)
                控件(Of ComboBox)(F, "对齐方式ComboBox").Text = "右对齐"
+               控件(Of CheckBox)(F, "段落添加制表位CheckBox").Checked = True
+               控件(Of ComboBox)(F, "段落制表位位置ComboBox").Text = "3"
+               控件(Of ComboBox)(F, "段落制表位对齐ComboBox").Text = "制表位竖线对齐"
                点击(F, "复制到样式Button")
                Assert.Equal("Wd_数字_5Ji", 控件(Of ComboBox)(F, "选定样式ComboBox").Text)
                点击(F, "OK_Button")
@@ -129,6 +133,7 @@ Public Class DialogTests
         Assert.Equal("正文处理", WFS.正文处理.Name)
         Assert.Equal(正文对齐, WFS.正文处理.Word_Paragraphs.Alignment)
         Assert.Equal(Word.WdParagraphAlignment.wdAlignParagraphRight, WFS.数字_5Ji.Word_Paragraphs.Alignment)
+        Assert.Equal(Word.WdTabAlignment.wdAlignTabBar, WFS.数字_5Ji.Word_Paragraphs.TabStops.Single().Alignment)
     End Sub
 
     <Fact>
@@ -230,6 +235,8 @@ Public Class DialogTests
         范围.ParagraphFormat.OutlineLevel = Word.WdOutlineLevel.wdOutlineLevel2
         范围.ParagraphFormat.CharacterUnitFirstLineIndent = 2
         范围.ParagraphFormat.TabStops.Add(WFS.oWORD.CentimetersToPoints(3), Word.WdTabAlignment.wdAlignTabDecimal)
+        范围.ParagraphFormat.LineUnitBefore = 0.5F : 范围.ParagraphFormat.SpaceBefore = 6
+        范围.ParagraphFormat.LineUnitAfter = 1 : 范围.ParagraphFormat.SpaceAfter = 3
         WFS.oWORD.Selection.Range = 范围
         运行(Sub(F)
                点击(F, "文中提取Button")
@@ -248,7 +255,29 @@ Public Class DialogTests
             Assert.Equal(2, .Word_Paragraphs.CharacterUnitFirstLineIndent)
             Assert.Equal("3", .Str_段落制表位位置)
             Assert.Equal("制表位小数点对齐", .Str_段落制表位对齐)
+            Assert.Equal(0.5F, .Word_Paragraphs.LineUnitBefore)
         End With
+        ' The document's own spacing is only read.
+        Assert.Equal({6.0F, 3.0F}, {范围.ParagraphFormat.SpaceBefore, 范围.ParagraphFormat.SpaceAfter})
+    End Sub
+
+    <Fact>
+    Public Sub 取消断字_is_ticked_where_hyphenation_is_off()
+        WFS.中文_第X章.Word_Paragraphs.Hyphenation = -1
+        Dim 范围 As New Word.Range With {.Text = "第一章 总则"}
+        范围.Font = New Word.Font With {.Name = FontFamily.GenericSerif.Name, .Size = 12}
+        范围.ParagraphFormat.Hyphenation = 0
+        WFS.oWORD.Selection.Range = 范围
+        Dim 勾选 As New List(Of Boolean)
+        运行(Sub(F)
+               Dim 取消断字 As CheckBox = 控件(Of CheckBox)(F, "取消断字CheckBox")
+               勾选.Add(取消断字.Checked)
+               点击(F, "文中提取Button")
+               勾选.Add(取消断字.Checked)
+               点击(F, "OK_Button")
+           End Sub)
+        Assert.Equal({False, True}, 勾选.ToArray())
+        Assert.Equal(0, WFS.中文_第X章.Word_Paragraphs.Hyphenation)
     End Sub
 
     <Fact>
@@ -265,8 +294,12 @@ Public Class DialogTests
                    选色.ContextMenuStrip.Items(项).PerformClick()
                    颜色.Add(选色.Color.ToArgb())
                Next
+               ' A black character gives white.
+               范围.Font.Color = RGB(0, 0, 0)
+               选色.ContextMenuStrip.Items("字体颜色ToolStripMenuItem").PerformClick()
+               颜色.Add(选色.Color.ToArgb())
            End Sub)
-        Assert.Equal({Color.Red.ToArgb(), Color.Yellow.ToArgb(), Color.Green.ToArgb(), Color.Blue.ToArgb()}, 颜色.ToArray())
+        Assert.Equal({Color.Red.ToArgb(), Color.Yellow.ToArgb(), Color.Green.ToArgb(), Color.Blue.ToArgb(), Color.White.ToArgb()}, 颜色.ToArray())
     End Sub
 
     <Fact>

@@ -7,7 +7,7 @@ Public Class PresetDb3Tests
     Private Shared ReadOnly 预设字段 As FieldInfo() = GetType(ClsSet).GetFields().Where(Function(f) f.FieldType Is GetType(Struct_自定义格式)).ToArray()
     ''' <summary>The dialog's tab alignment texts and the Word alignment each stands for.</summary>
     Private Shared ReadOnly 对齐 As String() = {"制表位左对齐", "制表位居中", "制表位右对齐", "制表位小数点", "制表位竖线对齐"}
-    Private Shared ReadOnly 制表位 As Word.WdTabAlignment() = {0, 1, 2, 3, 6}
+    Private Shared ReadOnly 制表位 As Word.WdTabAlignment() = {0, 1, 2, 3, 4}
 
     ''' <summary>
     ''' Presets loaded from a Style table of names only (every value a default), then every one
@@ -133,21 +133,30 @@ Public Class PresetDb3Tests
 
     ''' <summary>
     ''' A table that lacks columns takes 最快's other reader; the tab columns after the missing ones,
-    ''' with the dialog's alignment texts, still load.
+    ''' with the dialog's alignment texts, still load. Without its spacing columns a preset has no
+    ''' space before or after and, under a multiple rule, single spacing (12 pt); an empty custom
+    ''' marker becomes 无.
     ''' </summary>
     <Fact>
     Public Sub 最快DB3所有字体段落格式加载_reads_a_table_without_some_columns_as_普通_does()
         Dim 文件 As String = 临时文件("style.db3")
         Dim 源 As ClsSet = 改过的设置()
         源.DB3所有字体段落格式保存(文件)
-        执行SQL(文件, "ALTER TABLE Style DROP COLUMN Boolean_英文标题")
-        执行SQL(文件, "ALTER TABLE Style DROP COLUMN Boolean_向上检测1个段落")
+        For Each 列 In {"Boolean_英文标题", "Boolean_向上检测1个段落", "段前间距磅", "段后间距磅", "行距"}
+            执行SQL(文件, "ALTER TABLE Style DROP COLUMN " & 列)
+        Next
+        执行SQL(文件, "UPDATE Style SET Str_特征字符串 = '' WHERE 名称 = ?", "自定义1")
         Dim 普通 As ClsSet = 新设置(), 最快 As ClsSet = 新设置()
         普通.普通DB3所有字体段落格式加载(文件)
         最快.最快DB3所有字体段落格式加载(文件)
         Assert.Equal(摘要(普通), 摘要(最快))
         Assert.Equal(源.中文_第X章.Str_段落制表位位置, 最快.中文_第X章.Str_段落制表位位置)
         Assert.Equal(False, 最快.中文_第X章.Boolean_英文标题)
+        Dim 段落 = 已改预设(最快).Select(Function(f) CType(f.GetValue(最快), Struct_自定义格式).Word_Paragraphs)
+        Assert.All(段落, Sub(p) Assert.Equal(0, p.SpaceBefore + p.SpaceAfter))
+        Assert.All(段落.Where(Function(p) p.LineSpacingRule = Word.WdLineSpacing.wdLineSpaceMultiple), Sub(p) Assert.Equal(12, p.LineSpacing))
+        Assert.Equal("无", 最快.自定义1.Str_特征字符串)
+        Assert.Equal("无特", 最快.Str_全部自定义特征字符串首字.Substring(0, 2))
     End Sub
 
     <Fact>
