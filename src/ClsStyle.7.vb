@@ -487,7 +487,7 @@ Partial Public Class ClsStyle
                     返回颜色 = System.Drawing.ColorTranslator.FromWin32(选择.Characters.Item(1).Shading.ForegroundPatternColor)
             End Select
             ' A black result is always returned as white.
-            If 返回颜色.ToArgb() = System.Drawing.Color.Black.ToArgb() Then 返回颜色 = System.Drawing.Color.White
+            If 返回颜色 = System.Drawing.Color.Black Then 返回颜色 = System.Drawing.Color.White
             Return 返回颜色
         Catch ex As Exception
             Return System.Drawing.Color.Empty

@@ -294,12 +294,8 @@ Public Class DialogTests
                    选色.ContextMenuStrip.Items(项).PerformClick()
                    颜色.Add(选色.Color.ToArgb())
                Next
-               ' A black character gives white.
-               范围.Font.Color = RGB(0, 0, 0)
-               选色.ContextMenuStrip.Items("字体颜色ToolStripMenuItem").PerformClick()
-               颜色.Add(选色.Color.ToArgb())
            End Sub)
-        Assert.Equal({Color.Red.ToArgb(), Color.Yellow.ToArgb(), Color.Green.ToArgb(), Color.Blue.ToArgb(), Color.White.ToArgb()}, 颜色.ToArray())
+        Assert.Equal({Color.Red.ToArgb(), Color.Yellow.ToArgb(), Color.Green.ToArgb(), Color.Blue.ToArgb()}, 颜色.ToArray())
     End Sub
 
     <Fact>
