@@ -1,779 +1,285 @@
-Imports WdFlySet.Ks_Wodr
-
+Imports System.Drawing
+Imports Microsoft.Office.Interop
+Imports Microsoft.Office.Interop.Word
+Imports Microsoft.Office.Interop.Excel
+Imports Microsoft.Office.Interop.PowerPoint
 Partial Public Class ClsSet
+#Region "WdFlySet.ClsSet内部全局参数"
+    Public oWORD As Word.Application
+    Public W0 As Word.Document
+    Public Doc_BatChk As Word.Document
+
+    Public oXL As Excel.Application
+    Public xlWB As Excel.Workbook
+    Public xlWS As Excel.Worksheet
+    Public xlWD As Excel.Worksheet
+    Public xlRang As Excel.Range
+    Public oPPT As Microsoft.Office.Interop.PowerPoint.Application
+    ''''===========================================================
+    Public UserPermis As Struct_User
+    Public PreviousObj As Struct_Previous
     ''' <summary>
-    ''' 读取并校正本地参数,szdir="C:\WdFlySet\Setting.db3"
+    ''' These counters start at 0, and the Boolean flags below start at False, because none of these
+    ''' fields has an initializer and 初始化_所有原始参数 sets none of them.
     ''' </summary>
-    Public Sub DB3读取参数_企业化设置(ByVal dir As String)
-        ' A missing settings file is created empty before connecting, so the open below succeeds.
-        ' A file made here has no Com table, so the check further down returns without loading
-        ' anything.
-        If Not IO.File.Exists(dir) Then Data.SQLite.SQLiteConnection.CreateFile(dir)
-        ' The path is joined straight after "Data Source=" to form the connection string. The same
-        ' connection serves both the table check and the adapter fill.
-        Using x As New Data.SQLite.SQLiteConnection("Data Source=" & dir) '打开新数据库
-        ' A newly constructed connection starts closed, so this test passes and the connection is
-        ' opened before any command runs.
-        If x.State <> ConnectionState.Open Then x.Open()
-        Using n As New Data.SQLite.SQLiteCommand '创建执行数据库语句
-        ' The command is bound to this connection and serves the sqlite_master lookup. Its text is
-        ' then replaced before the data adapter takes over reading.
-        n.Connection = x
-        '-----------------检查Com表
-        n.CommandText = "SELECT name FROM sqlite_master WHERE  name='Com'"
-        ' ExecuteScalar returns the first column of the first row, or Nothing when sqlite_master
-        ' lists no object named Com. CStr passes that Nothing through, and the next test catches
-        ' it.
-        Dim aa As String = CStr(n.ExecuteScalar)
-        If aa = Nothing Then '不存在Com表
-            ' Returning here leaves every property of C_企业化设置 exactly as it was before the call.
-            ' Defaults are written only once the table is known to exist, so a missing table never
-            ' resets anything.
-            Return
-        End If
-        '----------------------------------
-        '************************读取数据***************************
-        n.CommandText = "SELECT *  FROM    Com"
-        ' The adapter runs its own SELECT over the already open connection and pulls every column
-        ' and row of Com into memory in one pass.
-        Using sd As New Data.SQLite.SQLiteDataAdapter("select * from  Com", x)
-        Dim ds_Com As New Data.DataSet
-        ' The filled table is given the name "Com" inside the DataSet, and that name is what the
-        ' Tables lookup on the next lines relies on.
-        sd.Fill(ds_Com, "Com")
-        Dim dt_Com As New Data.DataTable
-        dt_Com = ds_Com.Tables("Com")
-        ' col is shared by every setting below. Each block reassigns it before testing, so an
-        ' index found for one column never leaks into the next.
-        Dim col As Integer
-        '************************Com***************************
-        col = get_db3value(dt_Com, "用户信息")
-        ' Every setting follows the same pattern. get_db3value gives an index for the named
-        ' column, and only an index above zero counts as found; zero or a negative result selects
-        ' the built-in default. Values come only from the first row. If the Com table has no rows,
-        ' Rows(0) raises an exception, which leaves the method unless a Try block surrounds the
-        ' read.
-        If col > 0 Then
-            ' ToString turns whatever the cell holds into text, so this text setting never depends
-            ' on the column's stored type.
-            C_企业化设置.用户信息 = dt_Com.Rows(0).Item(col).ToString
-        Else
-            C_企业化设置.用户信息 = "充值请关注微信公众号：DocToolDemo"
-        End If
-        ' The Try block has three outcomes. If the 用户标志 column is found, it is used. If not, the
-        ' column 子公司名称 is read instead. If that read fails as well, the Catch supplies the fixed
-        ' file name.
-        Try
-            col = get_db3value(dt_Com, "用户标志")
-            If col > 0 Then
-                C_企业化设置.用户标志 = dt_Com.Rows(0).Item(col).ToString
-            Else
-                ' The fallback index goes to Item without the above-zero test used elsewhere, so
-                ' whatever get_db3value returns is used as given. An index outside the table's
-                ' columns throws and lands in the Catch.
-                C_企业化设置.用户标志 = dt_Com.Rows(0).Item(get_db3value(dt_Com, "子公司名称")).ToString
-            End If
-        Catch
-            ' Any exception in this block ends here, including one from an empty Com table. So
-            ' whenever this block runs, 用户标志 receives a value.
-            C_企业化设置.用户标志 = "样例软件工作室微信.jpg"
-        End Try
-        col = get_db3value(dt_Com, "用户名称")
-        If col > 0 Then
-            C_企业化设置.用户名称 = dt_Com.Rows(0).Item(col).ToString
-        Else
-            C_企业化设置.用户名称 = "样例软件工作室"
-        End If
-        ' This block has the same three-way shape as the 用户标志 one: it tries 参数名称 first, then the
-        ' column 项目名称, and falls back to the fixed default on any exception.
-        Try
-            col = get_db3value(dt_Com, "参数名称")
-            If col > 0 Then
-                C_企业化设置.参数名称 = dt_Com.Rows(0).Item(col).ToString
-            Else
-                C_企业化设置.参数名称 = dt_Com.Rows(0).Item(get_db3value(dt_Com, "项目名称")).ToString
-            End If
-        Catch
-            C_企业化设置.参数名称 = "默认参数_示例单位2016.db3"
-        End Try
-        col = get_db3value(dt_Com, "Boolean_是否开启选定区域")
-        If col > 0 Then
-            ' Unlike the text settings, this read has no ToString. The raw cell object is handed
-            ' straight to the property, and any conversion is left to the property's declared
-            ' type.
-            C_企业化设置.Boolean_是否开启选定区域 = dt_Com.Rows(0).Item(col)
-        Else
-            ' Defaults differ per option. This switch falls back to False, but most switches below
-            ' fall back to True, so a table that lacks a column does not mean the feature is off.
-            C_企业化设置.Boolean_是否开启选定区域 = False
-        End If
-        col = get_db3value(dt_Com, "Boolean_是否开启修改格式")
-        If col > 0 Then
-            C_企业化设置.Boolean_是否开启修改格式 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.Boolean_是否开启修改格式 = True
-        End If
-        col = get_db3value(dt_Com, "Boolean_是否开启增值功能")
-        If col > 0 Then
-            C_企业化设置.Boolean_是否开启增值功能 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.Boolean_是否开启增值功能 = True
-        End If
+    Public Cout_PB As Integer
+    Public Cout_BAT As Integer
+    Public Cout_Par As Integer
+    Public Cout_SelectPos As Integer
+    Public Word_Ver As Integer
+    Public Doc_Text As String
+    Public Doc_StrTitle As String
+    Public Str_MidText As String
+    Public Str_随机字符 As String
+    ''' <summary>
+    ''' Declared without bounds, so the array is Nothing rather than empty until it is assigned or
+    ''' ReDim'd, and reading its Length or an element before that throws.
+    ''' </summary>
+    Public Str_文件队列() As String
+    Public Str_保留页眉内容 As String
+    Public Str_保留页脚内容 As String
+    Public Bol_RockMod As Boolean
+    Public Bol_NetMod As Boolean
+    Public Bol_开启选定区域 As Boolean
+    Public Bol_开启提示信息滚动 As Boolean
+    Public Bol_开启Wrod刷新 As Boolean
+    Public Bol_自定义123被修改 As Boolean
+    Public Bol_提示或特殊标识颜色 As Boolean
+    Public Chk_限于选定区域 As Boolean
+    Public Chk_限于向下处理 As Boolean
+    Public Chk_嵌入图形 As Boolean
+    Public Chk_批量处理 As Boolean
+    Public Chk_清除提示颜色 As Boolean
+    Public Chk_格式设置 As Boolean
+    Public Chk_典型编号已经开始 As Boolean
+    Public Chk_表格列表显示信息 As Boolean
+    Public Chk_自动编号 As Boolean
+    Public Chk_Word2007以上版本 As Boolean
+    Public Chk_一键处理 As Boolean
+    Public Chk_大纲修复 As Boolean
+    Public Chk_所有标题排版 As Boolean
+    Public Chk_主要标题排版 As Boolean
+    Public Chk_生成纠错报告 As Boolean
+    Public Chk_表格内标题排版 As Boolean
+    Public Chk_Valid As Boolean
+    Public Chk_Run As Boolean
+    Public Chk_ExcelPPT As Boolean
+    Public Fus_A As Boolean
+    Public Fus_B As Boolean
+    Public Fus_C As Boolean
+    Public Fus_D As Boolean
+    '封面  首部 尾部页码
+    Public 页眉页脚_封面 As Struct_页眉页脚
+    Public 页眉页脚_非特定节前部 As Struct_页眉页脚
+    Public 页眉页脚_第1章 As Struct_页眉页脚
+    Public 页眉页脚_第2到X章 As Struct_页眉页脚
+    Public 页眉页脚_非特定节中部 As Struct_页眉页脚
 
-        ' The five 清除空格 switches all default to True. A Com table written without these columns
-        ' therefore loads all five as enabled.
-        col = get_db3value(dt_Com, "清除空格_包括制表符")
-        If col > 0 Then
-            C_企业化设置.清除空格_包括制表符 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.清除空格_包括制表符 = True
-        End If
-        col = get_db3value(dt_Com, "清除空格_包括表格内")
-        If col > 0 Then
-            C_企业化设置.清除空格_包括表格内 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.清除空格_包括表格内 = True
-        End If
-        col = get_db3value(dt_Com, "清除空格_包括段落尾部")
-        If col > 0 Then
-            C_企业化设置.清除空格_包括段落尾部 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.清除空格_包括段落尾部 = True
-        End If
-        col = get_db3value(dt_Com, "清除空格_段首全角数字转化为半角数字")
-        If col > 0 Then
-            C_企业化设置.清除空格_段首全角数字转化为半角数字 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.清除空格_段首全角数字转化为半角数字 = True
-        End If
-        col = get_db3value(dt_Com, "清除空格_段首特殊符号统一")
-        If col > 0 Then
-            C_企业化设置.清除空格_段首特殊符号统一 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.清除空格_段首特殊符号统一 = True
-        End If
+    Public 页眉页脚_非特定节尾部 As Struct_页眉页脚
+    Public 页眉页脚_清空 As Struct_页眉页脚
+    Public 页眉页脚_首部节1 As Struct_页眉页脚
+    Public 页眉页脚_首部节2 As Struct_页眉页脚
+    Public 页眉页脚_首部节3 As Struct_页眉页脚
+    Public 页眉页脚_首部节4 As Struct_页眉页脚
+    Public 页眉页脚_首部节5 As Struct_页眉页脚
+    Public 页眉页脚_尾部节1 As Struct_页眉页脚
+    Public 页眉页脚_尾部节2 As Struct_页眉页脚
+    Public 页眉页脚_尾部节3 As Struct_页眉页脚
+    Public 页眉页脚_尾部节4 As Struct_页眉页脚
+    Public 页眉页脚_尾部节5 As Struct_页眉页脚
+    Public 页眉页脚_类型 As E_公司
+    ''' <summary>
+    ''' Each of these fields has the same name as its enum type. With no initializer, each holds the
+    ''' enum's zero value until assigned, whether or not the enum defines a member equal to zero.
+    ''' </summary>
+    Public E_格式_全文格式设置方式 As E_格式_全文格式设置方式
+    Public E_格式_手动排版设置模式 As E_格式_手动排版设置模式
+    Public E_格式_自动排版设置模式 As E_格式_自动排版设置模式
 
-        ' The three text-check switches are each read from their own column, and none is derived
-        ' from another. A stored value in one does not set the other two.
-        col = get_db3value(dt_Com, "一键处理_检查隐藏或白色文字")
-        If col > 0 Then
-            C_企业化设置.一键处理_检查隐藏或白色文字 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_检查隐藏或白色文字 = True
-        End If
-        col = get_db3value(dt_Com, "一键处理_检查隐藏文字")
-        If col > 0 Then
-            C_企业化设置.一键处理_检查隐藏文字 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_检查隐藏文字 = True
-        End If
-        col = get_db3value(dt_Com, "一键处理_检查白色文字")
-        If col > 0 Then
-            C_企业化设置.一键处理_检查白色文字 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_检查白色文字 = True
-        End If
-        '----------
-        col = get_db3value(dt_Com, "一键处理_空段落清除")
-        ' 空段落清除 defaults to False, while its two companion settings below default to 1. Without
-        ' stored values, the count and the character setting are still loaded even though the
-        ' switch itself is off.
-        If col > 0 Then
-            C_企业化设置.一键处理_空段落清除 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_空段落清除 = False
-        End If
-        col = get_db3value(dt_Com, "一键处理_空段落保留数量")
-        If col > 0 Then
-            ' Worked case: if get_db3value reports index 7 for 空段落保留数量, the cell at index 7 of the
-            ' first row is used. If it reports 0, the value becomes 1 whatever the table holds.
-            C_企业化设置.一键处理_空段落保留数量 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_空段落保留数量 = 1
-        End If
-        col = get_db3value(dt_Com, "一键处理_空段落判断字符")
-        If col > 0 Then
-            C_企业化设置.一键处理_空段落判断字符 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_空段落判断字符 = 1
-        End If
+    Public E_格式_文首标题设置模式 As E_格式_文首标题设置模式
+    Public E_格式_参与排版段落类型 As E_格式_参与排版段落类型
+    Public E_格式_样式处理方式 As E_格式_样式处理方式
+    ''' <summary>
+    ''' Only ClsSet itself can raise this event with RaiseEvent. Other objects can only attach
+    ''' handlers, and raising it with no handler attached does nothing.
+    ''' </summary>
+    Public Event Event_参数加载 As Event_参数加载EventHandler
 
-        ' Floating-to-inline conversion defaults to False. Clearing comments and accepting
-        ' revisions below both default to True.
-        col = get_db3value(dt_Com, "一键处理_浮动式图形转嵌入式图形")
-        If col > 0 Then
-            C_企业化设置.一键处理_浮动式图形转嵌入式图形 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_浮动式图形转嵌入式图形 = False
-        End If
-        col = get_db3value(dt_Com, "一键处理_清除批注")
-        If col > 0 Then
-            C_企业化设置.一键处理_清除批注 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_清除批注 = True
-        End If
-        col = get_db3value(dt_Com, "一键处理_接受修订")
-        If col > 0 Then
-            C_企业化设置.一键处理_接受修订 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_接受修订 = True
-        End If
+    Public 样式板_格式1 As Struct_格式板
+    Public 样式板_格式2 As Struct_格式板
+    Public 样式板_格式3 As Struct_格式板
+    Public 样式板_格式4 As Struct_格式板
+    Public 样式板_格式5 As Struct_格式板
+    Public 样式板_格式6 As Struct_格式板
+    Public 样式板_格式7 As Struct_格式板
+    Public 样式板_格式8 As Struct_格式板
+    Public 样式板_格式9 As Struct_格式板
+    Public 样式板_表格格式1 As Struct_格式板
+    Public 样式板_表格格式2 As Struct_格式板
+    Public 样式板_表格格式3 As Struct_格式板
+    Public C_工具 As Struct_工具
+    Public C_R3 As Struct_R3
+    Public C_处理过程 As Struct_处理过程
+    Public C_编号检查 As Struct_编号检查
+    Public C_选择区域 As Struct_选择区域
+    Public E_当前公司 As E_公司
+    Public Temp_自动格式刷选择编号 As Struct_选择编号
+    ''' <summary>
+    ''' The colour defaults are instance field initializers, so every new ClsSet receives this
+    ''' palette, and because they are not Const they can be changed at run time. Some values repeat:
+    ''' Col_重要颜色 and Col_下标颜色 are both Red, and Col_2级大纲颜色 and Col_表格颜色 are both Green. A mark in
+    ''' one of those colours therefore does not by itself show which case produced it.
+    ''' </summary>
+    Public Col_警告颜色 As Color = Color.Fuchsia
+    Public Col_默认颜色 As Color = Color.Black
+    Public Col_重要颜色 As Color = Color.Red
+    Public Col_未处理颜色 As Color = Color.DarkSlateGray
+    Public Col_忽略颜色 As Color = Color.DarkGray
+    '============================================================================================
+    '       显示提示颜色
+    '============================================================================================
 
-        ' 域转文本 and its table and non-table scopes are stored in separate columns, each defaulting
-        ' to True, so any combination of the three can be loaded.
-        col = get_db3value(dt_Com, "一键处理_域转文本")
-        If col > 0 Then
-            C_企业化设置.一键处理_域转文本 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_域转文本 = True
-        End If
-        col = get_db3value(dt_Com, "一键处理_域转文本_表格")
-        If col > 0 Then
-            C_企业化设置.一键处理_域转文本_表格 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_域转文本_表格 = True
-        End If
-        col = get_db3value(dt_Com, "一键处理_域转文本_非表格")
-        If col > 0 Then
-            C_企业化设置.一键处理_域转文本_非表格 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_域转文本_非表格 = True
-        End If
-        col = get_db3value(dt_Com, "一键处理_域转文本_wdField类型")
-        If col > 0 Then
-            C_企业化设置.一键处理_域转文本_wdField类型 = dt_Com.Rows(0).Item(col).ToString
-        Else
-            C_企业化设置.一键处理_域转文本_wdField类型 = String.Empty
-        End If
+    Public Col_上标颜色 As Color = Color.Lime
+    Public Col_下标颜色 As Color = Color.Red
+    Public Col_斜体颜色 As Color = Color.Yellow
+    Public Col_加粗颜色 As Color = Color.Teal
+    Public Col_下划线颜色 As Color = Color.Olive
+    Public Col_居中颜色 As Color = Color.Purple
+    Public Col_右对齐颜色 As Color = Color.Gray
+    '================================================颜色设置
+    Public Col_1级大纲颜色 As Color = Color.DarkRed
+    Public Col_2级大纲颜色 As Color = Color.Green
+    Public Col_3级大纲颜色 As Color = Color.Blue
+    Public Col_公式颜色 As Color = Color.Turquoise
+    Public Col_域颜色 As Color = Color.LightGray
+    Public Col_图形颜色 As Color = Color.DarkBlue
+    Public Col_表格颜色 As Color = Color.Green
+    '==========================================================第一类收费项目背景颜色设置
+    Public Col_第一类收费项目背景 As Color = Color.FromArgb(255, 48, 199, 108)
+    '==========================================================第一类收费项目字体颜色设置
+    Public Col_第一类收费项目字体 As Color = Color.White
+    '==========================================================第二类收费项目背景颜色设置
+    Public Col_第二类收费项目背景 As Color = Color.Thistle
 
-        ' Clearing separators and clearing paragraph-edge spaces default on. The code-detection
-        ' exception defaults off, so without stored values leading spaces are cleared even in
-        ' code-like text.
-        col = get_db3value(dt_Com, "一键处理_清除分隔符")
-        If col > 0 Then
-            C_企业化设置.一键处理_清除分隔符 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_清除分隔符 = True
-        End If
-        col = get_db3value(dt_Com, "一键处理_清除段首尾空格")
-        If col > 0 Then
-            C_企业化设置.一键处理_清除段首尾空格 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_清除段首尾空格 = True
-        End If
-        col = get_db3value(dt_Com, "一键处理_疑似程序代码时不清除段首空格")
-        If col > 0 Then
-            C_企业化设置.一键处理_疑似程序代码时不清除段首空格 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_疑似程序代码时不清除段首空格 = False
-        End If
+#End Region
+#Region "WdFlySet.ClsSet常量"
+    Public Const StrConst_软件网址 As String = "http://www.software-site.example/"
+    Public Const StrConst_锁定段落 As String = "^&时锁定段落"
+    ''' <summary>
+    ''' A VB array bound of 120 gives 121 elements, indices 0 through 120, each starting at 0.
+    ''' </summary>
+    Private Style_字段索引(120) As Integer
+#End Region
 
-        col = get_db3value(dt_Com, "一键处理_自动排版设置模式")
-        If col > 0 Then
-            ' The stored mode is taken as text, and the default is the enum member's name produced
-            ' by ToString. Both paths therefore give the property a member name rather than the
-            ' enum's numeric value.
-            C_企业化设置.一键处理_自动排版设置模式 = dt_Com.Rows(0).Item(col).ToString
-        Else
-            C_企业化设置.一键处理_自动排版设置模式 = E_格式_自动排版设置模式.默认模式.ToString
-        End If
-        col = get_db3value(dt_Com, "一键处理_文首标题设置模式")
-        If col > 0 Then
-            C_企业化设置.一键处理_文首标题设置模式 = dt_Com.Rows(0).Item(col).ToString
-        Else
-            ' The title mode follows the same text form; its default is the name of the member
-            ' 定制首部标题_无.
-            C_企业化设置.一键处理_文首标题设置模式 = E_格式_文首标题设置模式.定制首部标题_无.ToString
-        End If
-
-        col = get_db3value(dt_Com, "一键处理_处理前清除所有大纲级别设置")
-        If col > 0 Then
-            C_企业化设置.一键处理_处理前清除所有大纲级别设置 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_处理前清除所有大纲级别设置 = False
-        End If
-        ' The numbering conversion switch and its table and non-table scopes are loaded
-        ' independently, all defaulting to True. No check ties the scopes to the main switch.
-        col = get_db3value(dt_Com, "一键处理_自动编号转文本编号")
-        If col > 0 Then
-            C_企业化设置.一键处理_自动编号转文本编号 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_自动编号转文本编号 = True
-        End If
-        col = get_db3value(dt_Com, "一键处理_自动编号转文本编号_表格")
-        If col > 0 Then
-            C_企业化设置.一键处理_自动编号转文本编号_表格 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_自动编号转文本编号_表格 = True
-        End If
-        col = get_db3value(dt_Com, "一键处理_自动编号转文本编号_非表格")
-        If col > 0 Then
-            C_企业化设置.一键处理_自动编号转文本编号_非表格 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_自动编号转文本编号_非表格 = True
-        End If
-        col = get_db3value(dt_Com, "一键处理_修正图文框")
-        If col > 0 Then
-            C_企业化设置.一键处理_修正图文框 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_修正图文框 = True
-        End If
-        ' 全文处理 and 从当前位置开始处理 both default to False, and 编号开始前不做处理 defaults to True. The three are
-        ' read separately, with no consistency check between them.
-        col = get_db3value(dt_Com, "一键处理_全文处理")
-        If col > 0 Then
-            C_企业化设置.一键处理_全文处理 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_全文处理 = False
-        End If
-        col = get_db3value(dt_Com, "一键处理_编号开始前不做处理")
-        If col > 0 Then
-            C_企业化设置.一键处理_编号开始前不做处理 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_编号开始前不做处理 = True
-        End If
-        col = get_db3value(dt_Com, "一键处理_从当前位置开始处理")
-        If col > 0 Then
-            C_企业化设置.一键处理_从当前位置开始处理 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_从当前位置开始处理 = False
-        End If
-
-        ' The layout steps for body, paragraphs, tables, inline graphics, page setup, footnotes
-        ' and contents default on. Floating graphics and header/footer setup default off.
-        col = get_db3value(dt_Com, "一键处理_清除并设置正文格式")
-        If col > 0 Then
-            C_企业化设置.一键处理_清除并设置正文格式 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_清除并设置正文格式 = True
-        End If
-        col = get_db3value(dt_Com, "一键处理_段落排版")
-        If col > 0 Then
-            C_企业化设置.一键处理_段落排版 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_段落排版 = True
-        End If
-        col = get_db3value(dt_Com, "一键处理_表格排版")
-        If col > 0 Then
-            C_企业化设置.一键处理_表格排版 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_表格排版 = True
-        End If
-        col = get_db3value(dt_Com, "一键处理_嵌入式图形排版")
-        If col > 0 Then
-            C_企业化设置.一键处理_嵌入式图形排版 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_嵌入式图形排版 = True
-        End If
-        col = get_db3value(dt_Com, "一键处理_浮动式图形排版")
-        If col > 0 Then
-            C_企业化设置.一键处理_浮动式图形排版 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_浮动式图形排版 = False
-        End If
-        col = get_db3value(dt_Com, "一键处理_页面设置")
-        If col > 0 Then
-            C_企业化设置.一键处理_页面设置 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_页面设置 = True
-        End If
-        col = get_db3value(dt_Com, "一键处理_设置脚注")
-        If col > 0 Then
-            C_企业化设置.一键处理_设置脚注 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_设置脚注 = True
-        End If
-        col = get_db3value(dt_Com, "一键处理_设置目录")
-        If col > 0 Then
-            C_企业化设置.一键处理_设置目录 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_设置目录 = True
-        End If
-        col = get_db3value(dt_Com, "一键处理_设置页眉页脚")
-        If col > 0 Then
-            C_企业化设置.一键处理_设置页眉页脚 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.一键处理_设置页眉页脚 = False
-        End If
-
-        ' Among the separator options, section and page breaks default on, while column breaks,
-        ' line breaks and table content default off. The two keep-separator switches default on.
-        col = get_db3value(dt_Com, "分隔符处理_分节符")
-        If col > 0 Then
-            C_企业化设置.分隔符处理_分节符 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.分隔符处理_分节符 = True
-        End If
-        col = get_db3value(dt_Com, "分隔符处理_分页符")
-        If col > 0 Then
-            C_企业化设置.分隔符处理_分页符 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.分隔符处理_分页符 = True
-        End If
-        col = get_db3value(dt_Com, "分隔符处理_分栏符")
-        If col > 0 Then
-            C_企业化设置.分隔符处理_分栏符 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.分隔符处理_分栏符 = False
-        End If
-        col = get_db3value(dt_Com, "分隔符处理_换行符")
-        If col > 0 Then
-            C_企业化设置.分隔符处理_换行符 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.分隔符处理_换行符 = False
-        End If
-        col = get_db3value(dt_Com, "分隔符处理_包括表格内")
-        If col > 0 Then
-            C_企业化设置.分隔符处理_包括表格内 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.分隔符处理_包括表格内 = False
-        End If
-        col = get_db3value(dt_Com, "分隔符处理_不清除标题前合理的分隔符")
-        If col > 0 Then
-            C_企业化设置.分隔符处理_不清除标题前合理的分隔符 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.分隔符处理_不清除标题前合理的分隔符 = True
-        End If
-        col = get_db3value(dt_Com, "分隔符处理_不清除断开续前节的分隔符")
-        If col > 0 Then
-            C_企业化设置.分隔符处理_不清除断开续前节的分隔符 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.分隔符处理_不清除断开续前节的分隔符 = True
-        End If
-
-        ' Among the contents options, only the main contents and the custom format default on.
-        ' Figure and table lists, odd-page start, hyperlinks, abstract detection and
-        ' insert-at-cursor default off.
-        col = get_db3value(dt_Com, "插入目录_主目录")
-        If col > 0 Then
-            C_企业化设置.插入目录_主目录 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.插入目录_主目录 = True
-        End If
-        col = get_db3value(dt_Com, "插入目录_图目录")
-        If col > 0 Then
-            C_企业化设置.插入目录_图目录 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.插入目录_图目录 = False
-        End If
-        col = get_db3value(dt_Com, "插入目录_表目录")
-        If col > 0 Then
-            C_企业化设置.插入目录_表目录 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.插入目录_表目录 = False
-        End If
-        col = get_db3value(dt_Com, "插入目录_目录格式随标题")
-        If col > 0 Then
-            C_企业化设置.插入目录_自定义目录格式 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.插入目录_自定义目录格式 = True
-        End If
-        col = get_db3value(dt_Com, "插入目录_主目录开始于奇数页")
-        If col > 0 Then
-            C_企业化设置.插入目录_主目录开始于奇数页 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.插入目录_主目录开始于奇数页 = False
-        End If
-        col = get_db3value(dt_Com, "插入目录_目录包含超级链接")
-        If col > 0 Then
-            C_企业化设置.插入目录_目录包含超级链接 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.插入目录_目录包含超级链接 = False
-        End If
-        col = get_db3value(dt_Com, "插入目录_检测摘要或关键字")
-        If col > 0 Then
-            C_企业化设置.插入目录_检测摘要或关键字 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.插入目录_检测摘要或关键字 = False
-        End If
-        col = get_db3value(dt_Com, "插入目录_节位置")
-        If col > 0 Then
-            C_企业化设置.插入目录_节位置 = dt_Com.Rows(0).Item(col)
-        Else
-            ' 节位置 falls back to the number 1. A stored value is taken from the cell as is, without
-            ' ToString.
-            C_企业化设置.插入目录_节位置 = 1
-        End If
-        col = get_db3value(dt_Com, "插入目录_直接在当前位置插入目录")
-        If col > 0 Then
-            C_企业化设置.插入目录_直接在当前位置插入目录 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.插入目录_直接在当前位置插入目录 = False
-        End If
-        col = get_db3value(dt_Com, "插入目录_进入主目录的大纲级别")
-        If col > 0 Then
-            C_企业化设置.插入目录_进入主目录的大纲级别 = dt_Com.Rows(0).Item(col)
-        Else
-            ' The three outline levels fall back to 3, 5 and 6 respectively. Each is read from its
-            ' own column, so a stored main-contents level does not shift the figure or table
-            ' levels.
-            C_企业化设置.插入目录_进入主目录的大纲级别 = 3
-        End If
-        col = get_db3value(dt_Com, "插入目录_图目录的大纲级别")
-        If col > 0 Then
-            C_企业化设置.插入目录_图目录的大纲级别 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.插入目录_图目录的大纲级别 = 5
-        End If
-        col = get_db3value(dt_Com, "插入目录_表目录的大纲级别")
-        If col > 0 Then
-            C_企业化设置.插入目录_表目录的大纲级别 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.插入目录_表目录的大纲级别 = 6
-        End If
-        col = get_db3value(dt_Com, "插入目录_使用目次")
-        If col > 0 Then
-            C_企业化设置.插入目录_使用目次 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.插入目录_使用目次 = False
-        End If
-        '-----------------------------------
-        col = get_db3value(dt_Com, "纠错报告_标准数字编号检查")
-        ' In the 纠错报告 group, the standard and general letter-numbering checks default to False.
-        ' The other numbering checks default to True.
-        If col > 0 Then
-            C_企业化设置.纠错报告_标准数字编号检查 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.纠错报告_标准数字编号检查 = True
-        End If
-        col = get_db3value(dt_Com, "纠错报告_标准字母编号检查")
-        If col > 0 Then
-            C_企业化设置.纠错报告_标准字母编号检查 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.纠错报告_标准字母编号检查 = False
-        End If
-        col = get_db3value(dt_Com, "纠错报告_图表编号检查")
-        If col > 0 Then
-            C_企业化设置.纠错报告_图表编号检查 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.纠错报告_图表编号检查 = True
-        End If
-        col = get_db3value(dt_Com, "纠错报告_中文编号检查")
-        If col > 0 Then
-            C_企业化设置.纠错报告_中文编号检查 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.纠错报告_中文编号检查 = True
-        End If
-        col = get_db3value(dt_Com, "纠错报告_一般数字编号检查")
-        If col > 0 Then
-            C_企业化设置.纠错报告_一般数字编号检查 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.纠错报告_一般数字编号检查 = True
-        End If
-        col = get_db3value(dt_Com, "纠错报告_一般字母编号检查")
-        If col > 0 Then
-            C_企业化设置.纠错报告_一般字母编号检查 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.纠错报告_一般字母编号检查 = False
-        End If
-        col = get_db3value(dt_Com, "纠错报告_重复标点")
-        If col > 0 Then
-            C_企业化设置.纠错报告_重复标点 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.纠错报告_重复标点 = True
-        End If
-        col = get_db3value(dt_Com, "纠错报告_重复标点内容")
-        If col > 0 Then
-            ' Character lists are read with ToString, so any stored content becomes text. The
-            ' default string sets full-width and half-width forms of the same marks side by side.
-            C_企业化设置.纠错报告_重复标点内容 = dt_Com.Rows(0).Item(col).ToString
-        Else
-            C_企业化设置.纠错报告_重复标点内容 = "：:。．.、，,；;"
-        End If
-        ' The repeated-paragraph check defaults on, but its table scope defaults off. Without
-        ' stored values, only paragraphs outside tables are compared.
-        col = get_db3value(dt_Com, "纠错报告_重复段落")
-        If col > 0 Then
-            C_企业化设置.纠错报告_重复段落 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.纠错报告_重复段落 = True
-        End If
-        col = get_db3value(dt_Com, "纠错报告_重复段落包括表格")
-        If col > 0 Then
-            C_企业化设置.纠错报告_重复段落包括表格 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.纠错报告_重复段落包括表格 = False
-        End If
-        col = get_db3value(dt_Com, "纠错报告_AA型叠字")
-        If col > 0 Then
-            C_企业化设置.纠错报告_AA型叠字 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.纠错报告_AA型叠字 = True
-        End If
-        col = get_db3value(dt_Com, "纠错报告_ABAB型叠字")
-        If col > 0 Then
-            C_企业化设置.纠错报告_ABAB型叠字 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.纠错报告_ABAB型叠字 = True
-        End If
-        col = get_db3value(dt_Com, "纠错报告_AABB型叠字")
-        If col > 0 Then
-            C_企业化设置.纠错报告_AABB型叠字 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.纠错报告_AABB型叠字 = True
-        End If
-        col = get_db3value(dt_Com, "纠错报告_数字间半角统一")
-        If col > 0 Then
-            C_企业化设置.纠错报告_数字间半角统一 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.纠错报告_数字间半角统一 = True
-        End If
-        col = get_db3value(dt_Com, "纠错报告_字母间半角统一")
-        If col > 0 Then
-            C_企业化设置.纠错报告_字母间半角统一 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.纠错报告_字母间半角统一 = True
-        End If
-        col = get_db3value(dt_Com, "纠错报告_汉字前后全角统一")
-        If col > 0 Then
-            C_企业化设置.纠错报告_汉字前后全角统一 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.纠错报告_汉字前后全角统一 = True
-        End If
-        col = get_db3value(dt_Com, "纠错报告_段落首部全角统一")
-        If col > 0 Then
-            C_企业化设置.纠错报告_段落首部全角统一 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.纠错报告_段落首部全角统一 = True
-        End If
-        col = get_db3value(dt_Com, "纠错报告_主要标点符号前后有空格提示")
-        If col > 0 Then
-            C_企业化设置.纠错报告_主要标点符号前后有空格提示 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.纠错报告_主要标点符号前后有空格提示 = True
-        End If
-        col = get_db3value(dt_Com, "纠错报告_段落首尾有疑似错误标点提示")
-        If col > 0 Then
-            C_企业化设置.纠错报告_段落首尾有疑似错误标点提示 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.纠错报告_段落首尾有疑似错误标点提示 = True
-        End If
-        col = get_db3value(dt_Com, "纠错报告_半角符号前不是英文字符提示")
-        If col > 0 Then
-            C_企业化设置.纠错报告_半角符号前不是英文字符提示 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.纠错报告_半角符号前不是英文字符提示 = True
-        End If
-        ' Each 符号值 character set is read from its own column, separate from its switch above. A
-        ' stored set survives when the switch column is missing, and the reverse holds too.
-        col = get_db3value(dt_Com, "纠错报告_数字间半角统一符号值")
-        If col > 0 Then
-            C_企业化设置.纠错报告_数字间半角统一符号值 = dt_Com.Rows(0).Item(col).ToString
-        Else
-            C_企业化设置.纠错报告_数字间半角统一符号值 = "．"
-        End If
-        col = get_db3value(dt_Com, "纠错报告_字母间半角统一符号值")
-        If col > 0 Then
-            C_企业化设置.纠错报告_字母间半角统一符号值 = dt_Com.Rows(0).Item(col).ToString
-        Else
-            C_企业化设置.纠错报告_字母间半角统一符号值 = "；，："
-        End If
-        col = get_db3value(dt_Com, "纠错报告_汉字前后全角统一符号值")
-        If col > 0 Then
-            C_企业化设置.纠错报告_汉字前后全角统一符号值 = dt_Com.Rows(0).Item(col).ToString
-        Else
-            C_企业化设置.纠错报告_汉字前后全角统一符号值 = ";,:.~"
-        End If
-        col = get_db3value(dt_Com, "纠错报告_段落首部全角统一符号值")
-        If col > 0 Then
-            C_企业化设置.纠错报告_段落首部全角统一符号值 = dt_Com.Rows(0).Item(col).ToString
-        Else
-            C_企业化设置.纠错报告_段落首部全角统一符号值 = "()"
-        End If
-        col = get_db3value(dt_Com, "纠错报告_主要标点符号前后有空格提示符号值")
-        If col > 0 Then
-            C_企业化设置.纠错报告_主要标点符号前后有空格提示符号值 = dt_Com.Rows(0).Item(col).ToString
-        Else
-            C_企业化设置.纠错报告_主要标点符号前后有空格提示符号值 = "：:。．.、，,；;~～"
-        End If
-        col = get_db3value(dt_Com, "纠错报告_段落首尾有疑似错误标点提示符号值")
-        If col > 0 Then
-            C_企业化设置.纠错报告_段落首尾有疑似错误标点提示符号值 = dt_Com.Rows(0).Item(col).ToString
-        Else
-            C_企业化设置.纠错报告_段落首尾有疑似错误标点提示符号值 = "、.．，,'~～"
-        End If
-        col = get_db3value(dt_Com, "纠错报告_半角符号前不是英文字符提示符号值")
-        If col > 0 Then
-            C_企业化设置.纠错报告_半角符号前不是英文字符提示符号值 = dt_Com.Rows(0).Item(col).ToString
-        Else
-            C_企业化设置.纠错报告_半角符号前不是英文字符提示符号值 = ";,:.~"
-        End If
-        ' The table and non-table scopes for symbol correction both default to True, so a missing
-        ' column widens rather than narrows the correction.
-        col = get_db3value(dt_Com, "纠错报告_符号修正包括表格区域")
-        If col > 0 Then
-            C_企业化设置.纠错报告_符号修正包括表格区域 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.纠错报告_符号修正包括表格区域 = True
-        End If
-        col = get_db3value(dt_Com, "纠错报告_符号修正包括非表格区域")
-        If col > 0 Then
-            C_企业化设置.纠错报告_符号修正包括非表格区域 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.纠错报告_符号修正包括非表格区域 = True
-        End If
-        col = get_db3value(dt_Com, "清除设置格式_整体格式设置方式")
-        If col > 0 Then
-            ' Read with ToString like the other texts, so an empty (NULL) cell reads as "".
-            C_企业化设置.清除设置格式_整体格式设置方式 = dt_Com.Rows(0).Item(col).ToString
-        Else
-            C_企业化设置.清除设置格式_整体格式设置方式 = E_格式_全文格式设置方式.安全模式_风险低.ToString
-        End If
-        col = get_db3value(dt_Com, "清除设置格式_文档基准格式统一为正文格式")
-        If col > 0 Then
-            C_企业化设置.清除设置格式_文档基准格式统一为正文格式 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.清除设置格式_文档基准格式统一为正文格式 = True
-        End If
-        col = get_db3value(dt_Com, "清除设置格式_重置正文样式")
-        If col > 0 Then
-            C_企业化设置.清除设置格式_重置正文样式 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.清除设置格式_重置正文样式 = True
-        End If
-        ' The font-clearing switches default on for superscript, subscript and italic, and off for
-        ' underline and bold.
-        col = get_db3value(dt_Com, "清除设置格式_字体_上标")
-        If col > 0 Then
-            C_企业化设置.清除设置格式_字体_上标 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.清除设置格式_字体_上标 = True
-        End If
-        col = get_db3value(dt_Com, "清除设置格式_字体_下标")
-        If col > 0 Then
-            C_企业化设置.清除设置格式_字体_下标 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.清除设置格式_字体_下标 = True
-        End If
-        col = get_db3value(dt_Com, "清除设置格式_字体_斜体")
-        If col > 0 Then
-            C_企业化设置.清除设置格式_字体_斜体 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.清除设置格式_字体_斜体 = True
-        End If
-        col = get_db3value(dt_Com, "清除设置格式_字体_下划线")
-        If col > 0 Then
-            C_企业化设置.清除设置格式_字体_下划线 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.清除设置格式_字体_下划线 = False
-        End If
-        col = get_db3value(dt_Com, "清除设置格式_字体_加粗")
-        If col > 0 Then
-            C_企业化设置.清除设置格式_字体_加粗 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.清除设置格式_字体_加粗 = False
-        End If
-        ' Formula highlighting also defaults to False. It is the last option read, and nothing
-        ' else runs after it.
-        col = get_db3value(dt_Com, "清除设置格式_突出显示公式")
-        If col > 0 Then
-            C_企业化设置.清除设置格式_突出显示公式 = dt_Com.Rows(0).Item(col)
-        Else
-            C_企业化设置.清除设置格式_突出显示公式 = False
-        End If
-        End Using
-        End Using
-        End Using
+#Region "初始化原始参数"
+    ''' <summary>
+    ''' Turns both floating-graphic options to False. The layout mode is held as text, set to the
+    ''' literal 不处理 rather than an enum member, so any comparison against it depends on an exact
+    ''' string match.
+    ''' </summary>
+    Private Sub 初始化_图形参数()
+        Me.C_表格与图形处理.浮动式图形_处理文本框内文字 = False
+        Me.C_表格与图形处理.浮动式图形_处理单个浮动式图形 = False
+        Me.C_表格与图形处理.浮动式图形_图形版式 = "不处理"
+    End Sub
+   
+    ''' <summary>
+    ''' Builds each of the first six bullet feature strings as a single character from a fixed code
+    ''' point with ChrW. Each assignment overwrites the earlier value, so calling this again
+    ''' discards any edits made to those six slots.
+    ''' </summary>
+    Private Sub 初始化_项目符号()
+        项目符号1.Str_特征字符串 = ChrW(&HF06C)
+        项目符号2.Str_特征字符串 = ChrW(&HF06E)
+        项目符号3.Str_特征字符串 = ChrW(&HF075)
+        项目符号4.Str_特征字符串 = ChrW(&HF0FC)
+        项目符号5.Str_特征字符串 = ChrW(&HF0D8)
+        项目符号6.Str_特征字符串 = ChrW(&HF0B2)
     End Sub
 
+    ''' <summary>
+    ''' Marks a fixed list of heading, numbering, front-matter, caption and reference formats as
+    ''' shown on the settings screen. It only sets the flag to True and never clears it. A format
+    ''' left out of this list keeps its previous flag, so it stays hidden if it was hidden before.
+    ''' </summary>
+    Private Sub 初始化_格式设置界面()
+        Me.中文_第X篇.Boolean_是否显示 = True
+        Me.中文_第X章.Boolean_是否显示 = True
+        Me.中文_第X节.Boolean_是否显示 = True
+        Me.中文_公式.Boolean_是否显示 = True
+        Me.数字_2Ji.Boolean_是否显示 = True
+        Me.数字_3Ji.Boolean_是否显示 = True
+        Me.数字_4Ji.Boolean_是否显示 = True
+
+        Me.正文处理.Boolean_是否显示 = True
+        Me.数字_2AJi.Boolean_是否显示 = True
+        Me.数字_3AJi.Boolean_是否显示 = True
+        Me.数字_4AJi.Boolean_是否显示 = True
+        Me.数字_123.Boolean_是否显示 = True
+        Me.数字_双圆括号123.Boolean_是否显示 = True
+        Me.数字_单圆括号123.Boolean_是否显示 = True
+        Me.数字_双方括号123.Boolean_是否显示 = True
+        Me.英文_ABC.Boolean_是否显示 = True
+        Me.英文_单圆括号ABC.Boolean_是否显示 = True
+        Me.英文_双方括号ABC.Boolean_是否显示 = True
+        Me.英文_双圆括号ABC.Boolean_是否显示 = True
+        Me.中文_一二三.Boolean_是否显示 = True
+        Me.中文_双圆括号一二三.Boolean_是否显示 = True
+        Me.中文_单圆括号一二三.Boolean_是否显示 = True
+        Me.中文_双方括号一二三.Boolean_是否显示 = True
+        Me.特殊字符_圈123.Boolean_是否显示 = True
+        Me.特殊字符_罗马123.Boolean_是否显示 = True
+        Me.中文_注注释.Boolean_是否显示 = True
+        Me.中文_例示例.Boolean_是否显示 = True
+
+        Me.中文_前言序言引言.Boolean_是否显示 = True
+        Me.中文_目录.Boolean_是否显示 = True
+        Me.中文_附件.Boolean_是否显示 = True
+        Me.中文_无编号中文短段落.Boolean_是否显示 = True
+        Me.中文_段落.Boolean_是否显示 = True
+        Me.中文_摘要.Boolean_是否显示 = True
+        Me.英文_Abstract.Boolean_是否显示 = True
+        Me.英文_KeyWords.Boolean_是否显示 = True
+        Me.中文_关键字.Boolean_是否显示 = True
+
+        Me.中文_表标题.Boolean_是否显示 = True
+        Me.中文_图标题.Boolean_是否显示 = True
+        Me.英文_Tab.Boolean_是否显示 = True
+        Me.英文_Fig.Boolean_是否显示 = True
+        Me.中文_参考文献.Boolean_是否显示 = True
+        Me.中文_作者.Boolean_是否显示 = True
+        Me.中文_资料数据.Boolean_是否显示 = True
+    End Sub
+
+#End Region
+
+
+    ''' <summary>
+    ''' Fills KeyWords with the built-in measure-word list that DB3读取参数_章与节 compares against, and
+    ''' with the digits and Chinese numerals a number can start with, which the dialog refuses as the
+    ''' first character of a custom feature string.
+    ''' </summary>
+    Private Sub 初始化_关键字符串()
+        KeyWords.Str_全部中文量词 = "旦项事道庄门拉车房文群管首支曲石对世平厚度年月日口号串册丘乘下丈丝两举具美包厘刀分列则剂副些匝队陌陔部出个介令份伙件任倍儋卖亩记双发叠节茎莛荮落蓬蔸巡过进通造遍遭尊头套弓引张弯开床座庹帖帧席常幅幢句台只吊合名吨和味响骑间阕宗客家彪层尾届声扎打扣把抛批抔抱拨担抬拃挂挑挺捆掬排捧掐搭提握摊摞撇撮汪泓泡注浔派湾溜滩滴级纸线组绞统绺综缕缗场块坛垛堵堆堂塔墩回团围圈孔贴点煎熟轮转载辆料卷截户所扇炉炷觉斤笔本朵杆束条杯枚枝柄栋架根桄梃样株桩梭桶棵榀槽犋爿片版歇手拳段沓班替股肩脬腔步武瓣秒秩钟钱铢锊铺锤锭锱章盆盏盘眉眼码砣碗磴票罗畈番窝联缶耦粒索累緉般艘竿筥筒筹篇箱簇角重身躯酲起趟面领顶颗顷袭袋"
+        KeyWords.Str_数字和中文符号 = "0123456789０１２３４５６７８９〇零一二三四五六七八九十"
+    End Sub
+    ''' <summary>
+    ''' Runs the four default-filling steps in a fixed order inside one Try block, and an exception
+    ''' in any step skips the steps after it. For example, if 初始化_项目符号 throws, 初始化_格式设置界面 and
+    ''' 初始化_关键字符串 never run, so no display flag is set and KeyWords stays empty, while the graphic
+    ''' settings from the first step stay applied. The error is only shown, not rethrown, so callers
+    ''' cannot tell that initialisation was partial.
+    ''' </summary>
+    Public Sub 初始化_所有原始参数()
+        Try
+            Call 初始化_图形参数()
+            Call 初始化_项目符号()
+            Call 初始化_格式设置界面()
+            Call 初始化_关键字符串()
+        Catch ex As Exception
+            ' SystemModal keeps the box above other windows until it is dismissed. It shows the
+            ' exception text first, then a line feed and the fixed failure notice.
+            MsgBox(ex.Message & vbLf & "初始原始参数失败！", MsgBoxStyle.SystemModal)
+        End Try
+    End Sub
 End Class
