@@ -1,5 +1,3 @@
-Imports WdFlySet.Ks_Wodr
-
 Partial Public Class ClsSet
     ''' <summary>
     ''' 读取并校正本地参数,szdir="C:\WdFlySet\Setting.db3"

@@ -1,6 +1,5 @@
 Imports Word = Microsoft.Office.Interop.Word
 Imports System.Drawing
-Imports Microsoft.Office.Core
 Imports Microsoft.VisualBasic
 Partial Public Class ClsSet
 

@@ -2,9 +2,7 @@ Imports Microsoft.Office.Interop
 Imports Microsoft.Office.Interop.Word
 Imports System
 Imports System.Drawing
-Imports WdFlySet.ClsMain
 Imports System.Windows.Forms
-Imports WdFlySet.ClsPublic
 Partial Public Class ClsSet
     Sub XML所有字体段落格式保存(ByVal dir As String) '获取文档的所有段落格式，写入Xml文件
         Try

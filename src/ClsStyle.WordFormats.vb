@@ -1,7 +1,4 @@
 Imports WdFlySet.ClsStyle
-Imports WdFlySet.Service
-Imports WdFlySet.Const_Renamed
-Imports WdFlySet.Picker.Services
 
 
 Imports Microsoft.VisualBasic.PowerPacks

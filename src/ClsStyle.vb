@@ -1,9 +1,4 @@
 Imports System.Data.SQLite
-Imports Service.BaseClass
-Imports Service.BaseClass.BaseFunction
-Imports Service.BaseClass.StringAndNumber
-Imports Service.BaseClass.SizeAndColor
-Imports Service.BaseClass.Controls
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class ClsStyle

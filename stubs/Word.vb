@@ -185,7 +185,7 @@ Namespace Microsoft.Office.Interop.Word
             End Get
         End Property
 
-        Public Function Add(ByVal Position As Single, Optional ByVal Alignment As Object = Nothing, Optional ByVal Leader As Object = Nothing) As TabStop
+        Public Overloads Function Add(ByVal Position As Single, Optional ByVal Alignment As Object = Nothing, Optional ByVal Leader As Object = Nothing) As TabStop
             Dim t As New TabStop With {.Position = Position, .Alignment = If(Alignment, 0)}
             Dim i As Integer = 0
             While i < Count AndAlso Items(i).Position < Position
