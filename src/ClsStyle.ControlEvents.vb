@@ -1,5 +1,4 @@
 Partial Public Class ClsStyle
-    Inherits System.Windows.Forms.Form
 
 #Region "格式加载事件"
     ''' <summary>

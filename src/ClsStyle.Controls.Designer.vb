@@ -1,5 +1,4 @@
 Partial Class ClsStyle
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents 处理模式TabPage As System.Windows.Forms.TabPage
     Friend WithEvents 段尾标点TextBox As System.Windows.Forms.TextBox

@@ -2,7 +2,6 @@ Imports Microsoft.Office.Interop.Word
 Imports System.ComponentModel
 
 Partial Public Class ClsStyle
-    Inherits System.Windows.Forms.Form
 
 #Region "提取样式"
     ''' <summary>

@@ -1,5 +1,4 @@
 Partial Public Class ClsStyle
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Fills every control of the style dialog from WFS.Public_当前使用的格式, in a fixed order: stored

@@ -1,5 +1,4 @@
 Partial Public Class ClsStyle
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Copies every control on the dialog into the fields of WFS.Public_当前使用的格式, then builds the

@@ -4,7 +4,6 @@ Imports System.Data.SQLite
 Imports Microsoft.Office.Interop.Word
 
 Partial Public Class ClsStyle
-    Inherits System.Windows.Forms.Form
 
 
     ''' <summary>

@@ -1,6 +1,5 @@
 Imports System.Data.SQLite
 Partial Public Class ClsStyle
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     '''名称：字体和段落格式

@@ -4,7 +4,6 @@ Imports WdFlySet.ClsStyle
 Imports Microsoft.VisualBasic.PowerPacks
 
 Partial Public Class ClsStyle
-    Inherits System.Windows.Forms.Form
 
 #Region "格式刷事件"
 
