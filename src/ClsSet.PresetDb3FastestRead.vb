@@ -196,13 +196,13 @@ Partial Public Class ClsSet
                         ' For rules 3 (at least) and 4 (exactly), the stored value is in points
                         ' and used as is. For other rules it is a line multiple converted to
                         ' points at 12 per line, so 1.5 becomes 18.
-                        If .LineSpacingRule = 3 Or .LineSpacingRule = 4 Then
+                        If .LineSpacingRule = WdLineSpacing.wdLineSpaceAtLeast Or .LineSpacingRule = WdLineSpacing.wdLineSpaceExactly Then
                             .LineSpacing = mytable.Rows(Int_i)(Style_字段索引(15))
                         Else
                             .LineSpacing = CSng(mytable.Rows(Int_i)(Style_字段索引(15))) * 12
                         End If
                     Catch
-                        If .LineSpacingRule = 3 Or .LineSpacingRule = 4 Then
+                        If .LineSpacingRule = WdLineSpacing.wdLineSpaceAtLeast Or .LineSpacingRule = WdLineSpacing.wdLineSpaceExactly Then
                             .LineSpacing = 22
                         Else
                             .LineSpacing = 12

@@ -56,7 +56,7 @@ Partial Public Class ClsSet
             ' The rule code is saved first because a reader needs it to interpret the @行距 value
             ' stored next.
             cmd.Parameters.Add("@行距规则", System.Data.DbType.Int64).Value = .LineSpacingRule
-            If .LineSpacingRule = 3 Or .LineSpacingRule = 4 Then '3=最小值   4=固定
+            If .LineSpacingRule = Microsoft.Office.Interop.Word.WdLineSpacing.wdLineSpaceAtLeast Or .LineSpacingRule = Microsoft.Office.Interop.Word.WdLineSpacing.wdLineSpaceExactly Then
                 cmd.Parameters.Add("@行距", System.Data.DbType.Single).Value = .LineSpacing
             Else
                 ' Every other rule stores the spacing divided by 12, so a LineSpacing of 18 is

@@ -48,7 +48,7 @@ Partial Public Class ClsSet
                 Case "|对齐方式:" : Return "分散对齐"
                 Case "|大纲级别:" : Return "正文文本"
                 Case "|文本对齐方式:" : Return "自动"
-                Case "|行距规则:" : Return 5
+                Case "|行距规则:" : Return Word.WdLineSpacing.wdLineSpaceMultiple
                 Case "|Sng_段落小于等于设定字号值:" : Return 10
                 Case "|Sng_段落大于等于设定字号值:" : Return 18
                 Case "|Boolean_是否显示:", "|Boolean_保留上标:", "|Boolean_保留下标:", "|Boolean_保留斜体:" : Return True
@@ -99,8 +99,8 @@ Partial Public Class ClsSet
         Dim 对齐方式 As String, 大纲级别 As String, 行距 As Double
         With 格式.Word_Paragraphs
             If .Alignment = 9999999 Then 对齐方式 = "不处理对齐" Else 对齐方式 = Split("左对齐,居中,右对齐,两端对齐,分散对齐", ",")(.Alignment)
-            If .OutlineLevel = 10 Then 大纲级别 = "正文文本" Else 大纲级别 = "第" & CInt(.OutlineLevel) & "级"
-            If .LineSpacingRule = 3 Or .LineSpacingRule = 4 Then 行距 = .LineSpacing Else 行距 = .LineSpacing / 12
+            If .OutlineLevel = Word.WdOutlineLevel.wdOutlineLevelBodyText Then 大纲级别 = "正文文本" Else 大纲级别 = "第" & CInt(.OutlineLevel) & "级"
+            If .LineSpacingRule = Word.WdLineSpacing.wdLineSpaceAtLeast Or .LineSpacingRule = Word.WdLineSpacing.wdLineSpaceExactly Then 行距 = .LineSpacing Else 行距 = .LineSpacing / 12
             c_参数集合 = c_参数集合 & "|对齐方式:" & 对齐方式 & _
                 "|大纲级别:" & 大纲级别 & _
                 "|字符左缩进:" & .CharacterUnitLeftIndent & _

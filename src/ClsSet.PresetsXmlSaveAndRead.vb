@@ -255,40 +255,40 @@ Partial Public Class ClsSet
             With tempPara
                 Select Case 单个_读取参数_格式(value, "|对齐方式:", 格式)
                     Case "左对齐"
-                        .Alignment = 0
+                        .Alignment = WdParagraphAlignment.wdAlignParagraphLeft
                     Case "居中"
-                        .Alignment = 1
+                        .Alignment = WdParagraphAlignment.wdAlignParagraphCenter
                     Case "右对齐"
-                        .Alignment = 2
+                        .Alignment = WdParagraphAlignment.wdAlignParagraphRight
                     Case "两端对齐"
-                        .Alignment = 3
+                        .Alignment = WdParagraphAlignment.wdAlignParagraphJustify
                     Case "分散对齐"
-                        .Alignment = 4
+                        .Alignment = WdParagraphAlignment.wdAlignParagraphDistribute
                     Case "不处理对齐"
                         .Alignment = 9999999
                 End Select
 
                 Select Case 单个_读取参数_格式(value, "|大纲级别:", 格式)
                     Case "第1级"
-                        .OutlineLevel = 1
+                        .OutlineLevel = WdOutlineLevel.wdOutlineLevel1
                     Case "第2级"
-                        .OutlineLevel = 2
+                        .OutlineLevel = WdOutlineLevel.wdOutlineLevel2
                     Case "第3级"
-                        .OutlineLevel = 3
+                        .OutlineLevel = WdOutlineLevel.wdOutlineLevel3
                     Case "第4级"
-                        .OutlineLevel = 4
+                        .OutlineLevel = WdOutlineLevel.wdOutlineLevel4
                     Case "第5级"
-                        .OutlineLevel = 5
+                        .OutlineLevel = WdOutlineLevel.wdOutlineLevel5
                     Case "第6级"
-                        .OutlineLevel = 6
+                        .OutlineLevel = WdOutlineLevel.wdOutlineLevel6
                     Case "第7级"
-                        .OutlineLevel = 7
+                        .OutlineLevel = WdOutlineLevel.wdOutlineLevel7
                     Case "第8级"
-                        .OutlineLevel = 8
+                        .OutlineLevel = WdOutlineLevel.wdOutlineLevel8
                     Case "第9级"
-                        .OutlineLevel = 9
+                        .OutlineLevel = WdOutlineLevel.wdOutlineLevel9
                     Case "正文文本"
-                        .OutlineLevel = 10
+                        .OutlineLevel = WdOutlineLevel.wdOutlineLevelBodyText
                 End Select
 
                 .CharacterUnitLeftIndent = 单个_读取参数_格式(value, "|字符左缩进:", 格式)
@@ -304,13 +304,13 @@ Partial Public Class ClsSet
                 .SpaceAfter = 单个_读取参数_格式(value, "|段后间距磅:", 格式)
                 .SpaceAfterAuto = 0 '不处理
 
-                .LineSpacingRule = 5 'wdLineSpaceMultiple
+                .LineSpacingRule = WdLineSpacing.wdLineSpaceMultiple
                 .LineUnitBefore = 单个_读取参数_格式(value, "|段前间距:", 格式)
 
                 .LineUnitAfter = 单个_读取参数_格式(value, "|段后间距:", 格式)
                 .LineSpacingRule = 单个_读取参数_格式(value, "|行距规则:", 格式)
 
-                If .LineSpacingRule = 3 Or .LineSpacingRule = 4 Then
+                If .LineSpacingRule = WdLineSpacing.wdLineSpaceAtLeast Or .LineSpacingRule = WdLineSpacing.wdLineSpaceExactly Then
                     .LineSpacing = 单个_读取参数_格式(value, "|行距:", 格式)
                 Else
                     .LineSpacing = CSng(单个_读取参数_格式(value, "|行距:", 格式)) * 12
@@ -336,15 +336,15 @@ Partial Public Class ClsSet
                 .AddSpaceBetweenFarEastAndDigit = 单个_读取参数_格式(value, "|自动调整中文与数字的间距:", 格式)
                 Select Case 单个_读取参数_格式(value, "|文本对齐方式:", 格式)
                     Case "自动"
-                        .BaseLineAlignment = 4
+                        .BaseLineAlignment = WdBaselineAlignment.wdBaselineAlignAuto
                     Case "顶端对齐"
-                        .BaseLineAlignment = 0
+                        .BaseLineAlignment = WdBaselineAlignment.wdBaselineAlignTop
                     Case "居中"
-                        .BaseLineAlignment = 1
+                        .BaseLineAlignment = WdBaselineAlignment.wdBaselineAlignCenter
                     Case "基线对齐"
-                        .BaseLineAlignment = 2
+                        .BaseLineAlignment = WdBaselineAlignment.wdBaselineAlignBaseline
                     Case "底端对齐"
-                        .BaseLineAlignment = 3
+                        .BaseLineAlignment = WdBaselineAlignment.wdBaselineAlignFarEast50
                 End Select
             End With
             格式.Word_Paragraphs = tempPara

@@ -355,7 +355,7 @@ Partial Class ClsStyle
         '章节识别次字TextBox
         '
         Me.章节识别次字TextBox.BackColor = System.Drawing.SystemColors.Info
-        Me.章节识别次字TextBox.Location = New System.Drawing.Point(Const_段落格式上限, 3)
+        Me.章节识别次字TextBox.Location = New System.Drawing.Point(300, 3)
         Me.章节识别次字TextBox.Name = "章节识别次字TextBox"
         Me.章节识别次字TextBox.Size = New System.Drawing.Size(149, 21)
         Me.章节识别次字TextBox.TabIndex = 70

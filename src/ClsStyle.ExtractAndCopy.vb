@@ -5,15 +5,14 @@ Partial Public Class ClsStyle
 
 #Region "提取样式"
     ''' <summary>
-    ''' Works only on the main text story (WdStoryType value 1); headers, footers, footnotes and
+    ''' Works only on the main text story (wdMainTextStory); headers, footers, footnotes and
     ''' text boxes are rejected with a message before anything on the form changes. Font values are
     ''' read from the Selection itself, while paragraph, spacing and tab values are read from the
     ''' range chosen below.
     ''' </summary>
     Private Sub 文中提取_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 文中提取Button.Click
         Try
-            Dim Int_StoryType As Integer = WFS.oWORD.Selection.StoryType
-            If Int_StoryType <> 1 Then
+            If WFS.oWORD.Selection.StoryType <> WdStoryType.wdMainTextStory Then
                 MsgBox("选择的位置必须在正文中！", vbOKOnly + vbSystemModal)
                 Exit Sub
             End If

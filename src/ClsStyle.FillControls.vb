@@ -108,7 +108,7 @@ Partial Public Class ClsStyle
                             序号后空格类型ComboBox.Text = "全角空格"
                         ' Same repeat check as the first case, applied to this case's character; a
                         ' uniform string gets the name written after the loop.
-                        Case Chr(&H9)
+                        Case vbTab
                             For Each ch In .Public_当前使用的格式.Str_序号后空格
                                 If ch <> .Public_当前使用的格式.Str_序号后空格.Chars(0) Then
                                     序号后空格类型ComboBox.Text = .Public_当前使用的格式.Str_序号后空格
@@ -243,10 +243,10 @@ Partial Public Class ClsStyle
                     ' Character units are tried before points. A 2-character left indent shows 2
                     ' with "左(字符)". Failing that, a LeftIndent of 28.35 points goes through
                     ' PointsToCentimeters and shows about 1 with "左(厘米)".
-                    If (.CharacterUnitLeftIndent <> 0) And (.CharacterUnitLeftIndent < 300) Then
+                    If (.CharacterUnitLeftIndent <> 0) And (.CharacterUnitLeftIndent < Const_段落格式上限) Then
                         左缩进NumericUpDown.Value = .CharacterUnitLeftIndent
                         左缩进ComboBox.Text = "左(字符)"
-                    ElseIf (.LeftIndent <> 0) And (.LeftIndent < 300) Then
+                    ElseIf (.LeftIndent <> 0) And (.LeftIndent < Const_段落格式上限) Then
                         左缩进NumericUpDown.Value = WFS.oWORD.PointsToCentimeters(.LeftIndent)
                         左缩进ComboBox.Text = "左(厘米)"
                     End If
@@ -254,10 +254,10 @@ Partial Public Class ClsStyle
                     ' Same qualification rule for the right indent. When neither the character
                     ' value nor the point value qualifies, the number stays 0 and the unit combo
                     ' keeps its previous text.
-                    If (.CharacterUnitRightIndent <> 0) And (.CharacterUnitRightIndent < 300) Then
+                    If (.CharacterUnitRightIndent <> 0) And (.CharacterUnitRightIndent < Const_段落格式上限) Then
                         右缩进NumericUpDown.Value = .CharacterUnitRightIndent
                         右缩进ComboBox.Text = "右(字符)"
-                    ElseIf (.RightIndent <> 0) And (.RightIndent < 300) Then
+                    ElseIf (.RightIndent <> 0) And (.RightIndent < Const_段落格式上限) Then
                         右缩进NumericUpDown.Value = WFS.oWORD.PointsToCentimeters(.RightIndent)
                         右缩进ComboBox.Text = "右(厘米)"
                     End If
@@ -265,7 +265,7 @@ Partial Public Class ClsStyle
                     ' The first-line indent's sign decides the kind of special indent. Positive
                     ' shows "首行缩进" and negative shows "悬挂缩进". 特殊格式度量值 holds the value so the
                     ' hanging case can negate it and display a positive number.
-                    If (.CharacterUnitFirstLineIndent <> 0) And (.CharacterUnitFirstLineIndent < 300) Then
+                    If (.CharacterUnitFirstLineIndent <> 0) And (.CharacterUnitFirstLineIndent < Const_段落格式上限) Then
                         特殊格式度量值 = .CharacterUnitFirstLineIndent
                         特殊格式缩进单位ComboBox.Text = "缩进(字符)"
                         ' The combo text carries the direction, so the spinner always receives a
@@ -282,7 +282,7 @@ Partial Public Class ClsStyle
                             特殊格式ComboBox.Text = "无缩进"
                             特殊格式NumericUpDown.Value = 0
                         End If
-                    ElseIf (.FirstLineIndent <> 0) And (.FirstLineIndent < 300) Then
+                    ElseIf (.FirstLineIndent <> 0) And (.FirstLineIndent < Const_段落格式上限) Then
                         特殊格式度量值 = WFS.oWORD.PointsToCentimeters(.FirstLineIndent)
                         特殊格式缩进单位ComboBox.Text = "缩进(厘米)"
                         ' In the point branch the value is converted to centimetres first, and the
@@ -304,20 +304,20 @@ Partial Public Class ClsStyle
                     '段前距
                     If .SpaceBeforeAuto = True Then
                         段前距ComboBox.Text = "段前自动"
-                    ElseIf (.LineUnitBefore <> 0) And (.LineUnitBefore < 300) Then
+                    ElseIf (.LineUnitBefore <> 0) And (.LineUnitBefore < Const_段落格式上限) Then
                         段前距NumericUpDown.Value = .LineUnitBefore
                         段前距ComboBox.Text = "段前(行)"
-                    ElseIf (.SpaceBefore <> 0) And (.SpaceBefore < 300) Then
+                    ElseIf (.SpaceBefore <> 0) And (.SpaceBefore < Const_段落格式上限) Then
                         段前距NumericUpDown.Value = .SpaceBefore
                         段前距ComboBox.Text = "段前(磅)"
                     End If
                     '段后距
                     If .SpaceAfterAuto = True Then
                         段后距ComboBox.Text = "段后自动"
-                    ElseIf (.LineUnitAfter <> 0) And (.LineUnitAfter < 300) Then
+                    ElseIf (.LineUnitAfter <> 0) And (.LineUnitAfter < Const_段落格式上限) Then
                         段后距NumericUpDown.Value = .LineUnitAfter
                         段后距ComboBox.Text = "段后(行)"
-                    ElseIf (.SpaceAfter <> 0) And (.SpaceAfter < 300) Then
+                    ElseIf (.SpaceAfter <> 0) And (.SpaceAfter < Const_段落格式上限) Then
                         段后距NumericUpDown.Value = .SpaceAfter
                         段后距ComboBox.Text = "段后(磅)"
                     End If
