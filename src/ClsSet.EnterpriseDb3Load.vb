@@ -39,8 +39,7 @@ Partial Public Class ClsSet
         ' The filled table is given the name "Com" inside the DataSet, and that name is what the
         ' Tables lookup on the next lines relies on.
         sd.Fill(ds_Com, "Com")
-        Dim dt_Com As New Data.DataTable
-        dt_Com = ds_Com.Tables("Com")
+        Dim dt_Com As Data.DataTable = ds_Com.Tables("Com")
         ' col is shared by every setting below. Each block reassigns it before testing, so an
         ' index found for one column never leaks into the next.
         Dim col As Integer

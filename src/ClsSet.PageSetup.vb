@@ -55,9 +55,8 @@ Partial Public Class ClsSet
                 Using adapter As SQLiteDataAdapter = New SQLiteDataAdapter("select * from Page", Con)
                 ds = New DataSet
                 ' Fill stores the result under the name "Page" inside ds, and that name is the key
-                ' used to fetch the table two lines later.
+                ' used to fetch the table on the next line.
                 adapter.Fill(ds, "Page")
-                dt = New DataTable
                 dt = ds.Tables("Page")
                 'A4_竖
                 Dim aa As Integer = get_db3value(dt, "A4竖向_纸张高度")

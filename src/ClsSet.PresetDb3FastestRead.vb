@@ -256,7 +256,7 @@ Partial Public Class ClsSet
                                 ' far: "2,4,3,6" adds 2, 4 and 6. An entry after a non-numeric
                                 ' one is added, so "2,x,5" adds 2 and 5. Sng_段落制表位最大值 ends
                                 ' as the last position added.
-                                For i As Integer = 0 To CInt(UBound(s_Array, 1))
+                                For i As Integer = 0 To UBound(s_Array, 1)
                                     If IsNumeric(s_Array(i)) = True Then
                                         If i = 0 Then
                                             格式.Sng_段落制表位最大值 = s_Array(i)

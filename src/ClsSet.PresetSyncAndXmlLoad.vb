@@ -428,13 +428,6 @@ Partial Public Class ClsSet
         ' A single Try covers every load. The first 提取结构 call that throws ends the method at that
         ' point and also skips the 中文_表标题 adjustment below.
         Try
-
-            Try
-
-
-            Catch
-            End Try
-
             段落样式加载前_统一读取样式名称()
 
             中文_段落 = 提取结构(dir, 中文_段落)

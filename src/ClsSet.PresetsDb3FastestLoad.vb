@@ -43,12 +43,11 @@ Partial Public Class ClsSet
             ' because = on text uses SQLite's default binary collation.
             cmd.CommandText = "SELECT name FROM sqlite_master WHERE  name='Style'"
             ' ExecuteScalar gives Nothing when no row matches. Convert.ToString turns that into an
-            ' empty string, so No ends up holding either the matched name or an empty string.
-            Dim No = Convert.ToString(cmd.ExecuteScalar) '返回的是第一行第一列！！！
+            ' empty string, so the check below sees either the matched name or an empty string.
             ' In Visual Basic, = between a String and Nothing treats Nothing as an empty string.
             ' The method therefore leaves here exactly when the lookup found no object named
             ' Style, before any style field is touched.
-            If No = Nothing Then Exit Sub
+            If Convert.ToString(cmd.ExecuteScalar) = Nothing Then Exit Sub '返回的是第一行第一列！！！
 
             cmd.CommandText = "SELECT *  FROM    Style"
             ' The adapter runs its own SELECT over the open connection and pulls the entire table
@@ -62,9 +61,7 @@ Partial Public Class ClsSet
             ' fetch it from DS. If the database table has no rows, Fill still builds the table
             ' with its columns, and the readers receive an empty table rather than Nothing.
             ADP.Fill(DS, "Style")
-            Dim B_sheet As New DataTable
-
-            B_sheet = DS.Tables("Style")
+            Dim B_sheet As DataTable = DS.Tables("Style")
 
             Try
                 ' DataTable.Rows.Find needs a primary key, and a key lets lookups by 名称 use the
@@ -524,8 +521,8 @@ Partial Public Class ClsSet
                 公文_图标题 = 加快DB3单个字体段落样式读取(B_sheet, 公文_图标题)
             End If
             正文处理不加粗 = 正文处理
-            正文处理不加粗.Word_font = 读取Word字体格式(正文处理.Font_中文字体, 正文处理.Color_颜色, 正文处理.Str_Font_西文字体, 正文处理)
-            正文处理不加粗.Word_font.Bold = 0
+            正文处理不加粗.Word_Font = 读取Word字体格式(正文处理.Font_中文字体, 正文处理.Color_颜色, 正文处理.Str_Font_西文字体, 正文处理)
+            正文处理不加粗.Word_Font.Bold = 0
             ' A formula paragraph whose stored rule is an exact line height is switched to
             ' one-and-a-half line spacing. In Word, exact spacing clips any content taller than
             ' the fixed height, so a built-up formula could be cut off. For example, a stored rule

@@ -151,7 +151,6 @@ Partial Public Class ClsSet
             Using dp
             ds = New DataSet
             dp.Fill(ds, "Style")
-            SetTable = New DataTable
             SetTable = ds.Tables("Style")
             Try
                 ' Setting the key fails if the 名称 column is absent or if its values are duplicated
@@ -371,7 +370,7 @@ Partial Public Class ClsSet
             ' box. The box gives the exception text and asks the user to open the document in
             ' Word, not WPS, and to lock it. Presets read before the failure keep their new
             ' values.
-            MsgBox((ex.Message & vbLf & "普通DB3所有字体段落格式加载失败，确保已经用Word打开要处理的文档（不支持WPS打开），并锁定文档，问题持续请联系www.docstyle.example！"), MsgBoxStyle.SystemModal)
+            MsgBox(ex.Message & vbLf & "普通DB3所有字体段落格式加载失败，确保已经用Word打开要处理的文档（不支持WPS打开），并锁定文档，问题持续请联系www.docstyle.example！", MsgBoxStyle.SystemModal)
         End Try
     End Sub
 

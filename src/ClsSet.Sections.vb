@@ -53,8 +53,7 @@ Partial Public Class ClsSet
             Using Da1 = New SQLite.SQLiteDataAdapter("select * from Section", conn)
             Dim DS1 = New DataSet()
             Da1.Fill(DS1, "Section")
-            Dim DTtable1 As New DataTable()
-            DTtable1 = DS1.Tables("Section")
+            Dim DTtable1 As DataTable = DS1.Tables("Section")
             ' Each setting follows the same pattern: look up the column, take Rows(0) at that
             ' position when the result is above zero, otherwise assign the default.
             Dim ID As Integer = get_db3value(DTtable1, "篇识别首字")

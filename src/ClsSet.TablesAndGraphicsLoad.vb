@@ -62,10 +62,7 @@ Partial Public Class ClsSet
             da.Fill(ds, "TandF")
 
             '获取表格TandF中的所有数据
-            Dim dt_TandF As New DataTable
-            ' From here on dt_TandF refers to the filled table, and the empty DataTable created on
-            ' the line above is replaced by it.
-            dt_TandF = ds.Tables("TandF")
+            Dim dt_TandF As DataTable = ds.Tables("TandF")
 
             ' Index is reused by every lookup. Each get_db3value call overwrites it, so each one
             ' must come directly before the Select that reads it.

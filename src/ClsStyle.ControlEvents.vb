@@ -190,8 +190,7 @@ Partial Public Class ClsStyle
     ''' new maximum of 8, then sets it to 1.
     ''' </summary>
     Private Sub 行距_ComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles 行距ComboBox.SelectedIndexChanged
-        Dim Trc_Str As String = 行距ComboBox.SelectedItem.ToString
-        Select Case Trc_Str
+        Select Case 行距ComboBox.SelectedItem.ToString
             ' Fixed and minimum spacing are in points, from 0 to 1200.
             Case "固定值"
                 '磅

@@ -81,8 +81,7 @@ Partial Public Class ClsStyle
             ' held in the picker.
             Me.西文字体ComboBox.Text = 选择.Font.NameAscii
             ''下面为段落格式设定
-            Dim 段落 As Range = 选择区
-            Dim 段落格式 As Microsoft.Office.Interop.Word.ParagraphFormat = 段落.ParagraphFormat.Duplicate
+            Dim 段落格式 As Microsoft.Office.Interop.Word.ParagraphFormat = 选择区.ParagraphFormat.Duplicate
             ''对齐方式
             Select Case 段落格式.Alignment
                 Case WdParagraphAlignment.wdAlignParagraphLeft

@@ -479,18 +479,15 @@ Partial Public Class ClsStyle
                     Case &HF06C, &HF06E, &HF075, &HF0FC, &HF0D8, &HF0B2
                         ' The Font type converter parses a "family,size" string into a Font
                         ' object, here a 9-point font.
-                        Dim fc As System.ComponentModel.TypeConverter = System.ComponentModel.TypeDescriptor.GetConverter(GetType(Font))
-                        自定义文本框TextBox.Font = fc.ConvertFromString("Wingdings,9pt")
+                        自定义文本框TextBox.Font = System.ComponentModel.TypeDescriptor.GetConverter(GetType(Font)).ConvertFromString("Wingdings,9pt")
                     ' When a code point appears in more than one Case list, Select Case runs only
                     ' the first matching case.
                     Case &HF0B0, &HF0A2, &HF0B2, &HF0B7
-                        Dim fc As System.ComponentModel.TypeConverter = System.ComponentModel.TypeDescriptor.GetConverter(GetType(Font))
-                        自定义文本框TextBox.Font = fc.ConvertFromString("Symbol,9pt")
+                        自定义文本框TextBox.Font = System.ComponentModel.TypeDescriptor.GetConverter(GetType(Font)).ConvertFromString("Symbol,9pt")
                     ' A Case can mix single values and an inclusive range. Both &H246A and &H2473
                     ' match, as does everything between them.
                     Case &HFFED, &H246A To &H2473
-                        Dim fc As System.ComponentModel.TypeConverter = System.ComponentModel.TypeDescriptor.GetConverter(GetType(Font))
-                        自定义文本框TextBox.Font = fc.ConvertFromString("MS Mincho,9pt")
+                        自定义文本框TextBox.Font = System.ComponentModel.TypeDescriptor.GetConverter(GetType(Font)).ConvertFromString("MS Mincho,9pt")
                 End Select
                 ' This second Style_Index pass runs after the first one. Header, footer, footnote
                 ' and endnote styles, already moved to the second tab above, also get the

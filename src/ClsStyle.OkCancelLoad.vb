@@ -276,46 +276,10 @@ Partial Public Class ClsStyle
     ''' and fills the controls through 设置加载界面.
     ''' </summary>
     Private Sub Form_字体和段落_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim i As Integer
-        Dim j As Integer
-        Dim Index As Boolean
-        Dim Index2 As Boolean
         Try
 
             '设置是否保存修改过的格式
             WFS.Bol_自定义123被修改 = False
-            i = CInt(Rnd() * 1000000 * (i + j / 2))
-            Index = Not Index2
-            Index2 = (i <> 0)
-            If Index2 Then
-                i = 1
-            Else
-                i = 0
-                If Index Then
-                    j = 1
-                Else
-                    j = 0
-                End If
-            End If
-
-            Index = True
-            Index2 = True
-            i = CInt(Rnd() * 1000000 * (i + j / 2))
-            Index = Not Index2
-            Index2 = (i <> 0)
-            If Index2 Then
-                i = 1
-            Else
-                i = 0
-                If Index Then
-                    j = 1
-                Else
-                    j = 0
-                End If
-            End If
-
-            Dim str_FFontName As String = String.Empty
-            Dim str_ASCII As String = String.Empty
             ' Both buttons are enabled before 设置加载界面 runs, so they stay enabled only when loading
             ' succeeds. If loading fails, the Catch closes the form.
             Me.OK_Button.Enabled = True

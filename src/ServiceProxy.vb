@@ -20,9 +20,8 @@ Public Class ServiceProxy
                                                   ByVal Str_C_章与节_章识别首字 As String, ByVal Str_C_章与节_章识别次字 As String, _
                                                   ByVal Str_C_章与节_篇识别首字 As String, ByVal Str_C_章与节_篇识别次字 As String, _
                                                   ByVal Str_C_章与节_节识别首字 As String, ByVal Str_C_章与节_节识别次字 As String, ByVal Str_全部自定义特征字符串首字 As String) As String
-        Dim str As String = coreServiceInstance.coreService(DocStr, Str_C_章与节_分隔符1, Str_C_章与节_分隔符2, Int_C_章与节_分隔符间隔长度, Str_C_章与节_章识别首字, Str_C_章与节_章识别次字, Str_C_章与节_篇识别首字, _
+        Return coreServiceInstance.coreService(DocStr, Str_C_章与节_分隔符1, Str_C_章与节_分隔符2, Int_C_章与节_分隔符间隔长度, Str_C_章与节_章识别首字, Str_C_章与节_章识别次字, Str_C_章与节_篇识别首字, _
                                     Str_C_章与节_篇识别次字, Str_C_章与节_节识别首字, Str_C_章与节_节识别次字, Str_全部自定义特征字符串首字)
-        Return str
     End Function
 
     ''' <summary>
@@ -30,7 +29,6 @@ Public Class ServiceProxy
     ''' unchanged.
     ''' </summary>
     Public Overloads Function Set_GetHeaderFooterString(ByVal SectionFirstParStr() As String) As String
-        Dim str As String = coreServiceInstance.coreService2(SectionFirstParStr)
-        Return str
+        Return coreServiceInstance.coreService2(SectionFirstParStr)
     End Function
 End Class

@@ -1,7 +1,7 @@
 Imports Word = Microsoft.Office.Interop.Word
 
 ''' <summary>
-''' One paragraph/font format preset: its identity, Word font and paragraph format, the dialogs fonts and colour, and its recognition rules.
+''' One paragraph/font format preset: its identity, Word font and paragraph format, the dialog's fonts and colour, and its recognition rules.
 ''' </summary>
 Public Structure Struct_自定义格式
     Dim Boolean_与样式关联 As Boolean
@@ -318,9 +318,9 @@ Public Structure Struct_表格与图形处理
     Dim 表格字号小于设置时不处理字号 As Boolean
     Dim 表格字号小于设置时不处理字号数值 As Single
     Dim 表格标题智能识别 As Boolean
-    Dim 表格浏览模式 As WdFlySet.E_表格浏览或调整模式
+    Dim 表格浏览模式 As E_表格浏览或调整模式
     Dim 表格自动分页同步处理 As Boolean
-    Dim 表格调整模式 As WdFlySet.E_表格浏览或调整模式
+    Dim 表格调整模式 As E_表格浏览或调整模式
     Dim 表格超过多少列所有单元居中 As Boolean
     Dim 表格超过多少列所有单元居中数值 As Integer
     Dim 表格跨页数超过设置时不处理段落 As Boolean
