@@ -9,21 +9,21 @@ Partial Public Class ClsSet
         If Not IO.File.Exists(dir) Then Data.SQLite.SQLiteConnection.CreateFile(dir)
         ' The path is joined straight after "Data Source=" to form the connection string. The same
         ' connection serves both the table check and the adapter fill.
-        Using x As New Data.SQLite.SQLiteConnection("Data Source=" & dir) '打开新数据库
+        Using conn As New Data.SQLite.SQLiteConnection("Data Source=" & dir) '打开新数据库
         ' A newly constructed connection starts closed, so this test passes and the connection is
         ' opened before any command runs.
-        If x.State <> ConnectionState.Open Then x.Open()
-        Using n As New Data.SQLite.SQLiteCommand '创建执行数据库语句
+        If conn.State <> ConnectionState.Open Then conn.Open()
+        Using cmd As New Data.SQLite.SQLiteCommand '创建执行数据库语句
         ' The command is bound to this connection and serves the sqlite_master lookup. Its text is
         ' then replaced before the data adapter takes over reading.
-        n.Connection = x
+        cmd.Connection = conn
         '-----------------检查Com表
-        n.CommandText = "SELECT name FROM sqlite_master WHERE  name='Com'"
+        cmd.CommandText = "SELECT name FROM sqlite_master WHERE  name='Com'"
         ' ExecuteScalar returns the first column of the first row, or Nothing when sqlite_master
         ' lists no object named Com. CStr passes that Nothing through, and the next test catches
         ' it.
-        Dim aa As String = CStr(n.ExecuteScalar)
-        If aa = Nothing Then '不存在Com表
+        Dim tableName As String = CStr(cmd.ExecuteScalar)
+        If tableName = Nothing Then '不存在Com表
             ' Returning here leaves every property of C_企业化设置 exactly as it was before the call.
             ' Defaults are written only once the table is known to exist, so a missing table never
             ' resets anything.
@@ -31,10 +31,10 @@ Partial Public Class ClsSet
         End If
         '----------------------------------
         '************************读取数据***************************
-        n.CommandText = "SELECT *  FROM    Com"
+        cmd.CommandText = "SELECT *  FROM    Com"
         ' The adapter runs its own SELECT over the already open connection and pulls every column
         ' and row of Com into memory in one pass.
-        Using sd As New Data.SQLite.SQLiteDataAdapter("select * from  Com", x)
+        Using sd As New Data.SQLite.SQLiteDataAdapter("select * from  Com", conn)
         Dim ds_Com As New Data.DataSet
         ' The filled table is given the name "Com" inside the DataSet, and that name is what the
         ' Tables lookup on the next lines relies on.

@@ -31,8 +31,8 @@ Partial Public Class ClsSet
         格式.Name = mytable.Rows(mindex).Item(cindex).ToString
         ' The Font TypeConverter parses strings such as "宋体, 14pt" into System.Drawing.Font
         ' objects. It is used for both the body font and the numbering font.
-        Dim ds As System.ComponentModel.TypeConverter
-        ds = System.ComponentModel.TypeDescriptor.GetConverter(GetType(System.Drawing.Font))
+        Dim MyFontConverter As System.ComponentModel.TypeConverter
+        MyFontConverter = System.ComponentModel.TypeDescriptor.GetConverter(GetType(System.Drawing.Font))
         '颜色
         cindex = get_db3value(mytable, "Color_颜色")
         ' The pattern used throughout: a positive index from get_db3value means the column exists
@@ -74,7 +74,7 @@ Partial Public Class ClsSet
             '如果不存在，则赋缺省值：宋体, 14pt
             mFontStr = "宋体, 14pt"
         End If
-        格式.Font_中文字体 = ds.ConvertFromString(mFontStr)  '添加出现的格式
+        格式.Font_中文字体 = MyFontConverter.ConvertFromString(mFontStr)  '添加出现的格式
         ' InStr finds the first comma and Mid keeps everything before it. For "仿宋_GB2312, 16pt"
         ' that is "仿宋_GB2312". A stored value with no comma makes InStr return 0, and Mid with
         ' length -1 throws.
@@ -96,7 +96,7 @@ Partial Public Class ClsSet
                     mFontStr = mFontStr.Replace(mStr_Font, "宋体")
             End Select
             '重新赋值格式
-            格式.Font_中文字体 = ds.ConvertFromString(mFontStr)
+            格式.Font_中文字体 = MyFontConverter.ConvertFromString(mFontStr)
             '转换成Word格式
             格式.Word_Font = 读取Word字体格式(格式.Font_中文字体, 格式.Color_颜色, 格式.Str_Font_西文字体, 格式)
         Else
@@ -112,7 +112,7 @@ Partial Public Class ClsSet
         Else
             mNum_Font = "宋体, 14pt"
         End If
-        格式.Font_序号中文字体 = ds.ConvertFromString(mNum_Font)  '添加出现的格式
+        格式.Font_序号中文字体 = MyFontConverter.ConvertFromString(mNum_Font)  '添加出现的格式
         ' The same comma split as for the body font, applied to the numbering font string. A value
         ' with no comma throws here as well.
         mStr_Font = Mid(mNum_Font, 1, InStr(mNum_Font, ",") - 1)
@@ -130,7 +130,7 @@ Partial Public Class ClsSet
                 Case Else
                     mNum_Font = mNum_Font.Replace(mStr_Font, "宋体")
             End Select
-            格式.Font_序号中文字体 = ds.ConvertFromString(mNum_Font)
+            格式.Font_序号中文字体 = MyFontConverter.ConvertFromString(mNum_Font)
             格式.Word_序号Font = 读取Word字体格式(格式.Font_序号中文字体, C_章与节.颜色_特殊标识, 格式.Str_Font_序号西文字体, 格式)
         Else
             格式.Word_序号Font = 读取Word字体格式(格式.Font_序号中文字体, C_章与节.颜色_特殊标识, 格式.Str_Font_序号西文字体, 格式)

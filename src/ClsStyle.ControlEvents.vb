@@ -6,15 +6,15 @@ Partial Public Class ClsStyle
     ''' are saved first and written back afterwards, so the edited style keeps its identity. 设置加载界面
     ''' is then called.
     ''' </summary>
-    Private Sub 从自定义3提取Button_Click(sender As Object, e As EventArgs) Handles 从自定义3导入Button.Click
+    Private Sub 从自定义3导入Button_Click(sender As Object, e As EventArgs) Handles 从自定义3导入Button.Click
         With WFS
             Dim Name As String = .Public_当前使用的格式.Name
-            Dim Tzfh As String = .Public_当前使用的格式.Str_特征字符串
-            Dim Dic As E_StyleIndex = .Public_当前使用的格式.Style_Index
+            Dim str_特征字符串 As String = .Public_当前使用的格式.Str_特征字符串
+            Dim styleindex As E_StyleIndex = .Public_当前使用的格式.Style_Index
             WFS.Public_当前使用的格式 = WFS.自定义15
             .Public_当前使用的格式.Name = Name
-            .Public_当前使用的格式.Str_特征字符串 = Tzfh
-            .Public_当前使用的格式.Style_Index = Dic
+            .Public_当前使用的格式.Str_特征字符串 = str_特征字符串
+            .Public_当前使用的格式.Style_Index = styleindex
         End With
         设置加载界面()
     End Sub
@@ -25,12 +25,12 @@ Partial Public Class ClsStyle
     Private Sub 从正文文本导入Button_Click(sender As Object, e As EventArgs) Handles 从正文文本导入Button.Click
         With WFS
             Dim Name As String = .Public_当前使用的格式.Name
-            Dim Tzfh As String = .Public_当前使用的格式.Str_特征字符串
-            Dim Dic As E_StyleIndex = .Public_当前使用的格式.Style_Index
+            Dim str_特征字符串 As String = .Public_当前使用的格式.Str_特征字符串
+            Dim styleindex As E_StyleIndex = .Public_当前使用的格式.Style_Index
             WFS.Public_当前使用的格式 = WFS.正文处理
             .Public_当前使用的格式.Name = Name
-            .Public_当前使用的格式.Str_特征字符串 = Tzfh
-            .Public_当前使用的格式.Style_Index = Dic
+            .Public_当前使用的格式.Str_特征字符串 = str_特征字符串
+            .Public_当前使用的格式.Style_Index = styleindex
         End With
         设置加载界面()
     End Sub

@@ -329,7 +329,7 @@ Partial Public Class ClsStyle
 #Region "复制样式"
 
     ''' <summary>
-    ''' Imports the Word style named in 选定样式ComboBox into the current format, as the 从自定义N提取
+    ''' Imports the Word style named in 选定样式ComboBox into the current format, as the 从自定义N导入
     ''' handlers do: the style's font and paragraph format replace the format's own, while Name,
     ''' Str_特征字符串 and Style_Index stay. The dialog is then filled again through 设置加载界面.
     ''' </summary>

@@ -405,7 +405,7 @@ End Function
     ''' are written back. Without that, the current format would take the name "自定义13" and that
     ''' slot's index. 设置加载界面 then refreshes the form.
     ''' </summary>
-    Private Sub 从自定义1提取Button_Click(sender As Object, e As EventArgs) Handles 从自定义1导入Button.Click
+    Private Sub 从自定义1导入Button_Click(sender As Object, e As EventArgs) Handles 从自定义1导入Button.Click
         With WFS
             Dim name As String = .Public_当前使用的格式.Name
             Dim str_特征字符串 As String = .Public_当前使用的格式.Str_特征字符串
@@ -425,7 +425,7 @@ End Function
     ''' <summary>
     ''' Same save-assign-restore order as the slot 13 import, using 自定义14.
     ''' </summary>
-    Private Sub 从自定义2提取Button_Click(sender As Object, e As EventArgs) Handles 从自定义2导入Button.Click
+    Private Sub 从自定义2导入Button_Click(sender As Object, e As EventArgs) Handles 从自定义2导入Button.Click
         With WFS
             Dim name As String = .Public_当前使用的格式.Name
             Dim str_特征字符串 As String = .Public_当前使用的格式.Str_特征字符串
