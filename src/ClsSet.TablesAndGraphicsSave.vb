@@ -1,7 +1,6 @@
 Partial Public Class ClsSet
 #Region "参数保存到sqlite"
     Public C_表格与图形处理 As Struct_表格与图形处理
-    '-------------------------------------------------------------------标准3 ：定义 DB3 表
     Public Sub DB3保存参数_表格与图形(ByVal dir As String)
         ' The argument is the path of the settings file itself, not a folder. A missing file is
         ' created empty, and an existing file is reused, so any other tables already in it are

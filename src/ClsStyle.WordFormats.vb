@@ -20,12 +20,12 @@ Partial Public Class ClsStyle
     ''' set to 0. The first-line amount is also stored in 特殊格式度量值 as a side effect.
     ''' </summary>
     Private Function 保存界面段落格式() As Microsoft.Office.Interop.Word.ParagraphFormat
-10:    On Error Resume Next
+        On Error Resume Next
 
-20:    Dim 格式 As New Microsoft.Office.Interop.Word.ParagraphFormat
-30:    With 格式
-40:        Dim 对齐方式 As Microsoft.Office.Interop.Word.WdParagraphAlignment
-50:        Select Case 对齐方式ComboBox.Text
+        Dim 格式 As New Microsoft.Office.Interop.Word.ParagraphFormat
+        With 格式
+            Dim 对齐方式 As Microsoft.Office.Interop.Word.WdParagraphAlignment
+            Select Case 对齐方式ComboBox.Text
                 ' Matching is on exact text; if nothing matches, 对齐方式 keeps its default of 0,
                 ' which is wdAlignParagraphLeft, so unrecognised text produces left alignment.
                 Case "左对齐" : 对齐方式 = Microsoft.Office.Interop.Word.WdParagraphAlignment.wdAlignParagraphLeft
@@ -37,10 +37,10 @@ Partial Public Class ClsStyle
                 ' stays distinct from every real alignment when stored in .Alignment.
                 Case "不处理对齐" : 对齐方式 = CType(9999999, Microsoft.Office.Interop.Word.WdParagraphAlignment) '9999999
             End Select
-60:        .Alignment = 对齐方式
+            .Alignment = 对齐方式
 
-70:        Dim 大纲级别 As Microsoft.Office.Interop.Word.WdOutlineLevel
-80:        Select Case 大纲级别ComboBox.Text
+            Dim 大纲级别 As Microsoft.Office.Interop.Word.WdOutlineLevel
+            Select Case 大纲级别ComboBox.Text
                 ' Unmatched text leaves 大纲级别 at 0, which is not one of these ten members; the
                 ' levels run 1 to 9 and body text is 10.
                 Case "第1级" : 大纲级别 = Microsoft.Office.Interop.Word.WdOutlineLevel.wdOutlineLevel1
@@ -58,113 +58,113 @@ Partial Public Class ClsStyle
                 ' points.
                 Case "正文文本" : 大纲级别 = Microsoft.Office.Interop.Word.WdOutlineLevel.wdOutlineLevelBodyText '10
             End Select
-90:        .OutlineLevel = 大纲级别
+            .OutlineLevel = 大纲级别
 
-100:        If InStr(左缩进ComboBox.Text, "字符") > 0 Then
-110:            .CharacterUnitLeftIndent = 左缩进NumericUpDown.Value
-120:            .LeftIndent = 0
-130:        Else
-140:            .LeftIndent = WFS.oWORD.CentimetersToPoints(左缩进NumericUpDown.Value)
-150:            .CharacterUnitLeftIndent = 0
-160:        End If
+            If InStr(左缩进ComboBox.Text, "字符") > 0 Then
+                .CharacterUnitLeftIndent = 左缩进NumericUpDown.Value
+                .LeftIndent = 0
+            Else
+                .LeftIndent = WFS.oWORD.CentimetersToPoints(左缩进NumericUpDown.Value)
+                .CharacterUnitLeftIndent = 0
+            End If
 
-170:        If InStr(右缩进ComboBox.Text, "字符") > 0 Then
-180:            .CharacterUnitRightIndent = 右缩进NumericUpDown.Value
-190:            .RightIndent = 0
-200:        Else
-210:            .RightIndent = WFS.oWORD.CentimetersToPoints(右缩进NumericUpDown.Value)
-220:            .CharacterUnitRightIndent = 0
-230:        End If
-
-
-240:        If InStr(特殊格式缩进单位ComboBox.Text, "字符") > 0 Then
-250:            If 特殊格式ComboBox.Text = "首行缩进" Then
-260:                .CharacterUnitFirstLineIndent = 特殊格式NumericUpDown.Value
-270:            ElseIf 特殊格式ComboBox.Text = "悬挂缩进" Then
-280:                .CharacterUnitFirstLineIndent = -特殊格式NumericUpDown.Value
-290:            Else
-300:                .CharacterUnitFirstLineIndent = 0
-310:            End If
-320:            特殊格式度量值 = .CharacterUnitFirstLineIndent
-330:            .FirstLineIndent = 0
-340:        Else
-350:            If 特殊格式ComboBox.Text = "首行缩进" Then
-360:                .FirstLineIndent = WFS.oWORD.CentimetersToPoints(特殊格式NumericUpDown.Value)
-370:            ElseIf 特殊格式ComboBox.Text = "悬挂缩进" Then
-380:                .FirstLineIndent = -WFS.oWORD.CentimetersToPoints(特殊格式NumericUpDown.Value)
-390:            Else
-400:                .FirstLineIndent = 0
-410:            End If
-420:            特殊格式度量值 = .FirstLineIndent
-
-430:        End If
+            If InStr(右缩进ComboBox.Text, "字符") > 0 Then
+                .CharacterUnitRightIndent = 右缩进NumericUpDown.Value
+                .RightIndent = 0
+            Else
+                .RightIndent = WFS.oWORD.CentimetersToPoints(右缩进NumericUpDown.Value)
+                .CharacterUnitRightIndent = 0
+            End If
 
 
-440:        If InStr(段前距ComboBox.Text, "自动") > 0 Then
-450:            .SpaceBefore = 0   '自动： 11.5622615814209
-460:            .LineUnitBefore = 0
-470:            .SpaceBeforeAuto = True
-480:        ElseIf InStr(段前距ComboBox.Text, "行") > 0 Then
-490:            .LineUnitBefore = 段前距NumericUpDown.Value '单位“行”转换到size值时计算的加宽度
-500:            .SpaceBefore = 0  '波及到显示为行距
-510:            .SpaceBeforeAuto = False '自动： 11.5622615814209
-520:        Else
-530:            .SpaceBefore = 段前距NumericUpDown.Value
-540:            .LineUnitBefore = 0
-550:            .SpaceBeforeAuto = False '自动： 11.5622615814209
-560:        End If
+            If InStr(特殊格式缩进单位ComboBox.Text, "字符") > 0 Then
+                If 特殊格式ComboBox.Text = "首行缩进" Then
+                    .CharacterUnitFirstLineIndent = 特殊格式NumericUpDown.Value
+                ElseIf 特殊格式ComboBox.Text = "悬挂缩进" Then
+                    .CharacterUnitFirstLineIndent = -特殊格式NumericUpDown.Value
+                Else
+                    .CharacterUnitFirstLineIndent = 0
+                End If
+                特殊格式度量值 = .CharacterUnitFirstLineIndent
+                .FirstLineIndent = 0
+            Else
+                If 特殊格式ComboBox.Text = "首行缩进" Then
+                    .FirstLineIndent = WFS.oWORD.CentimetersToPoints(特殊格式NumericUpDown.Value)
+                ElseIf 特殊格式ComboBox.Text = "悬挂缩进" Then
+                    .FirstLineIndent = -WFS.oWORD.CentimetersToPoints(特殊格式NumericUpDown.Value)
+                Else
+                    .FirstLineIndent = 0
+                End If
+                特殊格式度量值 = .FirstLineIndent
+
+            End If
 
 
-570:        If InStr(段后距ComboBox.Text, "自动") > 0 Then
-580:            .SpaceAfter = 0
-590:            .LineUnitAfter = 0
-600:            .SpaceAfterAuto = True
-610:        ElseIf InStr(段后距ComboBox.Text, "行") > 0 Then
-620:            .LineUnitAfter = 段后距NumericUpDown.Value
-630:            .SpaceAfter = 0
-640:            .SpaceAfterAuto = False
-650:        Else
-660:            .SpaceAfter = 段后距NumericUpDown.Value
-670:            .LineUnitAfter = 0
-680:            .SpaceAfterAuto = False
-690:        End If
+            If InStr(段前距ComboBox.Text, "自动") > 0 Then
+                .SpaceBefore = 0   '自动： 11.5622615814209
+                .LineUnitBefore = 0
+                .SpaceBeforeAuto = True
+            ElseIf InStr(段前距ComboBox.Text, "行") > 0 Then
+                .LineUnitBefore = 段前距NumericUpDown.Value '单位“行”转换到size值时计算的加宽度
+                .SpaceBefore = 0  '波及到显示为行距
+                .SpaceBeforeAuto = False '自动： 11.5622615814209
+            Else
+                .SpaceBefore = 段前距NumericUpDown.Value
+                .LineUnitBefore = 0
+                .SpaceBeforeAuto = False '自动： 11.5622615814209
+            End If
+
+
+            If InStr(段后距ComboBox.Text, "自动") > 0 Then
+                .SpaceAfter = 0
+                .LineUnitAfter = 0
+                .SpaceAfterAuto = True
+            ElseIf InStr(段后距ComboBox.Text, "行") > 0 Then
+                .LineUnitAfter = 段后距NumericUpDown.Value
+                .SpaceAfter = 0
+                .SpaceAfterAuto = False
+            Else
+                .SpaceAfter = 段后距NumericUpDown.Value
+                .LineUnitAfter = 0
+                .SpaceAfterAuto = False
+            End If
 
 '固定行距在电脑（分辨率）间不兼容，12码随电脑分辨率变大而放大，行距不再是同样的值，所以改为倍数行距
-700:        If 行距ComboBox.Text = "固定值" Then
-710:            If WFS.Public_当前使用的格式.Name = "嵌入式图形" Then
-720:                .LineSpacingRule = Microsoft.Office.Interop.Word.WdLineSpacing.wdLineSpaceMultiple
-730:                .LineSpacing = 12
-740:            Else
-750:                .LineSpacingRule = Microsoft.Office.Interop.Word.WdLineSpacing.wdLineSpaceExactly
-780:                .LineSpacing = 行距NumericUpDown.Value
-790:            End If
-800:        ElseIf 行距ComboBox.Text = "最小值" Then
-810:            .LineSpacingRule = Microsoft.Office.Interop.Word.WdLineSpacing.wdLineSpaceAtLeast
-820:            .LineSpacing = 行距NumericUpDown.Value
-830:        Else '多倍
-840:            .LineSpacingRule = Microsoft.Office.Interop.Word.WdLineSpacing.wdLineSpaceMultiple
-850:            .LineSpacing = 行距NumericUpDown.Value * 12
-860:        End If
+            If 行距ComboBox.Text = "固定值" Then
+                If WFS.Public_当前使用的格式.Name = "嵌入式图形" Then
+                    .LineSpacingRule = Microsoft.Office.Interop.Word.WdLineSpacing.wdLineSpaceMultiple
+                    .LineSpacing = 12
+                Else
+                    .LineSpacingRule = Microsoft.Office.Interop.Word.WdLineSpacing.wdLineSpaceExactly
+                    .LineSpacing = 行距NumericUpDown.Value
+                End If
+            ElseIf 行距ComboBox.Text = "最小值" Then
+                .LineSpacingRule = Microsoft.Office.Interop.Word.WdLineSpacing.wdLineSpaceAtLeast
+                .LineSpacing = 行距NumericUpDown.Value
+            Else '多倍
+                .LineSpacingRule = Microsoft.Office.Interop.Word.WdLineSpacing.wdLineSpaceMultiple
+                .LineSpacing = 行距NumericUpDown.Value * 12
+            End If
 
 
-870:        .AutoAdjustRightIndent = CInt(自动调整右缩进CheckBox.Checked)
-880:        .DisableLineHeightGrid = CInt(Not 对齐网格CheckBox.Checked)
-890:        .WidowControl = CInt(孤行控制CheckBox.Checked)
-900:        .KeepWithNext = CInt(与下段同页CheckBox.Checked)
-910:        .KeepTogether = CInt(段中不分页CheckBox.Checked)
-920:        .PageBreakBefore = CInt(段前分页CheckBox.Checked)
-930:        .NoLineNumber = CInt(取消行号CheckBox.Checked)
-940:        .Hyphenation = CInt(Not 取消断字CheckBox.Checked)
-950:        .FarEastLineBreakControl = CInt(按中文习惯控制首尾字符CheckBox.Checked)
-960:        .WordWrap = CInt(Not 允许西文在单词中间换行CheckBox.Checked)
-970:        .HangingPunctuation = CInt(允许标点溢出边界CheckBox.Checked)
-980:        .HalfWidthPunctuationOnTopOfLine = CInt(允许行首标点压缩CheckBox.Checked)
-990:        .AddSpaceBetweenFarEastAndAlpha = CInt(自动调整中文与西文间距CheckBox.Checked)
-1000:        .AddSpaceBetweenFarEastAndDigit = CInt(自动调整中文与数字间距CheckBox.Checked)
+            .AutoAdjustRightIndent = CInt(自动调整右缩进CheckBox.Checked)
+            .DisableLineHeightGrid = CInt(Not 对齐网格CheckBox.Checked)
+            .WidowControl = CInt(孤行控制CheckBox.Checked)
+            .KeepWithNext = CInt(与下段同页CheckBox.Checked)
+            .KeepTogether = CInt(段中不分页CheckBox.Checked)
+            .PageBreakBefore = CInt(段前分页CheckBox.Checked)
+            .NoLineNumber = CInt(取消行号CheckBox.Checked)
+            .Hyphenation = CInt(Not 取消断字CheckBox.Checked)
+            .FarEastLineBreakControl = CInt(按中文习惯控制首尾字符CheckBox.Checked)
+            .WordWrap = CInt(Not 允许西文在单词中间换行CheckBox.Checked)
+            .HangingPunctuation = CInt(允许标点溢出边界CheckBox.Checked)
+            .HalfWidthPunctuationOnTopOfLine = CInt(允许行首标点压缩CheckBox.Checked)
+            .AddSpaceBetweenFarEastAndAlpha = CInt(自动调整中文与西文间距CheckBox.Checked)
+            .AddSpaceBetweenFarEastAndDigit = CInt(自动调整中文与数字间距CheckBox.Checked)
 
 
-1010:        Dim 文本对齐方式 As Microsoft.Office.Interop.Word.WdBaselineAlignment
-1020:        Select Case 文本对齐方式ComboBox.Text
+            Dim 文本对齐方式 As Microsoft.Office.Interop.Word.WdBaselineAlignment
+            Select Case 文本对齐方式ComboBox.Text
                 ' For line spacing, "多倍" is stored as the number times 12 points, so 1.5 becomes
                 ' LineSpacing 18. "固定值" on the format named "嵌入式图形" is forced to multiple spacing
                 ' of 12, which is single spacing. The checkboxes convert through CInt, so True
@@ -176,10 +176,10 @@ Partial Public Class ClsStyle
                 ' Unmatched text leaves 文本对齐方式 at 0, which is wdBaselineAlignTop.
                 Case "底端对齐" : 文本对齐方式 = Microsoft.Office.Interop.Word.WdBaselineAlignment.wdBaselineAlignFarEast50
             End Select
-1030:        .BaseLineAlignment = 文本对齐方式
+            .BaseLineAlignment = 文本对齐方式
 
-1040:        Dim 段落制表位对齐 As Microsoft.Office.Interop.Word.WdTabAlignment
-1050:        Select Case 段落制表位对齐ComboBox.Text
+            Dim 段落制表位对齐 As Microsoft.Office.Interop.Word.WdTabAlignment
+            Select Case 段落制表位对齐ComboBox.Text
                 ' Each tab alignment accepts several spellings, with or without the "制表位" prefix
                 ' and the "对齐" suffix.
                 Case "制表位左对齐", "左对齐" : 段落制表位对齐 = Microsoft.Office.Interop.Word.WdTabAlignment.wdAlignTabLeft
@@ -197,23 +197,23 @@ Partial Public Class ClsStyle
                 Case Else : 段落制表位对齐 = Microsoft.Office.Interop.Word.WdTabAlignment.wdAlignTabLeft
             End Select
 
-1060:        Dim arr() As String
-1070:        arr = Split(段落制表位位置ComboBox.Text, ",")
-1080:        With .TabStops
-1090:            .ClearAll()
-1100:            If 段落添加制表位CheckBox.Checked Then
-1110:                For i As Integer = 0 To UBound(arr)
-1120:                    If IsNumeric(arr(i)) Then ' 处理解析不成功
-1130:                        .Add(Position:=.Application.CentimetersToPoints(arr(i)),
+            Dim arr() As String
+            arr = Split(段落制表位位置ComboBox.Text, ",")
+            With .TabStops
+                .ClearAll()
+                If 段落添加制表位CheckBox.Checked Then
+                    For i As Integer = 0 To UBound(arr)
+                        If IsNumeric(arr(i)) Then ' 处理解析不成功
+                            .Add(Position:=.Application.CentimetersToPoints(arr(i)),
                                  Alignment:=段落制表位对齐, Leader:=Microsoft.Office.Interop.Word.WdTabLeader.wdTabLeaderSpaces)
-1140:                    End If
-1150:                Next
-1160:            End If
-1170:        End With
+                        End If
+                    Next
+                End If
+            End With
 
-1180:    End With
+        End With
 
-1190:    保存界面段落格式 = 格式
+        保存界面段落格式 = 格式
 End Function
 
 
@@ -223,26 +223,26 @@ End Function
 ''' Any other level enables the group and loads all six retain flags from the current format.
 ''' </summary>
 Private Sub 特殊格式TabPage_Enter(sender As Object, e As EventArgs) Handles 特殊格式TabPage.Enter
-1200:    With WFS
-1210:        Select Case 大纲级别ComboBox.Text
+    With WFS
+        Select Case 大纲级别ComboBox.Text
                     ' Only these three exact texts lock the group; in that case the superscript,
                     ' subscript and italic boxes keep whatever they showed before.
                     Case "第1级", "第2级", "第3级"
-1220:                需要整段保留的局部特殊格式GroupBox.Enabled = False
-1230:                保留下划线CheckBox.CheckState = CheckState.Indeterminate
-1240:                保留加粗CheckBox.CheckState = CheckState.Indeterminate
-1250:                保留删除线CheckBox.CheckState = CheckState.Indeterminate
-1260:            Case Else
-1270:                需要整段保留的局部特殊格式GroupBox.Enabled = True
+                需要整段保留的局部特殊格式GroupBox.Enabled = False
+                保留下划线CheckBox.CheckState = CheckState.Indeterminate
+                保留加粗CheckBox.CheckState = CheckState.Indeterminate
+                保留删除线CheckBox.CheckState = CheckState.Indeterminate
+            Case Else
+                需要整段保留的局部特殊格式GroupBox.Enabled = True
 
-1280:                保留上标CheckBox.Checked = .Public_当前使用的格式.Boolean_保留上标
-1290:                保留下标CheckBox.Checked = .Public_当前使用的格式.Boolean_保留下标
-1300:                保留斜体CheckBox.Checked = .Public_当前使用的格式.Boolean_保留斜体
-1310:                保留下划线CheckBox.Checked = .Public_当前使用的格式.Boolean_保留下划线
-1320:                保留加粗CheckBox.Checked = .Public_当前使用的格式.Boolean_保留加粗
-1330:                保留删除线CheckBox.Checked = .Public_当前使用的格式.Boolean_保留删除线
-1340:        End Select
-1350:    End With
+                保留上标CheckBox.Checked = .Public_当前使用的格式.Boolean_保留上标
+                保留下标CheckBox.Checked = .Public_当前使用的格式.Boolean_保留下标
+                保留斜体CheckBox.Checked = .Public_当前使用的格式.Boolean_保留斜体
+                保留下划线CheckBox.Checked = .Public_当前使用的格式.Boolean_保留下划线
+                保留加粗CheckBox.Checked = .Public_当前使用的格式.Boolean_保留加粗
+                保留删除线CheckBox.Checked = .Public_当前使用的格式.Boolean_保留删除线
+        End Select
+    End With
 End Sub
 
 
@@ -260,7 +260,7 @@ Private Sub 序号后空格类型ComboBox_SelectedIndexChanged(sender As Object,
         序号后空格的数量NumericUpDown.Enabled = True
     End If
 
-1360:    If InStr(",数字_2Ji,数字_3Ji,数字_4Ji,数字_2AJi,数字_3AJi,数字_4AJi", WFS.Public_当前使用的格式.Name) > 0 Then
+    If InStr(",数字_2Ji,数字_3Ji,数字_4Ji,数字_2AJi,数字_3AJi,数字_4AJi", WFS.Public_当前使用的格式.Name) > 0 Then
         '数字_2Ji格式 强制固定使用某设置
         序号后空格类型ComboBox.Text = "半角空格"
         序号后空格类型ComboBox.Enabled = False
@@ -283,35 +283,35 @@ End Sub
 ''' with RGB, so (255,0,0) gives 255. Properties that fail are skipped under On Error Resume Next.
 ''' </summary>
 Private Function 保存界面字体格式(lsfont As Font, 西文字体 As String, scolor As Color, 格式 As Struct_自定义格式) As Microsoft.Office.Interop.Word.Font
-1370:    On Error Resume Next
+    On Error Resume Next
     Dim 字体格式 As New Microsoft.Office.Interop.Word.Font
-1380:    With 字体格式
-1390:        .Name = lsfont.Name
+    With 字体格式
+        .Name = lsfont.Name
             '============文本格式
-1400:        .NameAscii = 西文字体
-1410:        .NameOther = 西文字体
-1420:        .NameFarEast = lsfont.Name  '这条属性遇到中文则使用中文字体替代该字体属性
-1430:        .Size = lsfont.Size
-1440:        .Bold = CInt(lsfont.Bold)
-1450:        .Italic = CInt(lsfont.Italic)
-1460:        .StrikeThrough = CInt(lsfont.Strikeout) '删除线
-1470:        If lsfont.Underline Then
-1480:            .Underline = Microsoft.Office.Interop.Word.WdUnderline.wdUnderlineSingle
-1490:        Else
-1500:            .Underline = Microsoft.Office.Interop.Word.WdUnderline.wdUnderlineNone
-1510:        End If
+        .NameAscii = 西文字体
+        .NameOther = 西文字体
+        .NameFarEast = lsfont.Name  '这条属性遇到中文则使用中文字体替代该字体属性
+        .Size = lsfont.Size
+        .Bold = CInt(lsfont.Bold)
+        .Italic = CInt(lsfont.Italic)
+        .StrikeThrough = CInt(lsfont.Strikeout) '删除线
+        If lsfont.Underline Then
+            .Underline = Microsoft.Office.Interop.Word.WdUnderline.wdUnderlineSingle
+        Else
+            .Underline = Microsoft.Office.Interop.Word.WdUnderline.wdUnderlineNone
+        End If
 
 
-1520:        If scolor = Color.Black Then
-1530:            .Color = Microsoft.Office.Interop.Word.WdColor.wdColorAutomatic '-16777216
-1540:        Else
-1550:            .Color = RGB(scolor.R, scolor.G, scolor.B)
-1560:        End If
+        If scolor = Color.Black Then
+            .Color = Microsoft.Office.Interop.Word.WdColor.wdColorAutomatic '-16777216
+        Else
+            .Color = RGB(scolor.R, scolor.G, scolor.B)
+        End If
 
 
 
     End With
-1570:    保存界面字体格式 = 字体格式
+    保存界面字体格式 = 字体格式
 End Function
 
 
