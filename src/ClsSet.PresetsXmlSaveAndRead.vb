@@ -203,37 +203,37 @@ Partial Public Class ClsSet
             格式.Sng_段落小于等于设定字号值 = 单个_读取参数_格式(value, "|Sng_段落小于等于设定字号值:", 格式)
             格式.Sng_段落大于等于设定字号值 = 单个_读取参数_格式(value, "|Sng_段落大于等于设定字号值:", 格式)
 
-            Dim str1 As String, tempS序号中文字体Name As String, tempS序号中文字体 As String
-            str1 = 单个_读取参数_格式(value, "|Font_中文字体:", 格式)
+            Dim tempS中文字体 As String, tempS字体Name As String, tempS序号中文字体 As String
+            tempS中文字体 = 单个_读取参数_格式(value, "|Font_中文字体:", 格式)
             tempS序号中文字体 = 单个_读取参数_格式(value, "|Font_序号中文字体:", 格式)
-            格式.Font_中文字体 = converter.ConvertFromString(str1)
+            格式.Font_中文字体 = converter.ConvertFromString(tempS中文字体)
             格式.Font_序号中文字体 = converter.ConvertFromString(tempS序号中文字体)
 
-            tempS序号中文字体Name = Mid(str1, 1, InStr(str1, ",") - 1)
+            tempS字体Name = Mid(tempS中文字体, 1, InStr(tempS中文字体, ",") - 1)
 
 
-            If String.Compare(tempS序号中文字体Name, 格式.Font_中文字体.Name) <> 0 Then
-                Select Case tempS序号中文字体Name
+            If String.Compare(tempS字体Name, 格式.Font_中文字体.Name) <> 0 Then
+                Select Case tempS字体Name
                     Case "仿宋_GB2312"
-                        str1 = str1.Replace("仿宋_GB2312", "仿宋")
+                        tempS中文字体 = tempS中文字体.Replace("仿宋_GB2312", "仿宋")
                     Case "楷体_GB2312"
-                        str1 = str1.Replace("楷体_GB2312", "楷体")
+                        tempS中文字体 = tempS中文字体.Replace("楷体_GB2312", "楷体")
                     Case "仿宋"
-                        str1 = str1.Replace("仿宋", "仿宋_GB2312")
+                        tempS中文字体 = tempS中文字体.Replace("仿宋", "仿宋_GB2312")
                     Case "楷体"
-                        str1 = str1.Replace("楷体", "楷体_GB2312")
+                        tempS中文字体 = tempS中文字体.Replace("楷体", "楷体_GB2312")
                     Case Else
-                        str1 = str1.Replace(tempS序号中文字体Name, "宋体")
+                        tempS中文字体 = tempS中文字体.Replace(tempS字体Name, "宋体")
                 End Select
-                格式.Font_中文字体 = converter.ConvertFromString(str1)
+                格式.Font_中文字体 = converter.ConvertFromString(tempS中文字体)
                 格式.Word_Font = 读取Word字体格式(格式.Font_中文字体, 格式.Color_颜色, 格式.Str_Font_西文字体, 格式)
             Else
                 格式.Word_Font = 读取Word字体格式(格式.Font_中文字体, 格式.Color_颜色, 格式.Str_Font_西文字体, 格式)
             End If
 
-            tempS序号中文字体Name = Mid(tempS序号中文字体, 1, InStr(tempS序号中文字体, ",") - 1)
-            If String.Compare(tempS序号中文字体Name, 格式.Font_序号中文字体.Name) <> 0 Then
-                Select Case tempS序号中文字体Name
+            tempS字体Name = Mid(tempS序号中文字体, 1, InStr(tempS序号中文字体, ",") - 1)
+            If String.Compare(tempS字体Name, 格式.Font_序号中文字体.Name) <> 0 Then
+                Select Case tempS字体Name
                     Case "仿宋_GB2312"
                         tempS序号中文字体 = tempS序号中文字体.Replace("仿宋_GB2312", "仿宋")
                     Case "楷体_GB2312"
@@ -243,7 +243,7 @@ Partial Public Class ClsSet
                     Case "楷体"
                         tempS序号中文字体 = tempS序号中文字体.Replace("楷体", "楷体_GB2312")
                     Case Else
-                        tempS序号中文字体 = tempS序号中文字体.Replace(tempS序号中文字体Name, "宋体")
+                        tempS序号中文字体 = tempS序号中文字体.Replace(tempS字体Name, "宋体")
                 End Select
                 格式.Font_序号中文字体 = converter.ConvertFromString(tempS序号中文字体)
                 格式.Word_序号Font = 读取Word字体格式(格式.Font_序号中文字体, C_章与节.颜色_特殊标识, 格式.Str_Font_序号西文字体, 格式)
