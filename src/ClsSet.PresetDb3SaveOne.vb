@@ -60,7 +60,7 @@ Partial Public Class ClsSet
                 cmd.Parameters.Add("@行距", System.Data.DbType.Single).Value = .LineSpacing
             Else
                 ' Every other rule stores the spacing divided by 12, so a LineSpacing of 18 is
-                ' saved as 1.5 and 24 as 2, while under rules 3 and 4 an 18 stays 18.
+                ' saved as 1.5 and 24 as 2, while under the at-least and exact rules an 18 stays 18.
                 cmd.Parameters.Add("@行距", System.Data.DbType.Single).Value = .LineSpacing / 12
             End If
             ' Pagination and East Asian typography flags are stored as Int16, and because
